@@ -1,0 +1,55 @@
+Partial Class frmeditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dlgFont As System.Windows.Forms.FontDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents MenuToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents Keep1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ctxTray As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrscroll As System.Windows.Forms.Timer
+    Friend WithEvents tmrautosave As System.Windows.Forms.Timer
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents NewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenNewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PageSetupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SellectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FindMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindAndReplaceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ColorMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeColorAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextColorAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackColorAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangeSelectedColorMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextColorSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackColorSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BoldMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItalicMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

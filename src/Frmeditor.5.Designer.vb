@@ -1,0 +1,56 @@
+Partial Class frmeditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UnderlineMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BuletsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RightlMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CenterMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeftMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertImageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimeDateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontKeeperMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KeepMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GiveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoSaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSCautosave As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ViewMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusBarMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolBarMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ArabicMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArabicLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArabicKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UrduMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrduLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrduKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PersianMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersianLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersianKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HindiMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HindiLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HindiKeyboardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EnglishMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DictionariesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnableDictMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoOfMutradifatMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMutradifatcount As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents NoofMmurakabatMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMmurakabatcount As System.Windows.Forms.ToolStripComboBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EnabledAutoCompleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LenghtAutoCompleteMenuItem As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents IntervalAutoCompleteMenuItem As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents FontAutoCompleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StrikeoutBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EeditorCMS As Abjad.MyMenu
+    Friend WithEvents CopyCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FontKeeperCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmpronounce_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmmutradifat_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmenglish_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmmurkabat_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmmalomat_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmurdu_ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WindowStartupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentPropertiesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToDictionaryCMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents crobPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents CMSimagetool As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopyToClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog2 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents NewWordsAutoCompleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageToolSetingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PenSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PenSizeComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemImageTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddonsMenu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents RSSReaderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectRSSMenuItem As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents RSSTemMenuItem As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents AddNewRssMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CTtextcolor As WordEditor.ColorTable
+    Friend WithEvents CTbackcolor As WordEditor.ColorTable
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.RibbonForm
+
+    Friend WithEvents TabCMS As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctxTray As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMSTranslationImage As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSCBTranslationImage As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ScrollDownToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScrollUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon2 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents CTtextcolor As Abjad.WordEditor.ColorTable
+    Friend WithEvents TabKeyboard As System.Windows.Forms.RibbonTab
+    Friend WithEvents keyboardpanel As System.Windows.Forms.RibbonPanel
+    Friend WithEvents btnurdu As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnarabic As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnPashto As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnSindhi As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnfarsi As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnhindi As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnlocal As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnurdukeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnarabickeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnpashtokeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnsindhikeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnfarsikeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnuhindikeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents btnlocalkeyboard As System.Windows.Forms.RibbonButton
+    Friend WithEvents panellangoptions As System.Windows.Forms.RibbonPanel
+    Friend WithEvents tbnmultiopen As System.Windows.Forms.RibbonDescriptionMenuItem
+    Friend WithEvents tabedit As System.Windows.Forms.RibbonTab
+    Friend WithEvents panelinsert As System.Windows.Forms.RibbonPanel
+    Friend WithEvents btnimage As System.Windows.Forms.RibbonButton
+    Friend WithEvents btntable As System.Windows.Forms.RibbonButton
+    Friend WithEvents btndate As System.Windows.Forms.RibbonButton
+    Friend WithEvents taboptions As System.Windows.Forms.RibbonTab
+    Friend WithEvents RibbonPanel2 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents btnrighttoleft As System.Windows.Forms.RibbonButton
+    Friend WithEvents panelAutoscroll As System.Windows.Forms.RibbonPanel
+    Friend WithEvents cboAutoScroll As System.Windows.Forms.RibbonComboBox
+    Friend WithEvents btnautoscroll As System.Windows.Forms.RibbonButton
+End Class

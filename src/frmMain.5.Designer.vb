@@ -1,0 +1,60 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.RibbonForm
+
+    Friend WithEvents JustifyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RightlMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CenterMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeftMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BigMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmallMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuperscriptMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubscriptMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FindMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindAndReplaceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents IndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncreaseIndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DecreaseIndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimeDateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RightToLeftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StylesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DarkThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Office2007ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Office2003BlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OfficeXPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OfficeClassicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualStudio2010ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoominMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArabicMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArabicLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UrduMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrduLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PersianMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersianLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HindiMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HindiLanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EnglishMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageSwitcherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Langswitchercbo As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents SwitchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnRssNews As System.Windows.Forms.RibbonButton
+    Friend WithEvents cborss As System.Windows.Forms.RibbonComboBox
+
+End Class

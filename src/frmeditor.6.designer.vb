@@ -1,0 +1,49 @@
+Partial Class frmeditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NoOfEnglishMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSEnglishcount As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents NoOfUrduMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSUrducount As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents EnglishDictionaryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrduDictionaryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoScrollMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnabledToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CBscro11 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents FontToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents Smallbtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BigBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SuperscriptBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SubscriptBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BigMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmallMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuperscriptMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubscriptMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents SelectFontComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents LinesStatusBarItem As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents LanguageStatusbarItem As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ArabicStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrduStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PashtoStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SindhiStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglishStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersianStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HindiStatusBarItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoToLineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents StrikethroughMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontSizeComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents SymbolsComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BoldBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ItalicBtn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FontbarMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncreaseIndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DecreaseIndentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Preset1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AutoCompleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

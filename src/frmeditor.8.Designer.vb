@@ -1,0 +1,61 @@
+Partial Class frmeditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TypingSpeedTestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripComboBox9 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents StartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrWait As System.Windows.Forms.Timer
+    Friend WithEvents RemeainingTimeLable As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents UrduTypingGameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMEditWord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoominMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents object_a03c1e7b_948c_41a4_9871_291ced9989b6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_696e3866_86ec_4575_8cd2_608fde22cc30 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_69c59c04_f814_4b2b_825b_c80da0def741 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_e332d5ae_816c_4983_a6ed_afcd788f081d As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_16078908_2548_416d_bf67_8689b481ef98 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_fa19dc74_b38d_4851_a673_00d1ce56f437 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_224b972f_96b0_4040_b8d4_7c021fb15098 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_ad27502d_cb4b_46c4_847d_fd5e97a44782 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_16ae0484_929a_4f8d_bed8_32398ca385a4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_571114eb_2e29_4e29_a264_a2c25588acce As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_570baf26_8c98_48f1_88f1_610b118a54a4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_696bdd86_1b9a_47c8_af30_38fa300e4553 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_45eb18e9_21f4_4234_b693_574b55c042de As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_4088c798_9f99_44d9_be23_2f49c6a5cb64 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_fdcbce29_6959_4145_8f46_17d67d2c354a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_ff28b074_d735_46bf_a86b_3dc6ed6fede3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_b1df4e59_739c_4c58_b32e_0b153caa9b34 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_0e5eb1d2_a559_42f7_9167_89d1557f529f As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_2e469112_d293_45f0_855e_d6fec3bb8de3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_b5849347_3c5f_4797_a8ff_eeb7ba2f3d06 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_e73b7c3c_c4f8_4d56_993a_368cac897def As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_f99c24bb_92c3_40f4_beae_5b48c4bf64c0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_f5806d7e_d771_4159_80db_81518d2ec70c As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_2c29815c_9926_47cc_ad43_9acf18764101 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_133a8d6a_0332_4634_adbf_545b64e93c46 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_eb4e4acf_0226_49cb_86d0_9c61f3f3553a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_fb979836_1624_49ea_b94c_77fb57fc4df8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_6785f050_ff0c_41ec_80b8_4708ba05063f As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_0ad1f335_e8c8_4453_b16b_efd63fb57f70 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_5d1c09bc_f8e2_40a9_adc7_5c016720f246 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_5241c3db_a031_485a_a680_3d9f1d708225 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents object_977df835_45ad_4c93_a689_4eaba54fd48a As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CaseMenuItem As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents UperCaceMenuItems As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LowerCaseMenuItems As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProperCaceMenuItems As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NormalMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OnlineSupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommunityForumsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class
