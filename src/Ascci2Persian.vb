@@ -1,6 +1,5 @@
 Option Strict On
 Imports System.IO
-Imports System.IO.File
 ''' <summary>
 ''' Holds one output string per key of an English keyboard and maps typed character codes to them.
 ''' Built-in defaults are applied first, then any key listed in the user layout file replaces its

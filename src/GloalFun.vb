@@ -726,22 +726,22 @@ Module GloalFun
                 If frmMain.btnurdu.Checked = True Then
                     ' AscW takes only the first character of the mapped result, so a key can
                     ' produce just one character.
-                    e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
                 End If
                 If frmMain.btnPashto.Checked = True Then
-                    e.KeyChar = ChrW(AscW(Ascii2pashto.AsciiToPashto(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Ascii2pashto.AsciiToPashto(AscW(e.KeyChar))))
                 End If
                 If frmMain.btnarabic.Checked = True Then
-                    e.KeyChar = ChrW(AscW(Ascii2Arabic.AsciiToArabic(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Ascii2Arabic.AsciiToArabic(AscW(e.KeyChar))))
                 End If
                 If frmMain.btnSindhi.Checked = True Then
-                    e.KeyChar = ChrW(AscW(Ascii2Sindhi.AsciiToSindhi(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Ascii2Sindhi.AsciiToSindhi(AscW(e.KeyChar))))
                 End If
                 If frmMain.btnfarsi.Checked = True Then
-                    e.KeyChar = ChrW(AscW(Ascci2Persian.AsciiToPersian(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Ascci2Persian.AsciiToPersian(AscW(e.KeyChar))))
                 End If
                 If frmMain.btnhindi.Checked = True Then
-                    e.KeyChar = ChrW(AscW(Asciitohindi.Ascii2Hindi(e.KeyChar)))
+                    e.KeyChar = ChrW(AscW(Asciitohindi.Ascii2Hindi(AscW(e.KeyChar))))
                 End If
             End If
         Catch ex As Exception

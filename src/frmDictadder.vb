@@ -9,7 +9,7 @@ Public Class frmDictadder
         If e.KeyChar <> vbBack Then
             ' Setting KeyChar makes the box insert the mapped letter instead of the typed key;
             ' ChrW(AscW(...)) keeps a single character.
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
@@ -19,31 +19,31 @@ Public Class frmDictadder
 
     Private Sub rtburduword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburduword.KeyPress
         If e.KeyChar <> vbBack Then
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdupron_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdupron.KeyPress
         If e.KeyChar <> vbBack Then
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdumurak_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdumurak.KeyPress
         If e.KeyChar <> vbBack Then
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdulang_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdulang.KeyPress
         If e.KeyChar <> vbBack Then
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdumutra_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdumutra.KeyPress
         If e.KeyChar <> vbBack Then
-            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(e.KeyChar)))
+            e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 

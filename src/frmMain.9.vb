@@ -327,12 +327,12 @@ Partial Public Class frmMain
             ' These preset sizes fill the dropdown. Any other size has to be typed and confirmed
             ' with Enter.
             Dim arrfontsize() = New Integer() {8, 9, 10, 11, 12, 14, 16, 18, 20, 22, 24, 26, 28, 36, 48, 72}
-            For Each fontsize In arrfontsize
+            For Each fs As Integer In arrfontsize
                 ' Create a Button to represent the font size
                 Dim action As New RibbonButton
                 ' The integer is converted to text for display. The click handler converts it back
                 ' when it assigns SelectionFontSize.
-                action.Text = fontsize
+                action.Text = fs
                 cbofontsize.DropDownItems.Add(action)
             Next
         End If

@@ -224,22 +224,22 @@ Public Class frmmultidict
             If CboLang.SelectedIndex = 0 Then 'if urdu
                 ' AscW reads only the first character of the mapped result, because KeyChar holds
                 ' a single character.
-                e.KeyChar = ChrW(AscW(AsciiToUrdu(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(AsciiToUrdu(AscW(e.KeyChar))))
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.Yes
             ElseIf CboLang.SelectedIndex = 1 Then 'arabic
-                e.KeyChar = ChrW(AscW(AsciiToArabic(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(AsciiToArabic(AscW(e.KeyChar))))
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.Yes
             ElseIf CboLang.SelectedIndex = 3 Then 'sindhi
-                e.KeyChar = ChrW(AscW(AsciiToSindhi(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(AsciiToSindhi(AscW(e.KeyChar))))
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.Yes
             ElseIf CboLang.SelectedIndex = 4 Then 'pashto
-                e.KeyChar = ChrW(AscW(AsciiToPashto(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(AsciiToPashto(AscW(e.KeyChar))))
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.Yes
             ElseIf CboLang.SelectedIndex = 5 Then 'persian
-                e.KeyChar = ChrW(AscW(AsciiToPersian(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(AsciiToPersian(AscW(e.KeyChar))))
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.Yes
             ElseIf CboLang.SelectedIndex = 6 Then 'hindi
-                e.KeyChar = ChrW(AscW(Ascii2Hindi(e.KeyChar)))
+                e.KeyChar = ChrW(AscW(Ascii2Hindi(AscW(e.KeyChar))))
                 ' Hindi is left-to-right like English; the other mapped scripts are right-to-left.
                 rtsrch.RightToLeft = Windows.Forms.RightToLeft.No
             Else '2 english

@@ -1,0 +1,5 @@
+Namespace DarkTheme
+    Public Class DarkTheme
+        Inherits ProfessionalColorTable
+    End Class
+End Namespace

@@ -1,0 +1,3 @@
+Public Class KeyboardArabic
+
+End Class

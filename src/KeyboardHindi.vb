@@ -1,0 +1,3 @@
+Public Class KeyboardHindi
+
+End Class

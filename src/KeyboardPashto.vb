@@ -1,0 +1,3 @@
+Public Class KeyboardPashto
+
+End Class

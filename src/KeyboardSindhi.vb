@@ -1,0 +1,3 @@
+Public Class KeyboardSindhi
+
+End Class

@@ -1,0 +1,3 @@
+Public Class KeyboardUrdu
+
+End Class

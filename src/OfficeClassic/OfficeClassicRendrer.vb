@@ -1,0 +1,5 @@
+Namespace OfficeClassic
+    Public Class OfficeClassicRendrer
+        Inherits ToolStripProfessionalRenderer
+    End Class
+End Namespace

@@ -1,0 +1,3 @@
+Public Class frmAutocomplete
+
+End Class

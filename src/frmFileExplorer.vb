@@ -1,0 +1,3 @@
+Public Class frmFileExplorer
+
+End Class

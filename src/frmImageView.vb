@@ -1,0 +1,3 @@
+Public Class frmImageView
+
+End Class

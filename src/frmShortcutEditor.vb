@@ -1,0 +1,3 @@
+Public Class frmShortcutEditor
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmeditkeyboard
+
+End Class

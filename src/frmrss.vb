@@ -1,0 +1,3 @@
+Public Class frmrss
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmtypinggame
+
+End Class

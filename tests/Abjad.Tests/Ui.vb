@@ -1,0 +1,66 @@
+Imports System.Threading
+Imports Abjad
+
+''' <summary>
+''' Runs test code on one UI thread that owns the program's main window (My.Forms.frmMain, shown
+''' as the program shows it), so that every test drives the same running window.
+''' </summary>
+Public Module Ui
+    Private uiThread As Thread
+    Private ReadOnly ready As New ManualResetEventSlim(False)
+    Private startError As Exception
+    Private mainForm As frmMain
+
+    Public ReadOnly Property Main As frmMain
+        Get
+            Start()
+            Return mainForm
+        End Get
+    End Property
+
+    Private Sub Start()
+        SyncLock ready
+            If uiThread Is Nothing Then
+                uiThread = New Thread(Sub()
+                                          Try
+                                              ' My.Forms instances are per thread: this is the one the program's code uses.
+                                              mainForm = Abjad.My.MyProject.Forms.frmMain
+                                              mainForm.Show()
+                                              Application.DoEvents()
+                                          Catch ex As Exception
+                                              startError = ex
+                                          End Try
+                                          ready.Set()
+                                          Application.Run()
+                                      End Sub)
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.IsBackground = True
+                uiThread.Start()
+            End If
+        End SyncLock
+        ready.Wait()
+        If startError IsNot Nothing Then Throw New Exception("frmMain did not start", startError)
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
+    Public Sub OnUi(action As Action)
+        Dim f = Main
+        Dim err As Exception = Nothing
+        f.Invoke(CType(Sub()
+                           Try
+                               action()
+                               Application.DoEvents()
+                           Catch ex As Exception
+                               err = ex
+                           End Try
+                       End Sub, MethodInvoker))
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>Runs the function on the UI thread and returns its value.</summary>
+    Public Function OnUi(Of T)(func As Func(Of T)) As T
+        Dim result As T
+        OnUi(Sub() result = func())
+        Return result
+    End Function
+End Module
