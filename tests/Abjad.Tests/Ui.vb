@@ -57,6 +57,37 @@ Public Module Ui
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
+    ''' <summary>
+    ''' Runs the action on the UI thread; each modal dialog (message box, form shown with ShowDialog)
+    ''' that opens meanwhile is handed once to answer, which fills it in and closes it.
+    ''' </summary>
+    Public Sub OnUi(answer As Action(Of Form), action As Action)
+        OnUi(Sub()
+                 Dim handled As New HashSet(Of Form)
+                 Dim t As New Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler t.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form).ToArray()
+                                            If f.Modal AndAlso handled.Add(f) Then answer(f)
+                                        Next
+                                    End Sub
+                 t.Start()
+                 Try
+                     action()
+                 Finally
+                     t.Stop()
+                     t.Dispose()
+                 End Try
+             End Sub)
+    End Sub
+
+    ''' <summary>An answer that closes a dialog with the given result (a message box returns it).</summary>
+    Public Function Reply(result As DialogResult) As Action(Of Form)
+        Return Sub(f)
+                   f.DialogResult = result
+                   f.Close()
+               End Sub
+    End Function
+
     ''' <summary>Runs the function on the UI thread and returns its value.</summary>
     Public Function OnUi(Of T)(func As Func(Of T)) As T
         Dim result As T
