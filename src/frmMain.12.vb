@@ -455,7 +455,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub btnurduspell_MouseEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnurduspell.MouseEnter
         If btnurduspell.DropDownItems.Count = 0 Then
-            If IO.Directory.Exists(DisableDictsPath) = True Then
+            If IO.Directory.Exists(SpellCheckPath) = True Then
                 Dim di As New IO.DirectoryInfo(SpellCheckPath)
                 Dim aryFi As IO.FileInfo() = di.GetFiles()
                 Dim fi As IO.FileInfo
@@ -463,7 +463,7 @@ Partial Public Class frmMain
                     ' The extension test is case-insensitive. The 4 characters of ".dic" are cut
                     ' off, so "ur.DIC" gives a button named "ur".
                     If LCase(fi.ToString).EndsWith(".dic") Then
-                        Dim str As String = fi.ToString.Substring(0, fi.ToString.Length - 4)
+                        Dim str As String = fi.Name.Substring(0, fi.Name.Length - 4)
                         Dim btn As New RibbonButton()
                         btn.Text = str
                         AddHandler btn.Click, AddressOf btnSpellDict_Click

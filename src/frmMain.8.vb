@@ -264,10 +264,10 @@ Partial Public Class frmMain
         ' The add-to-dictionary item is recognised by its exact caption. Every other item is a
         ' suggestion that replaces the selection.
         If e.ClickedItem.Text = "ڈکشنری میں اندراج کریں" Then
-            If IO.File.Exists(Application.StartupPath & "\SpellCheck\urdu.dic") Then
+            If IO.File.Exists(Application.StartupPath & "\SpellCheck\Urdu.dic") Then
                 ' The leading line break keeps the new word on its own line even if the file
                 ' does not end with one.
-                My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\SpellCheck\urdu.dic", vbCrLf & correct_word(EditorWord), True, Encoding.UTF8)
+                My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\SpellCheck\Urdu.dic", vbCrLf & correct_word(EditorWord), True, Encoding.UTF8)
                 ' The in-memory checker is updated too, so the word is accepted without
                 ' reloading the dictionary.
                 urduspell.Add(correct_word(EditorWord))

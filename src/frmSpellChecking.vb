@@ -56,6 +56,9 @@ Public Class frmSpellChecking
                         ' Find returns -1 when there is no match; zero lets the loop still run.
                         If pos < 0 Then
                             pos = 0
+                        Else
+                            ' Mono's Find does not select the match as the .NET one does.
+                            rtbInput.Select(pos, myword.Length)
                         End If
 
                         While pos <> -1
@@ -109,7 +112,7 @@ Public Class frmSpellChecking
         If Check_rtb() = True Then
             If Not return_rtb.text = "" Then
 
-                If IO.Directory.Exists(DisableDictsPath) = True Then
+                If IO.Directory.Exists(SpellCheckPath) = True Then
 
 
                     Dim myDir As New IO.DirectoryInfo(SpellCheckPath)
@@ -120,7 +123,7 @@ Public Class frmSpellChecking
                         If LCase(x.ToString).EndsWith(".dic") = True Then
                             ' Strip ".dic" so the name can be joined with both ".aff" and ".dic"
                             ' when loading.
-                            cbodict.Items.Add(x.ToString.Substring(0, x.ToString.Length - 4))
+                            cbodict.Items.Add(x.Name.Substring(0, x.Name.Length - 4))
                         End If
 
                     Next
@@ -224,10 +227,10 @@ Public Class frmSpellChecking
     End Sub
 
     Private Sub btnaddtodict_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnaddtodict.Click
-        If System.IO.File.Exists(Application.StartupPath & "\SpellCheck\urdu.dic") = True Then
+        If System.IO.File.Exists(Application.StartupPath & "\SpellCheck\Urdu.dic") = True Then
             ' Appended on its own line in UTF-8 so the file keeps one word per line. Add makes the
             ' loaded dictionary accept the word at once.
-            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\SpellCheck\urdu.dic", vbNewLine & ErrorWordTem, True, System.Text.Encoding.UTF8)
+            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\SpellCheck\Urdu.dic", vbNewLine & ErrorWordTem, True, System.Text.Encoding.UTF8)
             urduspell.Add(ErrorWordTem)
             btnignoreonce.PerformClick()
 
