@@ -720,9 +720,9 @@ Module GloalFun
 
     Public Sub write_urdu(ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Try
-            ' Backspace passes through unchanged. With btnlocal checked, no mapping applies and
-            ' keys are typed as pressed.
-            If e.KeyChar() <> vbBack Then
+            ' Backspace, Enter, Tab and the other control keys pass through unchanged. With btnlocal
+            ' checked, no mapping applies and keys are typed as pressed.
+            If Not Char.IsControl(e.KeyChar) Then
                 If frmMain.btnurdu.Checked = True Then
                     ' AscW takes only the first character of the mapped result, so a key can
                     ' produce just one character.

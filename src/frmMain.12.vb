@@ -311,6 +311,14 @@ Partial Public Class frmMain
             btnunderline.DropDownItems.Add(freq)
         End If
     End Sub
+    ''' <summary>The single-line button of the underline drop-down underlines the selection.</summary>
+    Private Sub DefaultFontClick(ByVal sender As Object, ByVal e As EventArgs)
+        If Check_rtb2() = True Then normal_underline(return_rtb2)
+    End Sub
+    ''' <summary>"None" in the underline drop-down removes the selection's underline.</summary>
+    Private Sub FrequentWordsClick(ByVal sender As Object, ByVal e As EventArgs)
+        If Check_rtb2() = True Then None_underline(return_rtb2)
+    End Sub
     ''' <summary>
     ''' The first character of tmp is the key, and the modifiers are prefixed in the order Alt,
     ''' Shift, Control. For example, "K, Shift, Control" gives "K", then "Shift+K", then

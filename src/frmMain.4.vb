@@ -125,6 +125,69 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Any exception here skips every later step without a message. For example, a failing
+        ' setting leaves command-line files unopened and no tmp.tmp created.
+        Try
+            load_settings()
+
+            New_TAB()
+            ' The first document tab is opened before the design-time testItem tab is removed.
+            FATabS.Items.Remove(testItem)
+
+            Myformat = New WordEditor.Format(return_rtb.Handle)
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے ہندی اعداد
+            ChrHindi.AddRange(Chrhi.Split(","))
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے انگریزی اعداد
+            ChrEnglish.AddRange(Chren.Split(","))
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے اردو اعداد
+            ChrUrdu.AddRange(Chrur.Split(","))
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے عربی اعداد
+            ChrArabic.AddRange(Chrar.Split(","))
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے سندھی اعداد
+            ChrSindhi.AddRange(Chrsi.Split(","))
+            'دیسپلے ٹائم وائزاور پروگرام کے لیے پشتو اعداد
+            ChrPashto.AddRange(ChrPa.Split(","))
+
+            CMSimagetool.RightToLeft = Windows.Forms.RightToLeft.No
+
+            If My.Application.CommandLineArgs.Count > 0 Then
+                For Each arg In My.Application.CommandLineArgs
+                    open_File(return_rtb, arg)
+                Next
+            End If
+            return_rtb.text = "ابجد کو ڈاؤنلوڈ کرنے کا شکریہ۔ یہ عارضی اشاعت ہے، اس میں خامیاں ہو سکتی ہیں۔ ابجد کو مزید بہتر بنانے کے لیے ان خامیوں کی رپورٹ کریں۔ "
+            ' The note about installing the font is added only when UrduLink is not found.
+            If font_exist("UrduLink") = False Then
+                return_rtb.appendtext(vbCrLf & "یہ ابجد کا پورٹ ایبل ورژن ہے اس کو انسٹال کرنے کی ضرورت نہیں۔ اس میں عارضی طور پر اردو لنک فونٹ استعمال کیا گیا ہے جو اس اشاعت کے نسخے میں شامل ہے۔ برائے مہربانی پہلے فانٹ کو انسٹال کریں اور سافٹ وئیر کو دوبارہ چلائیں۔ فانٹ انسٹال کرنے لیے UrduLink.ttf فائل کو ""C:\Windows\Fonts"" کے فولڈر میں کاپی کر دیں۔")
+            End If
+            ' The handle SetClipboardViewer returns is the next viewer in the clipboard chain,
+            ' kept in nextClipboardViewer. Where user32 is missing (Mono on Linux) the call throws:
+            ' the clipboard dictionary then stays unjoined and the start goes on.
+            Try
+                nextClipboardViewer = CType(SetClipboardViewer(CInt(Me.Handle)), IntPtr)
+            Catch ex As Exception
+            End Try
+            loadComplete = True
+            ' An existing tmp.tmp opens the crash reporter. Otherwise the marker is created, along
+            ' with its folder when that is missing.
+            If System.IO.File.Exists(tmpFilesPath & "tmp.tmp") = True Then
+                Dim rd As New frmCrashReporter()
+                rd.Show(Me)
+            Else
+                If System.IO.Directory.Exists(tmpFilesPath) Then
+                    System.IO.File.Create(tmpFilesPath & "tmp.tmp")
+                Else
+                    System.IO.Directory.CreateDirectory(tmpFilesPath)
+                    System.IO.File.Create(tmpFilesPath & "tmp.tmp")
+                End If
+            End If
+            Me.TopMost = False
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
     Protected Overrides Sub OnLoad(e As EventArgs)
 
         MyBase.OnLoad(e)

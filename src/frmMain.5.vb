@@ -342,6 +342,50 @@ Partial Public Class frmMain
         ConfirmChangeStyle = False
     End Sub
 
+    ''' <summary>
+    ''' Looks the word up in every enabled dictionary (MyDictCollection, as Search_Dicts does) and
+    ''' shows the frmdict pop-up with one tab per matching entry, titled with the word and a running
+    ''' number; each field of the entry follows the field name of the dictionary's header line.
+    ''' </summary>
+    Public Sub ClipboardDict(ByVal StrSearch As String)
+        Load_Dicts()
+        Dim k As Integer = 1
+        frmdict.TabControl1.TabPages.Clear()
+        ' The tab control's Tag keeps the searched word for the popup's read-aloud button.
+        frmdict.TabControl1.Tag = StrSearch
+        For Each d In MyDictCollection.Items
+            Dim fields() As String = d.DictData(0).Split("|")
+            For Each wor As String In d.DictData
+                If LCase(wor).StartsWith(LCase(StrSearch & vbTab)) Then
+                    Dim tp As New TabPage
+                    Dim rtb As New RichTextBox
+                    rtb.Name = "RichTextBox" & k
+                    tp.Text = StrSearch & k
+                    frmdict.TabControl1.TabPages.Add(tp)
+                    tp.Controls.Add(rtb)
+                    rtb.Dock = DockStyle.Fill
+                    rtb.Font = My.Settings.DictFont
+                    AddHandler rtb.MouseEnter, AddressOf dicrtb_MouseEnter
+                    AddHandler rtb.MouseLeave, AddressOf dicrtb_MouseLeave
+                    Dim s() As String = wor.Split(vbTab)
+                    For c As Integer = 1 To s.Length - 1
+                        If c < fields.Length Then rtb.AppendText(Replace(fields(c), "*", "") & vbNewLine)
+                        ' The comma-separated meanings are shown one per line.
+                        rtb.AppendText(Replace(s(c), ", ", vbNewLine) & vbNewLine)
+                    Next
+                    k = k + 1
+                End If
+            Next
+        Next
+        ' The popup appears only when at least one entry matched.
+        If frmdict.TabControl1.TabPages.Count > 0 Then
+            frmdict.TabControl1.RightToLeftLayout = Not check_eng(StrSearch)
+            show_frmdict()
+        Else
+            frmdict.Hide()
+        End If
+    End Sub
+
     Public Sub show_frmdict()
         Dim srect As Rectangle = System.Windows.Forms.SystemInformation.WorkingArea
         ' These values place the window in the bottom-right corner of the working area. For

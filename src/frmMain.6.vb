@@ -1,5 +1,6 @@
 Imports Microsoft.VisualBasic.ControlChars
 Imports System.IO
+Imports System.Drawing.Drawing2D
 Imports Microsoft.Win32
 Imports System.Drawing
 Imports System.Windows.Forms
@@ -388,6 +389,169 @@ Partial Public Class frmMain
             End If
         Next
 
+    End Sub
+
+    Private Sub rtb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown
+
+        'Intellisens Words List
+        If AutocompleteMenu1.Items.Length = 0 Then
+            ' The word list is loaded on a key press while the autocomplete menu still has no
+            ' items, rather than when the form opens.
+            If File.Exists(UrduWordsListPath) Then
+                UrduWordsList = File.ReadAllLines(UrduWordsListPath)
+            Else
+                MsgBox("Urdu Words List Not Found (\WordsList\UrduWordsList.txt)", MsgBoxStyle.Critical, "Error")
+            End If
+            AutocompleteMenu1.SetAutocompleteItems(UrduWordsList)
+        End If
+
+
+        ' F2 and F3 scroll only while an image tab is selected.
+        If FATabS.SelectedItem.Title.StartsWith("|Image|") Then
+
+            If e.KeyCode = Keys.F2 Then
+                ScrollDownToolStripMenuItem.PerformClick()
+            End If
+
+            If e.KeyCode = Keys.F3 Then
+                ScrollUpToolStripMenuItem.PerformClick()
+            End If
+
+        End If
+
+        If btnreadingmde.Checked = True Then
+            ' Escape leaves reading mode by clicking the same button that turns it on.
+            If e.KeyCode = Keys.Escape = True Then
+                btnreadingmde.PerformClick()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub rtb_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RichTextBox1.MouseDown
+
+        ' Only a right-click in the translation box sets SelectedPanel, which the English and Urdu
+        ' lookup handlers require before inserting. A mouse down in any other box clears it. A
+        ' left-click in the translation box leaves it unchanged.
+        If sender.tag = "TranslationRTB" = True Then
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                GloalFun.SelectedPanel = True
+            End If
+        Else
+            GloalFun.SelectedPanel = False
+        End If
+
+        If Check_rtb() = True Then
+            If btnimagetool.Checked = True Then
+                Try
+                    If e.Button = Windows.Forms.MouseButtons.Left Then
+                        ' The crop starts at the mouse position, in the text box's client
+                        ' coordinates.
+                        cropX = e.X
+                        cropY = e.Y
+
+
+                        cropPen = New Pen(cropPenColor, cropPenSize)
+                        cropPen.DashStyle = Drawing2D.DashStyle.DashDotDot
+
+                        Me.Cursor = Cursors.Cross
+                    End If
+
+                    ' The caret is hidden and both controls redrawn before RtbToBitmap runs, so
+                    ' the snapshot shows the box without the caret.
+                    ' HideCaret is user32: where it is missing (Mono on Linux) the caret shows in
+                    ' the snapshot instead of stopping it.
+                    Try
+                        HideCaret(return_rtb.Handle)
+                    Catch ex As Exception
+                    End Try
+                    crobPictureBox.Refresh()
+                    return_rtb.Refresh()
+                    ' A new snapshot is taken on every mouse down while the image tool is on,
+                    ' whatever the button.
+                    crobPictureBox.Image = RtbToBitmap(return_rtb)
+
+                Catch ex As Exception
+                End Try
+
+            End If
+        End If
+    End Sub
+
+    Private Sub rtb_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.MouseLeave
+    End Sub
+
+    Private Sub rtb_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RichTextBox1.MouseUp
+        If Check_rtb() = True Then
+            If btnimagetool.Checked = True Then
+                Try
+                    Me.Cursor = Cursors.Default
+
+                    Try
+                        ' A click with no drag leaves the width below 1, so no crop is made and no
+                        ' menu is shown.
+                        If cropWidth < 1 Then Exit Sub
+                        Dim cropRect As New Rectangle(cropX, cropY, cropWidth, cropHeight)
+
+                        ' The snapshot is scaled to the picture box size, so the crop rectangle
+                        ' picks pixels in that size.
+                        Dim destBitmap As New Bitmap(Me.crobPictureBox.Image, crobPictureBox.Width, Me.crobPictureBox.Height)
+                        cropBitmap = New Bitmap(cropWidth, cropHeight)
+
+                        Dim g As Graphics = Graphics.FromImage(cropBitmap)
+                        g.InterpolationMode = InterpolationMode.HighQualityBicubic
+                        g.PixelOffsetMode = PixelOffsetMode.HighQuality
+                        g.CompositingQuality = CompositingQuality.HighQuality
+                        ' The cropRect region of the scaled snapshot is copied to the top-left
+                        ' corner of cropBitmap.
+                        g.DrawImage(destBitmap, 0, 0, cropRect, GraphicsUnit.Pixel)
+
+                        ' The image menu opens at the crop start point.
+                        CMSimagetool.Show(return_rtb, cropX, cropY)
+
+                    Catch ex As Exception
+                    End Try
+                Catch ex As Exception
+                End Try
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the word under the mouse: wordStart is its first index, cursorAt the index under the
+    ''' pointer and wordEnd the count from cursorAt to the word's end; isEnd is set when the word
+    ''' runs to the end of the text. While the image tool is on, a left drag draws the crop
+    ''' rectangle that rtb_MouseUp cuts.
+    ''' </summary>
+    Private Sub rtb_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RichTextBox1.MouseMove
+        Dim txt As String = sender.Text
+        cursorAt = sender.GetCharIndexFromPosition(e.Location)
+        wordStart = cursorAt
+        Do While wordStart > 0 AndAlso Not Char.IsWhiteSpace(txt(wordStart - 1))
+            wordStart -= 1
+        Loop
+        Dim last As Integer = cursorAt
+        Do While last < txt.Length AndAlso Not Char.IsWhiteSpace(txt(last))
+            last += 1
+        Loop
+        wordEnd = last - cursorAt
+        isEnd = (last = txt.Length)
+        EditorWord = txt.Substring(wordStart, last - wordStart)
+
+        If btnimagetool.Checked = True AndAlso e.Button = Windows.Forms.MouseButtons.Left AndAlso cropPen IsNot Nothing Then
+            cropWidth = e.X - cropX
+            cropHeight = e.Y - cropY
+            sender.Refresh()
+            Using g As Graphics = sender.CreateGraphics()
+                g.DrawRectangle(cropPen, cropX, cropY, cropWidth, cropHeight)
+            End Using
+        End If
+    End Sub
+
+    ''' <summary>Records where a pan of the image-tab picture starts (pb_MouseMove drags from it).</summary>
+    Private Sub pb_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
+        m_PanStartPoint = New Point(e.X, e.Y)
     End Sub
 
 End Class

@@ -194,7 +194,7 @@ Partial Class frmMain
     ''' This field is not WithEvents either, so its menu events need AddHandler. It starts as
     ''' Nothing, and any member called on it before assignment throws NullReferenceException.
     ''' </summary>
-    Private tempdictmenu As System.Windows.Forms.ContextMenuStrip
+    Private tempdictmenu As New System.Windows.Forms.ContextMenuStrip
     ''' <summary>
     ''' Like ConfirmChangeStyle, this starts as False until code assigns it.
     ''' </summary>

@@ -21,6 +21,7 @@ Public Module Ui
     Private Sub Start()
         SyncLock ready
             If uiThread Is Nothing Then
+                LinkProgramData()
                 uiThread = New Thread(Sub()
                                           Try
                                               ' My.Forms instances are per thread: this is the one the program's code uses.
@@ -40,6 +41,24 @@ Public Module Ui
         End SyncLock
         ready.Wait()
         If startError IsNot Nothing Then Throw New Exception("frmMain did not start", startError)
+    End Sub
+
+    ''' <summary>
+    ''' The program reads its data under Application.StartupPath, which under `dotnet test` is the
+    ''' SDK's test-host folder, not this output folder where the build copied the data: link each
+    ''' shipped data folder and file there. A crash marker left by an earlier run is removed, as the
+    ''' program's own exit would have done.
+    ''' </summary>
+    Private Sub LinkProgramData()
+        Dim here = AppDomain.CurrentDomain.BaseDirectory
+        If Path.GetFullPath(here).TrimEnd("/"c) = Path.GetFullPath(Application.StartupPath).TrimEnd("/"c) Then Return
+        For Each name In {"SpellCheck", "Dict", "WordsList", "Misc", "Styles", "Templates", "Keyboards", "startend.txt"}
+            Dim source = Path.Combine(here, name)
+            If File.Exists(source) OrElse Directory.Exists(source) Then
+                Process.Start("ln", "-sfn """ & source & """ """ & Path.Combine(Application.StartupPath, name) & """").WaitForExit()
+            End If
+        Next
+        File.Delete(Path.Combine(Application.StartupPath, "tmp", "tmp.tmp"))
     End Sub
 
     ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
