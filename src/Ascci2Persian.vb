@@ -228,7 +228,7 @@ Module Ascci2Persian
             ' ReadAllLines reads the file as UTF-8 unless a byte order mark says otherwise. A read
             ' failure propagates out of this Sub unchanged. A later line for the same key replaces
             ' an earlier one, so the last line wins.
-            For Each line As String In File.ReadAllLines(Application.StartupPath & "\keyboards\Persian_Manual.txt")
+            For Each line As String In File.ReadAllLines(Application.StartupPath & "\Keyboards\Persian_Manual.txt")
                 ' Each line sets at most one key, because the first matching prefix wins. Lines
                 ' that match no prefix, including blank lines and other notes, are ignored.
                 ' StartsWith is case-sensitive, so "a=" and "A=" set different fields.

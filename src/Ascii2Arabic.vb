@@ -133,7 +133,7 @@ Module Ascii2Arabic
         If File.Exists(keyboardspath & "Arabic_Manual.txt") Then
             ' ReadAllLines reads the whole file up front, as UTF-8 unless a byte order mark says
             ' otherwise, so Arabic values need a UTF-8 or BOM-marked file to survive.
-            For Each line As String In File.ReadAllLines(Application.StartupPath + "\keyboards\Arabic_Manual.txt")
+            For Each line As String In File.ReadAllLines(Application.StartupPath + "\Keyboards\Arabic_Manual.txt")
                 ' Only the first matching prefix applies to a line. Matching is case-sensitive, so
                 ' a= and A= set different keys. A later line for the same key replaces an earlier
                 ' one, and lines matching no key are ignored. The value is not trimmed, so spaces

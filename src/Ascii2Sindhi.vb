@@ -132,7 +132,7 @@ Module Ascii2Sindhi
             ' "a=" on its own maps that key to an empty string. ReadAllLines decodes the file as
             ' UTF-8 unless a byte order mark says otherwise, so the file has to be saved that way
             ' for the Sindhi letters to come through.
-            For Each av As String In IO.File.ReadAllLines(Application.StartupPath & "\keyboards\Sindhi_Manual.txt")
+            For Each av As String In IO.File.ReadAllLines(Application.StartupPath & "\Keyboards\Sindhi_Manual.txt")
                 If av.StartsWith("a=") = True Then
                     ' Replace strips every occurrence of the prefix, not only the leading one, so
                     ' a value that contains it loses those characters too: "a=xa=y" stores "xy".

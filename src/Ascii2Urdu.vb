@@ -221,7 +221,7 @@ Module Ascii2Urdu
 			' Each line has the form key=value, for example "a=ب". ReadAllLines uses UTF-8 unless
 			' the file has a byte order mark, so Urdu values must be saved in a matching encoding.
 			' The value is taken verbatim: it is not trimmed and may be more than one character.
-			For Each line As String In System.IO.File.ReadAllLines((Application.StartupPath & "\keyboards\Urdu_Manual.txt"))
+			For Each line As String In System.IO.File.ReadAllLines((Application.StartupPath & "\Keyboards\Urdu_Manual.txt"))
         ' The prefixes are case-sensitive, so "a=" sets A and "A=" sets CA. Every prefix is two
         ' distinct characters, so a line matches at most one branch. If the same key appears on
         ' several lines, the last one wins. Lines matching no prefix, such as blanks, are ignored.

@@ -219,7 +219,7 @@ Module Ascii2pashto
         If IO.File.Exists(GloalFun.keyboardspath + "Pashto_Manual.txt") = True Then
             ' ReadAllLines reads the file as UTF-8 and honours a byte order mark, so Pashto values
             ' must be saved in an encoding it can detect.
-            Dim abc() As String = System.IO.File.ReadAllLines(Application.StartupPath + "\keyboards\Pashto_Manual.txt")
+            Dim abc() As String = System.IO.File.ReadAllLines(Application.StartupPath + "\Keyboards\Pashto_Manual.txt")
             ' Each line sets at most one key. A later line for the same key overrides an earlier
             ' one, and a line matching no prefix, such as a blank line, is ignored.
             For Each line As String In abc

@@ -239,7 +239,7 @@ Module Asciitohindi
         ' An optional per-key override. If the file is absent, the built-in layout above is the
         ' whole map.
         If IO.File.Exists(keyboardspath & "Hindi_Manual.txt") = True Then
-            Dim asciikeyboardpath As String = Application.StartupPath & "\keyboards\" & "Hindi_Manual.txt"
+            Dim asciikeyboardpath As String = Application.StartupPath & "\Keyboards\" & "Hindi_Manual.txt"
             Dim Localhindikeymap As String() = IO.File.ReadAllLines(asciikeyboardpath)
             ' Lines are handled in file order, so if a key appears twice, the later line wins.
             ' Blank lines and lines with no known prefix change nothing.
