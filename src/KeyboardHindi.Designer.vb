@@ -1,10 +1,11 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class KeyboardHindi
-    Inherits System.Windows.Forms.Form
+    Inherits OnScreenKeyboard
 
     Private Sub InitializeComponent()
         Me.SuspendLayout()
         Me.Name = "KeyboardHindi"
+        Me.Text = "HindiKeyboard"
         Me.ResumeLayout(False)
     End Sub
 End Class

@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class KeyboardPersian
 
-    Private Sub btna_Click(sender As Object, e As EventArgs) Handles btna.Click
+    Private Sub btna_Click(sender As Object, e As EventArgs) Handles btna.Click, btncifttirnak.Click, btnvirgul.Click
         send_keys(sender)
     End Sub
 
@@ -725,6 +725,8 @@ Public Class KeyboardPersian
                 & "@=" & btniki _
                 & vbCrLf _
                 & "#=" & btnuc _
+                & vbCrLf _
+                & "$=" & btndort _
                 & vbCrLf _
                 & "%=" & btnbes _
                 & vbCrLf _

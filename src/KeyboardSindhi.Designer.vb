@@ -1,10 +1,11 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class KeyboardSindhi
-    Inherits System.Windows.Forms.Form
+    Inherits OnScreenKeyboard
 
     Private Sub InitializeComponent()
         Me.SuspendLayout()
         Me.Name = "KeyboardSindhi"
+        Me.Text = "SindhiKeyboard"
         Me.ResumeLayout(False)
     End Sub
 End Class
