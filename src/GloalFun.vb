@@ -852,12 +852,12 @@ Module GloalFun
         If IO.Directory.Exists(Application.StartupPath & "\Languages") Then
             Dim directorydir As New IO.DirectoryInfo(Application.StartupPath & "\Languages")
             For Each tfile As IO.FileInfo In directorydir.GetFiles
-                If LCase(tfile.ToString()).EndsWith(LCase(".xml")) Then
+                If LCase(tfile.Name).EndsWith(LCase(".xml")) Then
                     Dim languageitem As New ToolStripMenuItem
                     ' Removes the four-character extension, so English.xml gives the label
                     ' English. The Tag keeps the full path for Language_Select.
-                    languageitem.Text = tfile.ToString.Substring(0, tfile.ToString.Length - 4)
-                    languageitem.Tag = Application.StartupPath & "\Languages\" & tfile.ToString
+                    languageitem.Text = tfile.Name.Substring(0, tfile.Name.Length - 4)
+                    languageitem.Tag = Application.StartupPath & "\Languages\" & tfile.Name
                     AddHandler languageitem.Click, AddressOf Language_Select
                 End If
             Next

@@ -43,11 +43,11 @@ Public Class frmAddNewBeAf
     Private Sub frmAddNewBeAf_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' In local or hindi mode both boxes switch to left-to-right; otherwise the designer's
         ' right-to-left stays.
-        If frmMain.btnlocal.Selected = True Then
+        If frmMain.btnlocal.Checked = True Then
             ExtendedRichTextBox1.RightToLeft = Windows.Forms.RightToLeft.No
             ExtendedRichTextBox2.RightToLeft = Windows.Forms.RightToLeft.No
         End If
-        If frmMain.btnhindi.Selected = True Then
+        If frmMain.btnhindi.Checked = True Then
             ExtendedRichTextBox1.RightToLeft = Windows.Forms.RightToLeft.No
             ExtendedRichTextBox2.RightToLeft = Windows.Forms.RightToLeft.No
         End If

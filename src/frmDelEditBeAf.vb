@@ -6,11 +6,11 @@ Public Class frmDelEditBeAf
             Me.ExtendedRichTextBox1.Font = GloalFun.return_rtb.Font
         End If
 
-        If frmMain.btnlocal.Selected = True Then
+        If frmMain.btnlocal.Checked = True Then
             Me.ExtendedRichTextBox1.RightToLeft = Windows.Forms.RightToLeft.No
         End If
 
-        If frmMain.btnhindi.Selected = True Then
+        If frmMain.btnhindi.Checked = True Then
             Me.ExtendedRichTextBox1.RightToLeft = Windows.Forms.RightToLeft.No
         End If
 

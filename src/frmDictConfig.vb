@@ -11,8 +11,8 @@ Public Class frmDictConfig
             Dim fi As IO.FileInfo
             For Each fi In aryFi
                 ' LCase makes the extension check case-insensitive, so "A.TXT" is listed too.
-                If LCase(fi.ToString).EndsWith(".txt") = True Then
-                    Me.lstboxenabled.Items.Add(fi.ToString)
+                If LCase(fi.Name).EndsWith(".txt") = True Then
+                    Me.lstboxenabled.Items.Add(fi.Name)
                 End If
             Next
         End If
@@ -24,8 +24,8 @@ Public Class frmDictConfig
             Dim aryFi As IO.FileInfo() = di.GetFiles()
             Dim fi As IO.FileInfo
             For Each fi In aryFi
-                If LCase(fi.ToString).EndsWith(".txt") = True Then
-                    Me.lstboxdisabled.Items.Add(fi.ToString)
+                If LCase(fi.Name).EndsWith(".txt") = True Then
+                    Me.lstboxdisabled.Items.Add(fi.Name)
                 End If
             Next
         End If
@@ -37,8 +37,8 @@ Public Class frmDictConfig
             Dim aryFi As IO.FileInfo() = di.GetFiles()
             Dim fi As IO.FileInfo
             For Each fi In aryFi
-                If LCase(fi.ToString).EndsWith(".txt") = True Then
-                    Me.Cborossdict.Items.Add(fi.ToString)
+                If LCase(fi.Name).EndsWith(".txt") = True Then
+                    Me.Cborossdict.Items.Add(fi.Name)
                 End If
             Next
         End If

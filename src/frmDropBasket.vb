@@ -68,10 +68,11 @@ Public Class frmDropBasket
     End Sub
 
     Private Sub RichTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
+        If RichTextBox1.Text = "" Then Exit Sub
         frmMain.New_TAB()
         If Check_rtb() = True Then
             return_rtb.text = RichTextBox1.Text
-            ' Clearing empties the target for the next drop and raises TextChanged again.
+            ' Clearing empties the target for the next drop; the TextChanged it raises returns at once.
             RichTextBox1.Text = ""
             If frmMain.NotifyIcon1.Visible = True Then
                 frmMain.Show()

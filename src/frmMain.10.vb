@@ -200,6 +200,45 @@ Partial Public Class frmMain
         Drag_enter(e)
     End Sub
 
+    Private Sub frmMain_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+        Get_Draged_files(e)
+    End Sub
+
+    Private Sub frmMain_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+        Drag_enter(e)
+    End Sub
+
+    Private Sub btnHomePage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHomePage.Click
+        ' Yes opens the home page in the default browser. No opens it instead in a new tab hosting
+        ' a WebBrowser.
+        Dim result = MessageBox.Show("Are you want to Vist Abjad's Home Page In Your Default Web Browser?", "Abjad", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If result = Windows.Forms.DialogResult.Yes Then
+            Process.Start("http://www.editorhome.example/abjad/")
+        Else
+            Dim Abjadhoempage As New Windows.Forms.WebBrowser
+
+
+            Dim tab As New FarsiLibrary.Win.FATabStripItem
+
+            tab.Title = "|IE|"
+            ' The "|IE|" Tag and Title let the tab-selection code recognise this tab as a browser
+            ' page rather than a file.
+            tab.Tag = "|IE|"
+            tab.Image = My.Resources.world_link
+            FATabS.Items.Add(tab)
+
+            ' The browser is added to the tab and filled to it before the tab is selected and
+            ' navigation starts.
+            tab.Controls.Add(Abjadhoempage)
+            Abjadhoempage.Dock = Windows.Forms.DockStyle.Fill
+            FATabS.SelectedItem = tab
+            Abjadhoempage.Navigate("http://www.editorhome.example/abjad/")
+        End If
+    End Sub
+    Private Sub btnAboutMe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAboutMe.Click
+        AboutBox1.ShowDialog(Me)
+    End Sub
+
 
     Private Sub Ribbon1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ribbon1.MouseMove
         ' Places the tab strip under the ribbon for its current height. With a 700-pixel form the
@@ -273,6 +312,11 @@ Partial Public Class frmMain
     Private Sub panelDict_ButtonMoreClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles panelDict.ButtonMoreClick
         Dim f As frmDictConfig = New frmDictConfig
         f.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>The Autocomplete panel's launcher opens the autocomplete settings (words to learn, length, interval).</summary>
+    Private Sub pamelautocomplete_ButtonMoreClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles pamelautocomplete.ButtonMoreClick
+        If frmAutocomplete.Visible = False Then frmAutocomplete.Show()
     End Sub
 
     ''' <summary>

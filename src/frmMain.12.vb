@@ -71,7 +71,7 @@ Partial Public Class frmMain
     End Sub
     '' COMMAND: Supperscript
     Private Sub SuperscriptMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuperscriptMenuItem.Click
-        btnsubscript.PerformClick()
+        btnsuperscript.PerformClick()
     End Sub
     '' COMMAND: Sub Supperscript
     Private Sub SubscriptMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubscriptMenuItem.Click
@@ -470,8 +470,8 @@ Partial Public Class frmMain
                 For Each fi In aryFi
                     ' The extension test is case-insensitive. The 4 characters of ".dic" are cut
                     ' off, so "ur.DIC" gives a button named "ur".
-                    If LCase(fi.ToString).EndsWith(".dic") Then
-                        Dim str As String = fi.ToString.Substring(0, fi.ToString.Length - 4)
+                    If LCase(fi.Name).EndsWith(".dic") Then
+                        Dim str As String = fi.Name.Substring(0, fi.Name.Length - 4)
                         Dim btn As New RibbonButton()
                         btn.Text = str
                         AddHandler btn.Click, AddressOf btnSpellDict_Click
@@ -529,6 +529,35 @@ Partial Public Class frmMain
 
         End Try
 
+    End Sub
+
+    Private Sub btnEditShortcutText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditShortcutText.Click
+        Dim f As New frmShortcutText
+        f.Show(Me)
+    End Sub
+
+    ''' <summary>
+    ''' With Short Cut Text on, the word before the caret is replaced by the text of its rule
+    ''' (Misc\ShortCutText.txt, "from|to" per line, read once unless the rule editor refreshed it).
+    ''' </summary>
+    Private Sub ShortCutTextToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShortCutTextToolStripMenuItem.Click
+        If btnShortCutText.Checked = True AndAlso Check_rtb2() = True Then
+            If ShortCutText Is Nothing Then ShortCutText = IO.File.ReadAllLines(ShortCutTextPath)
+            Dim rtb = return_rtb2()
+            Dim txt As String = rtb.Text
+            Dim caret As Integer = rtb.SelectionStart
+            Dim start As Integer = caret
+            Do While start > 0 AndAlso Not Char.IsWhiteSpace(txt(start - 1))
+                start -= 1
+            Loop
+            For Each rule In ShortCutText
+                If rule.Contains("|") AndAlso rule.Split("|")(0) = txt.Substring(start, caret - start) Then
+                    rtb.Select(start, caret - start)
+                    rtb.SelectedText = rule.Substring(rule.IndexOf("|") + 1)
+                    Exit For
+                End If
+            Next
+        End If
     End Sub
 
     Private Sub btnShortCutText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShortCutText.Click

@@ -99,6 +99,10 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        set_lststyles_size()
+    End Sub
+
     Private Sub Selector_TableSizeSelected(ByVal sender As Object, ByVal e As TableSizeEventArgs)
         Dim tableHeight, tableWidth, cellw As Integer
 
@@ -212,6 +216,17 @@ Partial Public Class frmMain
             UpdateMRU()
         End If
 
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Unless Closeapp is set, closing only minimizes, hides the form and shows the tray icon.
+        If Closeapp = False Then
+            e.Cancel = True
+            If Me.WindowState <> FormWindowState.Minimized Then Me.WindowState = FormWindowState.Minimized
+            If Me.Visible Then Me.Visible = False
+            If NotifyIcon1.Visible = False Then NotifyIcon1.Visible = True
+
+        End If
     End Sub
 
     ''' <summary>

@@ -78,6 +78,7 @@ Partial Public Class frmMain
         Try
             ' Any save error is swallowed, so a failed recovery save is skipped without notice and
             ' the timer keeps running.
+            System.IO.Directory.CreateDirectory(tmpFilesPath)
             rtb.SaveFile(filename, System.Windows.Forms.RichTextBoxStreamType.RichText)
         Catch ex As Exception
 
@@ -215,8 +216,8 @@ Partial Public Class frmMain
                 Dim btn As New RibbonButton()
                 Dim btn2 As New RibbonButton()
                 ' The extension check is lower-cased, so ".RTF" files also load.
-                If LCase(fi.ToString).EndsWith(LCase(".rtf")) Then
-                    rtbstyles.LoadFile(Application.StartupPath & "\Styles\" & fi.ToString, RichTextBoxStreamType.RichText)
+                If LCase(fi.Name).EndsWith(LCase(".rtf")) Then
+                    rtbstyles.LoadFile(Application.StartupPath & "\Styles\" & fi.Name, RichTextBoxStreamType.RichText)
                     ' The whole file is selected so the Selection properties below describe the
                     ' style for the preview.
                     rtbstyles.SelectAll()

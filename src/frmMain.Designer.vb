@@ -1476,6 +1476,7 @@ Partial Class frmMain
         Me.FATabS.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.FATabS.Items.AddRange(New FarsiLibrary.Win.FATabStripItem() {Me.testItem})
         Me.FATabS.Location = New System.Drawing.Point(0, 152)
+        Me.FATabS.AllowDrop = True
         Me.FATabS.Name = "FATabS"
         Me.FATabS.SelectedItem = Me.testItem
         Me.FATabS.Size = New System.Drawing.Size(906, 283)
@@ -2257,7 +2258,7 @@ Partial Class frmMain
         '
         Me.HindiLanguageMenuItem.Image = My.Resources.Resources._select
         Me.HindiLanguageMenuItem.Name = "HindiLanguageMenuItem"
-        Me.HindiLanguageMenuItem.ShortcutKeys = My.MySettings.Default.ZoominMenuItemSC
+        Me.HindiLanguageMenuItem.ShortcutKeys = My.MySettings.Default.HindiLanguageMenuItemSC
         Me.HindiLanguageMenuItem.Size = New System.Drawing.Size(248, 22)
         Me.HindiLanguageMenuItem.Text = "Set As Language"
         Me.HindiLanguageMenuItem.ToolTipText = "Select Hindi Language"
@@ -2465,6 +2466,7 @@ Partial Class frmMain
         Me.Ribbon1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Ribbon1.Location = New System.Drawing.Point(0, 0)
         Me.Ribbon1.Minimized = False
+        Me.Ribbon1.AllowDrop = True
         Me.Ribbon1.Name = "Ribbon1"
         Me.Ribbon1.OrbDropDown.BorderRoundness = 8
         Me.Ribbon1.OrbDropDown.Location = New System.Drawing.Point(0, 0)
@@ -2827,6 +2829,7 @@ Partial Class frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AllowDrop = True
         Me.ClientSize = New System.Drawing.Size(907, 460)
         Me.Controls.Add(Me.MenuToolStrip)
         Me.Controls.Add(Me.FATabS)

@@ -117,10 +117,10 @@ Public Class frmSpellChecking
                     Dim x As IO.FileInfo
                     For Each x In myDir.GetFiles
 
-                        If LCase(x.ToString).EndsWith(".dic") = True Then
+                        If LCase(x.Name).EndsWith(".dic") = True Then
                             ' Strip ".dic" so the name can be joined with both ".aff" and ".dic"
                             ' when loading.
-                            cbodict.Items.Add(x.ToString.Substring(0, x.ToString.Length - 4))
+                            cbodict.Items.Add(x.Name.Substring(0, x.Name.Length - 4))
                         End If
 
                     Next

@@ -366,45 +366,6 @@ Partial Public Class frmeditor
     End Sub
 
 
-    Private Sub frmeditor_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
-        Get_Draged_files(e)
-    End Sub
-
-    Private Sub frmeditor_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
-        Drag_enter(e)
-    End Sub
-
-    Private Sub WordUpHomeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WordUpHomeToolStripMenuItem.Click
-        ' Yes opens the home page in the default browser. No opens it instead in a new tab hosting
-        ' a WebBrowser.
-        Dim result = MessageBox.Show("Are you want to Vist Abjad's Home Page In Your Default Web Browser?", "Abjad", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If result = Windows.Forms.DialogResult.Yes Then
-            Process.Start("http://www.editorhome.example/abjad/")
-        Else
-            Dim Abjadhoempage As New Windows.Forms.WebBrowser
-
-
-            Dim tab As New FarsiLibrary.Win.FATabStripItem
-
-            tab.Title = "|IE|"
-            ' The "|IE|" Tag and Title let the tab-selection code recognise this tab as a browser
-            ' page rather than a file.
-            tab.Tag = "|IE|"
-            tab.Image = My.Resources.world_link
-            FATabS.Items.Add(tab)
-
-            ' The browser is added to the tab and filled to it before the tab is selected and
-            ' navigation starts.
-            tab.Controls.Add(Abjadhoempage)
-            Abjadhoempage.Dock = Windows.Forms.DockStyle.Fill
-            FATabS.SelectedItem = tab
-            Abjadhoempage.Navigate("http://www.editorhome.example/abjad/")
-        End If
-    End Sub
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        AboutBox1.ShowDialog(Me)
-    End Sub
-
     Private Sub tt_Draw(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles tt.Draw
         e.DrawBackground()
         e.DrawBorder()

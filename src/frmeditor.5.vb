@@ -607,16 +607,6 @@ Partial Public Class frmeditor
 
     End Sub
 
-    Private Sub frmeditor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Unless Closeapp is set, closing only minimizes, hides the form and shows the tray icon.
-        If Closeapp = False Then
-            e.Cancel = True
-            If Me.WindowState <> FormWindowState.Minimized Then Me.WindowState = FormWindowState.Minimized
-            If Me.Visible Then Me.Visible = False
-            If NotifyIcon1.Visible = False Then NotifyIcon1.Visible = True
-
-        End If
-    End Sub
 #End Region
 
 End Class

@@ -344,28 +344,6 @@ Partial Public Class frmeditor
             return_panel.AutoScrollPosition = New Point((deltaX - return_panel.AutoScrollPosition.X), (deltaY - return_panel.AutoScrollPosition.Y))
         End If
     End Sub
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        open_image_TA(return_pb)
-    End Sub
-    Private Sub TSCBTranslationImage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSCBTranslationImage.SelectedIndexChanged
-        If Not return_pb.Image Is Nothing Then
-            If TSCBTranslationImage.Text = "Orignal" Then
-                return_pb.SizeMode = PictureBoxSizeMode.AutoSize
-            Else
-                If IsNumeric(TSCBTranslationImage.Text) = True Then
-                    return_pb.SizeMode = PictureBoxSizeMode.StretchImage
-                    return_pb.Width = (return_pb.Image.Width * TSCBTranslationImage.Text) / 100
-                    return_pb.Height = (return_pb.Image.Height * TSCBTranslationImage.Text) / 100
-                End If
-            End If
-        End If
-    End Sub
-    Private Sub ScrollDownToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScrollDownToolStripMenuItem.Click
-        ScrollBarHelper.Scroll(return_panel, ScrollBarHelper.ScrollDirection.Down, ScrollBarHelper.ScrollSpeed.Line)
-    End Sub
-    Private Sub ScrollUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScrollUpToolStripMenuItem.Click
-        ScrollBarHelper.Scroll(return_panel, ScrollBarHelper.ScrollDirection.Up, ScrollBarHelper.ScrollSpeed.Line)
-    End Sub
 #End Region
 
     Private Sub DictionaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DictionaryToolStripMenuItem.Click

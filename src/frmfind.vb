@@ -42,7 +42,7 @@ Public Class frmfind
 
         End If
     End Sub
-    Private Sub txtSearchTerm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSearchTerm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchTerm.KeyDown
         If e.KeyCode = Keys.Enter Then
             findnext()
         End If

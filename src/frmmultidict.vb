@@ -10,7 +10,7 @@ Public Class frmmultidict
         For Each fil As IO.FileInfo In dblist.GetFiles
             ' The extension test ignores case. Cutting four characters drops ".txt", and
             ' CboDict_SelectedIndexChanged_1 adds it back to rebuild the path.
-            If LCase(fil.ToString).EndsWith(LCase(".txt")) = True Then CboDict.Items.Add(fil.ToString.Substring(0, (fil.ToString.Length) - 4)) ' Add item to list, omit the extension
+            If LCase(fil.Name).EndsWith(LCase(".txt")) = True Then CboDict.Items.Add(fil.Name.Substring(0, (fil.Name.Length) - 4)) ' Add item to list, omit the extension
         Next
         ToolStripStatusLabel1.Text = "Total Dictionaries Found: " & CboDict.Items.Count
         If CboDict.Items.Count <> 0 Then
