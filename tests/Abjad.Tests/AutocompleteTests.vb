@@ -32,9 +32,6 @@ Public Class AutocompleteTests
     ''' <summary>Chooses Urdu (which loads the word list) and opens a new tab; restores both afterwards.</summary>
     Private Shared Sub InUrduTab(test As Action(Of ExtendedRichTextBox))
         OnUi(Sub()
-                 ' Under the test host Application.StartupPath is the host's folder: the list is read from beside the tests.
-                 Dim listPath = GetType(frmMain).Assembly.GetType("Abjad.GloalFun").GetField("UrduWordsListPath", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public)
-                 If Not IO.File.Exists(listPath.GetValue(Nothing)) Then listPath.SetValue(Nothing, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WordsList", "UrduWordsList.txt"))
                  Dim language = {Main.btnurdu, Main.btnarabic, Main.btnSindhi, Main.btnPashto, Main.btnhindi, Main.btnfarsi, Main.btnlocal}.FirstOrDefault(Function(b) b.Checked)
                  Main.btnurdu.PerformClick()
                  Main.menunew.PerformClick()
