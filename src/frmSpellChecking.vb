@@ -217,6 +217,20 @@ Public Class frmSpellChecking
     End Sub
 
     Private Sub btnchangeall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnchangeall.Click
+        If ErrorWordTem <> "" And lstSuggestion.Text <> "" Then
+            rtbInput.SelectionColor = Color.Black
+            ' Every whole word (between spaces or line ends, as CheckSpelling splits them) equal to
+            ' the flagged one is replaced in the document and in this line, from the last one back
+            ' so the earlier positions stay valid.
+            For Each rtb As Object In New Object() {return_rtb(), rtbInput}
+                Dim found As System.Text.RegularExpressions.MatchCollection = System.Text.RegularExpressions.Regex.Matches(rtb.Text, "(?<!\S)" & System.Text.RegularExpressions.Regex.Escape(ErrorWordTem) & "(?!\S)")
+                For i As Integer = found.Count - 1 To 0 Step -1
+                    rtb.Select(found(i).Index, found(i).Length)
+                    rtb.SelectedText = lstSuggestion.Text
+                Next
+            Next
+            CheckSpelling(rtbInput.Text)
+        End If
     End Sub
 
     Private Sub lstSuggestion_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSuggestion.DoubleClick

@@ -2,6 +2,9 @@ Public Class frmdiceditor
 
     Dim myurdudic() As String
     Dim myengdic() As String
+    ' The fields of an Urdu entry in the order of its line, word first; the Urdu box shows each
+    ' behind its label (the labels color_richtextbox colours).
+    Dim urdulabels() As String = {":لفظ:", ":ادائیگی:", ":زبان:", ":صیغہ:", ":مترادفات:", ":انگریزی:", ":مرکبات:"}
     ''' <summary>
     ''' Recolours the field labels of an entry box in blue and everything else in black. The
     ''' parameter is untyped, so every member call on it binds at run time.
@@ -60,11 +63,69 @@ Public Class frmdiceditor
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-
+        Try
+            Dim word As String = Trim(rtbengword.Text)
+            Dim dict As String = word_dict(word, True, 1)
+            If dict = "" Then Exit Sub
+            ' Each entry of the word is one line of the box, what follows "word<TAB>".
+            myengdic = IO.File.ReadAllLines(dict)
+            rtbengllines.Text = ""
+            For Each line As String In myengdic
+                If LCase(line).StartsWith(LCase(word & vbTab)) Then rtbengllines.AppendText(line.Substring(word.Length + 1) & vbNewLine)
+            Next
+            If rtbengllines.Text = "" Then MsgBox(word & " Not Found")
+        Catch ex As Exception
+            MsgBox(Err.Description)
+        End Try
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        Try
+            Dim word As String = Trim(rtbengword.Text)
+            Dim dict As String = word_dict(word, True, 1)
+            If dict = "" Then Exit Sub
+            Dim entries As New List(Of String)
+            For Each line As String In rtbengllines.Lines
+                If Trim(line) <> "" Then entries.Add(word & vbTab & Trim(line))
+            Next
+            save_word(dict, word, entries)
+        Catch ex As Exception
+            MsgBox(Err.Description)
+        End Try
+    End Sub
 
+    ''' <summary>
+    ''' The dictionary a tab edits (frmDictadder.find_dict), or "" after telling the user that the
+    ''' word is empty or that there is no such dictionary.
+    ''' </summary>
+    Function word_dict(ByVal word As String, ByVal english As Boolean, ByVal fields As Integer) As String
+        If word = "" Then
+            MsgBox("Please enter a word.")
+            Return ""
+        End If
+        Dim dict As String = frmDictadder.find_dict(english, fields)
+        If dict = "" Then MsgBox("No " & If(english, "English", "Urdu") & " Dictionary Found in " & EnableDictsPath, MsgBoxStyle.Critical)
+        Return dict
+    End Function
+
+    ''' <summary>
+    ''' Puts the entries in place of every line of the word, where its first line was (at the end
+    ''' for a new word), and saves the dictionary. No entries deletes the word.
+    ''' </summary>
+    Sub save_word(ByVal dict As String, ByVal word As String, ByVal entries As List(Of String))
+        Dim lines As New List(Of String)
+        Dim at As Integer = -1
+        For Each line As String In IO.File.ReadAllLines(dict)
+            If LCase(line).StartsWith(LCase(word & vbTab)) Then
+                If at = -1 Then at = lines.Count
+            Else
+                lines.Add(line)
+            End If
+        Next
+        If at = -1 Then at = lines.Count
+        lines.InsertRange(at, entries)
+        frmDictadder.save_dict(dict, lines)
+        MsgBox(word & " saved in " & dict.Substring(EnableDictsPath.Length))
     End Sub
 
     ''' <summary>
@@ -76,11 +137,51 @@ Public Class frmdiceditor
     End Sub
 
     Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
-
+        Try
+            Dim dict As String = word_dict(Trim(rtburduword.Text), False, 6)
+            If dict = "" Then Exit Sub
+            ' A ":لفظ:" line starts an entry and each labelled line fills its field; other lines are
+            ' left out.
+            Dim entries As New List(Of String)
+            Dim fields() As String = Nothing
+            For Each line As String In rtburdulines.Lines
+                For i As Integer = 0 To urdulabels.Length - 1
+                    If line.StartsWith(urdulabels(i)) Then
+                        If i = 0 Then
+                            If fields IsNot Nothing Then entries.Add(String.Join(vbTab, fields))
+                            fields = New String(urdulabels.Length - 1) {}
+                        End If
+                        If fields IsNot Nothing Then fields(i) = Trim(line.Substring(urdulabels(i).Length))
+                    End If
+                Next
+            Next
+            If fields IsNot Nothing Then entries.Add(String.Join(vbTab, fields))
+            save_word(dict, Trim(rtburduword.Text), entries)
+        Catch ex As Exception
+            MsgBox(Err.Description)
+        End Try
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-
+        Try
+            Dim word As String = Trim(rtburduword.Text)
+            Dim dict As String = word_dict(word, False, 6)
+            If dict = "" Then Exit Sub
+            myurdudic = IO.File.ReadAllLines(dict)
+            rtburdulines.Text = ""
+            For Each line As String In myurdudic
+                If LCase(line).StartsWith(LCase(word & vbTab)) Then
+                    Dim parts() As String = line.Split(vbTab)
+                    For i As Integer = 0 To urdulabels.Length - 1
+                        rtburdulines.AppendText(urdulabels(i) & " " & If(i < parts.Length, parts(i), "") & vbNewLine)
+                    Next
+                End If
+            Next
+            If rtburdulines.Text = "" Then MsgBox(word & " Not Found")
+            color_richtextbox(rtburdulines)
+        Catch ex As Exception
+            MsgBox(Err.Description)
+        End Try
     End Sub
 
     Private Sub rtburduword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburduword.KeyPress

@@ -142,7 +142,7 @@ Public Class frmmultidict
         rtresult.ScrollToCaret()
     End Sub
     Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
-        If frmDictadder.Validate() = False Then
+        If frmDictadder.Visible = False Then
             frmDictadder.Show()
         End If
     End Sub
