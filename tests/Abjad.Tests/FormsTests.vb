@@ -84,6 +84,7 @@ Public Class FormsTests
                 Raise(Main.btnRssNews, "OnMouseEnter", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
                 Dim item = Main.btnRssNews.DropDownItems.OfType(Of RibbonButton)().Single()
                 Assert.Equal("Local Feed", item.Text)
+                Dim before = Main.FATabS.SelectedItem
                 Main.New_TAB()
                 Dim tab = Main.FATabS.SelectedItem
                 Try
@@ -94,6 +95,7 @@ Public Class FormsTests
                     Assert.Contains("2: Second headline", text)
                 Finally
                     Main.FATabS.RemoveTab(tab)
+                    Main.FATabS.SelectedItem = before
                     Main.btnRssNews.DropDownItems.Clear()
                 End Try
             End Sub)
@@ -187,6 +189,7 @@ Public Class FormsTests
             File.WriteAllText(note, "hello explorer")
             File.WriteAllText(Path.Combine(folder, "explore", "picture.png"), "")
             OnUi(Sub()
+                Dim before = Main.FATabS.SelectedItem
                 Main.btnexplorer.Checked = False
                 Main.btnexplorer.PerformClick()
                 Dim explorerTab = Main.FATabS.SelectedItem
@@ -215,6 +218,7 @@ Public Class FormsTests
                 Finally
                     If opened IsNot Nothing AndAlso opened IsNot explorerTab Then Main.FATabS.RemoveTab(opened)
                     Main.FATabS.RemoveTab(explorerTab)
+                    Main.FATabS.SelectedItem = before
                     Main.btnexplorer.Checked = False
                 End Try
             End Sub)
@@ -247,14 +251,14 @@ Public Class FormsTests
     <Fact>
     Public Sub NewWordAddsAnEnglishEntryThatEditWordFindsAgain()
         ' The dictionary tab lists the dictionaries beside the exe, so that folder must exist.
-        Dim listed = Path.Combine(Application.StartupPath, "Dict", "Enabled")
-        Dim made = Not Directory.Exists(listed)
-        Directory.CreateDirectory(listed)
+        Dim made = {"Dict", "Dict/Enabled"}.Select(Function(d) Path.Combine(Application.StartupPath, d)).Where(Function(d) Not Directory.Exists(d)).ToArray()
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Dict", "Enabled"))
         Try
             WithData(Sub(folder)
                 File.WriteAllText(EnableDictsPath & "English.txt", EnglishDict)
                 File.WriteAllText(EnableDictsPath & "Urdu.txt", UrduDict)
                 OnUi(Reply(DialogResult.OK), Sub()
+                    Dim before = Main.FATabS.SelectedItem
                     Main.btndict.PerformClick()
                     Dim tab = Main.FATabS.SelectedItem
                     Try
@@ -278,11 +282,14 @@ Public Class FormsTests
                         editor.Close()
                     Finally
                         Main.FATabS.RemoveTab(tab)
+                        Main.FATabS.SelectedItem = before
                     End Try
                 End Sub)
             End Sub)
         Finally
-            If made AndAlso Not Directory.EnumerateFileSystemEntries(listed).Any() Then Directory.Delete(listed)
+            For Each d In made.Reverse()
+                Directory.Delete(d)
+            Next
         End Try
     End Sub
 
@@ -373,6 +380,7 @@ Public Class FormsTests
             OnUi(Sub()
                 Dim speller = urduspell
                 urduspell = New NHunspell.Hunspell(SpellCheckPath & "t.aff", SpellCheckPath & "t.dic")
+                Dim before = Main.FATabS.SelectedItem
                 Main.New_TAB()
                 Dim tab = Main.FATabS.SelectedItem
                 Try
@@ -395,6 +403,7 @@ Public Class FormsTests
                     Assert.Equal("cat dog cat katz" & vbLf & "cat", doc.Text)
                 Finally
                     Main.FATabS.RemoveTab(tab)
+                    Main.FATabS.SelectedItem = before
                     urduspell = speller
                 End Try
             End Sub)
