@@ -178,11 +178,11 @@ Partial Class frmMain
     ''' </summary>
     Private printRtf As Abjad.WordEditor.PrintRichText
     ''' <summary>
-    ''' Public, so any code holding this form can replace or alter the page settings. The field
-    ''' starts as Nothing. A PageSettings created without a PrinterSettings takes its values from
-    ''' the default printer.
+    ''' Public, so any code holding this form can replace or alter the page settings. Every print
+    ''' object shares this one instance. A PageSettings created without a PrinterSettings takes its
+    ''' values from the default printer.
     ''' </summary>
-    Public mypageSettings As System.Drawing.Printing.PageSettings
+    Public mypageSettings As New System.Drawing.Printing.PageSettings
 
     ''' <summary>
     ''' Point is a structure, so this starts at (0, 0), never Nothing. Assigning it copies the
