@@ -143,7 +143,7 @@ Partial Public Class frmMain
 
     Private Sub btnsmallRoman_Click()
         If Check_rtb2() = True Then
-            SmallLetters_List(return_rtb2)
+            SmallRoman_List(return_rtb2)
         End If
     End Sub
 

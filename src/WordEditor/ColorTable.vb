@@ -21,7 +21,8 @@ Namespace WordEditor
                     g.Clear(c)
                     g.DrawRectangle(Pens.Gray, 0, 0, 15, 15)
                 End Using
-                Items.Add(New ToolStripButton(swatch) With {.Tag = c, .ToolTipText = c.Name, .DisplayStyle = ToolStripItemDisplayStyle.Image})
+                Items.Add(New ToolStripButton(swatch) With {.Tag = c, .ToolTipText = c.Name, .DisplayStyle = ToolStripItemDisplayStyle.Image,
+                                                         .Margin = New Padding(2)})
             Next
             Items.Add(more)
         End Sub

@@ -58,6 +58,21 @@ Public Class EditorFormatTests
     End Sub
 
     <Fact>
+    Public Sub UnderlineDropDownUnderlinesEachRunAndNoneTakesItOff()
+        WithEditor("one two", Sub(box)
+                                  box.Select(0, 3)
+                                  box.SelectionFont = New Font(Serif, 12, FontStyle.Bold)
+                                  Raise(Main, GetType(frmMain), "btnunderline_MouseEnter_1", Main.btnunderline, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+                                  box.SelectAll()
+                                  CType(CType(Main.btnunderline.DropDownItems(0), RibbonButtonList).Buttons(0), RibbonButton).PerformClick()
+                                  Assert.Equal({FontStyle.Bold Or FontStyle.Underline, FontStyle.Underline}, {FontAt(box, 0, 3).Style, FontAt(box, 4, 3).Style})
+                                  box.SelectAll()
+                                  CType(Main.btnunderline.DropDownItems(1), RibbonButton).PerformClick()
+                                  Assert.Equal({FontStyle.Bold, FontStyle.Regular}, {FontAt(box, 0, 3).Style, FontAt(box, 4, 3).Style})
+                              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FontCombosSetFaceAndSizeOfTheSelection()
         WithEditor("one two", Sub(box)
                                   box.Select(4, 3)
@@ -173,6 +188,8 @@ Public Class EditorFormatTests
                                                                box.SelectAll()
                                                                CType(lists(1), RibbonButton).PerformClick()
                                                                Assert.Equal({"(A)" & vbTab & "one", "(B)" & vbTab & "two", "(C)" & vbTab & "three"}, box.Lines)
+                                                               CType(lists(4), RibbonButton).PerformClick()
+                                                               Assert.Equal({"(i)" & vbTab & "one", "(ii)" & vbTab & "two", "(iii)" & vbTab & "three"}, box.Lines)
                                                                CType(Main.btnnumbers.DropDownItems(1), RibbonButton).PerformClick()
                                                                Assert.Equal({"one", "two", "three"}, box.Lines)
                                                            End Sub)
