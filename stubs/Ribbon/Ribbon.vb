@@ -80,12 +80,9 @@ Namespace System.Windows.Forms
         Public Event MouseEnter As MouseEventHandler
         Public Event MouseLeave As MouseEventHandler
         Private _text As String
-        Private _toolTip As String
         Private _checked As Boolean
-        Private _maxSizeMode As RibbonElementSizeMode
-        Private _image As Image
         ' The control that shows the item in the ribbon or in an open drop-down, if any.
-        Friend View As Control
+        Friend View As ItemView
 
         Public Property Text As String
             Get
@@ -98,14 +95,6 @@ Namespace System.Windows.Forms
         End Property
         Public Property Tag As Object
         Public Property ToolTip As String
-            Get
-                Return _toolTip
-            End Get
-            Set(value As String)
-                _toolTip = value
-                Changed(True)
-            End Set
-        End Property
         Public Property ToolTipTitle As String
         Public Property ToolTipImage As Image
         Public Property AltKey As String
@@ -119,24 +108,8 @@ Namespace System.Windows.Forms
             End Set
         End Property
         Public Property MaxSizeMode As RibbonElementSizeMode
-            Get
-                Return _maxSizeMode
-            End Get
-            Set(value As RibbonElementSizeMode)
-                _maxSizeMode = value
-                Changed(True)
-            End Set
-        End Property
         Public Property MinSizeMode As RibbonElementSizeMode
         Public Property Image As Image
-            Get
-                Return _image
-            End Get
-            Set(value As Image)
-                _image = value
-                Changed(True)
-            End Set
-        End Property
         Public ReadOnly Property Selected As Boolean
             Get
                 Return IsSelected
@@ -146,10 +119,9 @@ Namespace System.Windows.Forms
 
         ''' <summary>Redraws the item's view; a change of size or content lays the ribbon out again.</summary>
         Protected Friend Sub Changed(relayout As Boolean)
-            Dim v = TryCast(View, ItemView)
-            If v Is Nothing OrElse v.IsDisposed Then Return
-            If relayout Then v.Owner.RequestBuild()
-            v.Invalidate()
+            If View Is Nothing Then Return
+            If relayout Then View.Owner.RequestBuild()
+            View.Invalidate()
         End Sub
 
         ' The size an item takes: its MaxSizeMode, or the size of the place it sits in when it has none.
@@ -172,32 +144,13 @@ Namespace System.Windows.Forms
 
     Public Class RibbonButton
         Inherits RibbonItem
-        Private _smallImage As Image
-        Private _style As RibbonButtonStyle
-
         Public Sub New()
         End Sub
         Public Sub New(text As String)
             Me.Text = text
         End Sub
         Public Property SmallImage As Image
-            Get
-                Return _smallImage
-            End Get
-            Set(value As Image)
-                _smallImage = value
-                Changed(True)
-            End Set
-        End Property
         Public Property Style As RibbonButtonStyle
-            Get
-                Return _style
-            End Get
-            Set(value As RibbonButtonStyle)
-                _style = value
-                Changed(True)
-            End Set
-        End Property
         Public Property DropDownArrowDirection As RibbonArrowDirection
         Public ReadOnly Property DropDownItems As New RibbonItemCollection
         Public Property DropDownResizable As Boolean
@@ -584,10 +537,13 @@ Namespace System.Windows.Forms
                 End If
                 For Each t In tabRects
                     If t.Key Is selectedTab Then
+                        ' The selected header opens into the panel area below it.
+                        g.SetClip(New Rectangle(0, 0, Width, PanelTop))
                         Using path = RibbonProfessionalRenderer.RoundRectangle(New Rectangle(t.Value.X, t.Value.Y, t.Value.Width, t.Value.Height + 6), 3)
                             g.FillPath(panelBrush, path)
                             g.DrawPath(border, path)
                         End Using
+                        g.ResetClip()
                         If Not Minimized Then g.FillRectangle(panelBrush, t.Value.X + 1, PanelTop, t.Value.Width - 1, 2)
                     End If
                     TextRenderer.DrawText(g, t.Key.Text, Font, t.Value, c.Text, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)

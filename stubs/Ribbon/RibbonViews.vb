@@ -73,7 +73,6 @@ Namespace System.Windows.Forms
             item.View = Me
             DoubleBuffered = True
             Font = owner.Font
-            Text = item.Text
             owner.Tips.SetToolTip(Me, item.ToolTip)
         End Sub
 
