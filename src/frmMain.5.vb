@@ -242,7 +242,7 @@ Partial Public Class frmMain
                                 g.DrawPath(Pens.Wheat, pathsmall)
 
 
-                                g.DrawString(Convert.ToString(fi.ToString.Substring(0, fi.ToString.Length - 4)), New Font(rtbstyles.SelectionFont.Name, rtbstyles.SelectionFont.Size, rtbstyles.SelectionFont.Style), New SolidBrush(rtbstyles.SelectionColor), New Point(5, 5))
+                                g.DrawString(Convert.ToString(fi.Name.Substring(0, fi.Name.Length - 4)), New Font(rtbstyles.SelectionFont.Name, rtbstyles.SelectionFont.Size, rtbstyles.SelectionFont.Style), New SolidBrush(rtbstyles.SelectionColor), New Point(5, 5))
                             End Using
                             AddHandler btn.Click, AddressOf btn_Click
                             AddHandler btn2.Click, AddressOf btn_Click
@@ -260,8 +260,8 @@ Partial Public Class frmMain
                             ' The tag is the file name minus its four-character ".rtf", so
                             ' "Heading.rtf" becomes "Heading". change_fontStyleTemp rebuilds the
                             ' path from this tag.
-                            btn.Tag = fi.ToString.Substring(0, fi.ToString.Length - 4)
-                            btn2.Tag = fi.ToString.Substring(0, fi.ToString.Length - 4)
+                            btn.Tag = fi.Name.Substring(0, fi.Name.Length - 4)
+                            btn2.Tag = fi.Name.Substring(0, fi.Name.Length - 4)
                             btn.MinSizeMode = RibbonElementSizeMode.Large
                             lststyles.Buttons.Add(btn)
                         End Using

@@ -13,3 +13,20 @@ Namespace My
         End Property
     End Module
 End Namespace
+
+Namespace My
+
+    Partial Friend NotInheritable Class MySettings
+
+        ''' <summary>
+        ''' Mono's settings provider writes a setting that was never read as an empty value, and a
+        ''' Keys setting that was never read makes Save throw; every value is read before saving.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Properties
+                Dim value As Object = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
+    End Class
+End Namespace
