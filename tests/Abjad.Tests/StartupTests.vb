@@ -46,4 +46,43 @@ Public Class StartupTests
                  CloseTab()
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheFileAndSavesAgainInPlace()
+        Dim doc = Path.Combine(Path.GetTempPath(), "abjad-save.rtf")
+        File.Delete(doc)
+        OnUi(HandlerTests.FileAnswer(doc), Sub()
+                                               Dim rtb = NewEditor()
+                                               rtb.Text = "first"
+                                               Main.menusave.PerformClick()
+                                           End Sub)
+        OnUi(Sub()
+                 Assert.Equal(doc, Main.FATabS.SelectedItem.Tag)
+                 Assert.Contains("first", File.ReadAllText(doc))
+                 GloalFun.return_rtb().Text = "second"
+                 Main.btnSave.PerformClick()
+                 Assert.Contains("second", File.ReadAllText(doc))
+                 CloseTab()
+             End Sub)
+        File.Delete(doc)
+    End Sub
+
+    <Fact>
+    Public Sub ImageToolDragOffersTheClipMenu()
+        OnUi(Sub()
+                 Dim rtb = NewEditor()
+                 Main.btnimagetool.PerformClick()
+                 Dim raise = Sub(name As String, b As MouseButtons, x As Integer, y As Integer)
+                                 GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(b, 1, x, y, 0)})
+                             End Sub
+                 raise("OnMouseDown", MouseButtons.Left, 5, 5)
+                 raise("OnMouseMove", MouseButtons.Left, 60, 40)
+                 raise("OnMouseUp", MouseButtons.Left, 60, 40)
+                 Assert.True(Main.CMSimagetool.Visible)
+                 Assert.Equal(New Size(55, 35), EditorFunctions.cropBitmap.Size)
+                 Main.CMSimagetool.Close()
+                 Main.btnimagetool.PerformClick()
+                 CloseTab()
+             End Sub)
+    End Sub
 End Class
