@@ -71,7 +71,7 @@ Partial Public Class frmMain
     End Sub
     '' COMMAND: Supperscript
     Private Sub SuperscriptMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuperscriptMenuItem.Click
-        btnsubscript.PerformClick()
+        btnsuperscript.PerformClick()
     End Sub
     '' COMMAND: Sub Supperscript
     Private Sub SubscriptMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubscriptMenuItem.Click
@@ -311,6 +311,14 @@ Partial Public Class frmMain
             btnunderline.DropDownItems.Add(freq)
         End If
     End Sub
+    ''' <summary>The single-line button of the underline drop-down underlines the selection.</summary>
+    Private Sub DefaultFontClick(ByVal sender As Object, ByVal e As EventArgs)
+        If Check_rtb2() = True Then normal_underline(return_rtb2)
+    End Sub
+    ''' <summary>"None" in the underline drop-down removes the selection's underline.</summary>
+    Private Sub FrequentWordsClick(ByVal sender As Object, ByVal e As EventArgs)
+        If Check_rtb2() = True Then None_underline(return_rtb2)
+    End Sub
     ''' <summary>
     ''' The first character of tmp is the key, and the modifiers are prefixed in the order Alt,
     ''' Shift, Control. For example, "K, Shift, Control" gives "K", then "Shift+K", then
@@ -462,7 +470,7 @@ Partial Public Class frmMain
                 For Each fi In aryFi
                     ' The extension test is case-insensitive. The 4 characters of ".dic" are cut
                     ' off, so "ur.DIC" gives a button named "ur".
-                    If LCase(fi.ToString).EndsWith(".dic") Then
+                    If LCase(fi.Name).EndsWith(".dic") Then
                         Dim str As String = fi.Name.Substring(0, fi.Name.Length - 4)
                         Dim btn As New RibbonButton()
                         btn.Text = str
@@ -521,6 +529,35 @@ Partial Public Class frmMain
 
         End Try
 
+    End Sub
+
+    Private Sub btnEditShortcutText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditShortcutText.Click
+        Dim f As New frmShortcutText
+        f.Show(Me)
+    End Sub
+
+    ''' <summary>
+    ''' With Short Cut Text on, the word before the caret is replaced by the text of its rule
+    ''' (Misc\ShortCutText.txt, "from|to" per line, read once unless the rule editor refreshed it).
+    ''' </summary>
+    Private Sub ShortCutTextToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShortCutTextToolStripMenuItem.Click
+        If btnShortCutText.Checked = True AndAlso Check_rtb2() = True Then
+            If ShortCutText Is Nothing Then ShortCutText = IO.File.ReadAllLines(ShortCutTextPath)
+            Dim rtb = return_rtb2()
+            Dim txt As String = rtb.Text
+            Dim caret As Integer = rtb.SelectionStart
+            Dim start As Integer = caret
+            Do While start > 0 AndAlso Not Char.IsWhiteSpace(txt(start - 1))
+                start -= 1
+            Loop
+            For Each rule In ShortCutText
+                If rule.Contains("|") AndAlso rule.Split("|")(0) = txt.Substring(start, caret - start) Then
+                    rtb.Select(start, caret - start)
+                    rtb.SelectedText = rule.Substring(rule.IndexOf("|") + 1)
+                    Exit For
+                End If
+            Next
+        End If
     End Sub
 
     Private Sub btnShortCutText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShortCutText.Click

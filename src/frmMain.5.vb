@@ -78,6 +78,7 @@ Partial Public Class frmMain
         Try
             ' Any save error is swallowed, so a failed recovery save is skipped without notice and
             ' the timer keeps running.
+            System.IO.Directory.CreateDirectory(tmpFilesPath)
             rtb.SaveFile(filename, System.Windows.Forms.RichTextBoxStreamType.RichText)
         Catch ex As Exception
 
@@ -215,8 +216,8 @@ Partial Public Class frmMain
                 Dim btn As New RibbonButton()
                 Dim btn2 As New RibbonButton()
                 ' The extension check is lower-cased, so ".RTF" files also load.
-                If LCase(fi.ToString).EndsWith(LCase(".rtf")) Then
-                    rtbstyles.LoadFile(Application.StartupPath & "\Styles\" & fi.ToString, RichTextBoxStreamType.RichText)
+                If LCase(fi.Name).EndsWith(LCase(".rtf")) Then
+                    rtbstyles.LoadFile(Application.StartupPath & "\Styles\" & fi.Name, RichTextBoxStreamType.RichText)
                     ' The whole file is selected so the Selection properties below describe the
                     ' style for the preview.
                     rtbstyles.SelectAll()
@@ -241,7 +242,7 @@ Partial Public Class frmMain
                                 g.DrawPath(Pens.Wheat, pathsmall)
 
 
-                                g.DrawString(Convert.ToString(fi.ToString.Substring(0, fi.ToString.Length - 4)), New Font(rtbstyles.SelectionFont.Name, rtbstyles.SelectionFont.Size, rtbstyles.SelectionFont.Style), New SolidBrush(rtbstyles.SelectionColor), New Point(5, 5))
+                                g.DrawString(Convert.ToString(fi.Name.Substring(0, fi.Name.Length - 4)), New Font(rtbstyles.SelectionFont.Name, rtbstyles.SelectionFont.Size, rtbstyles.SelectionFont.Style), New SolidBrush(rtbstyles.SelectionColor), New Point(5, 5))
                             End Using
                             AddHandler btn.Click, AddressOf btn_Click
                             AddHandler btn2.Click, AddressOf btn_Click
@@ -259,8 +260,8 @@ Partial Public Class frmMain
                             ' The tag is the file name minus its four-character ".rtf", so
                             ' "Heading.rtf" becomes "Heading". change_fontStyleTemp rebuilds the
                             ' path from this tag.
-                            btn.Tag = fi.ToString.Substring(0, fi.ToString.Length - 4)
-                            btn2.Tag = fi.ToString.Substring(0, fi.ToString.Length - 4)
+                            btn.Tag = fi.Name.Substring(0, fi.Name.Length - 4)
+                            btn2.Tag = fi.Name.Substring(0, fi.Name.Length - 4)
                             btn.MinSizeMode = RibbonElementSizeMode.Large
                             lststyles.Buttons.Add(btn)
                         End Using
@@ -340,6 +341,50 @@ Partial Public Class frmMain
 
 
         ConfirmChangeStyle = False
+    End Sub
+
+    ''' <summary>
+    ''' Looks the word up in every enabled dictionary (MyDictCollection, as Search_Dicts does) and
+    ''' shows the frmdict pop-up with one tab per matching entry, titled with the word and a running
+    ''' number; each field of the entry follows the field name of the dictionary's header line.
+    ''' </summary>
+    Public Sub ClipboardDict(ByVal StrSearch As String)
+        Load_Dicts()
+        Dim k As Integer = 1
+        frmdict.TabControl1.TabPages.Clear()
+        ' The tab control's Tag keeps the searched word for the popup's read-aloud button.
+        frmdict.TabControl1.Tag = StrSearch
+        For Each d In MyDictCollection.Items
+            Dim fields() As String = d.DictData(0).Split("|")
+            For Each wor As String In d.DictData
+                If LCase(wor).StartsWith(LCase(StrSearch & vbTab)) Then
+                    Dim tp As New TabPage
+                    Dim rtb As New RichTextBox
+                    rtb.Name = "RichTextBox" & k
+                    tp.Text = StrSearch & k
+                    frmdict.TabControl1.TabPages.Add(tp)
+                    tp.Controls.Add(rtb)
+                    rtb.Dock = DockStyle.Fill
+                    rtb.Font = My.Settings.DictFont
+                    AddHandler rtb.MouseEnter, AddressOf dicrtb_MouseEnter
+                    AddHandler rtb.MouseLeave, AddressOf dicrtb_MouseLeave
+                    Dim s() As String = wor.Split(vbTab)
+                    For c As Integer = 1 To s.Length - 1
+                        If c < fields.Length Then rtb.AppendText(Replace(fields(c), "*", "") & vbNewLine)
+                        ' The comma-separated meanings are shown one per line.
+                        rtb.AppendText(Replace(s(c), ", ", vbNewLine) & vbNewLine)
+                    Next
+                    k = k + 1
+                End If
+            Next
+        Next
+        ' The popup appears only when at least one entry matched.
+        If frmdict.TabControl1.TabPages.Count > 0 Then
+            frmdict.TabControl1.RightToLeftLayout = Not check_eng(StrSearch)
+            show_frmdict()
+        Else
+            frmdict.Hide()
+        End If
     End Sub
 
     Public Sub show_frmdict()
