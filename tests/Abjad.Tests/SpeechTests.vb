@@ -4,6 +4,7 @@ Public Class SpeechTests
     <Fact>
     Public Sub ReadAllAndReadSelectedHandTheEditorTextToTheVoice()
         Dim tab As FarsiLibrary.Win.FATabStripItem = Nothing
+        Dim before = OnUi(Function() Main.FATabS.SelectedItem)
         Try
             Dim spoken = OnUi(Function()
                                   Main.New_TAB()
@@ -18,7 +19,10 @@ Public Class SpeechTests
                               End Function)
             Assert.Equal({"Hello world" & vbLf & "second line", "world"}, spoken)
         Finally
-            If tab IsNot Nothing Then OnUi(Sub() Main.FATabS.RemoveTab(tab))
+            OnUi(Sub()
+                     If tab IsNot Nothing Then Main.FATabS.RemoveTab(tab)
+                     Main.FATabS.SelectedItem = before
+                 End Sub)
         End Try
     End Sub
 

@@ -7,6 +7,7 @@ Public Class SpellTests
     ''' <summary>Opens a new editor tab holding the text, runs the check, then closes the tab.</summary>
     Private Shared Sub InNewTab(text As String, check As Action(Of ExtendedRichTextBox))
         Dim tab As FarsiLibrary.Win.FATabStripItem = Nothing
+        Dim before = OnUi(Function() Main.FATabS.SelectedItem)
         Try
             OnUi(Sub()
                      Main.New_TAB()
@@ -15,13 +16,16 @@ Public Class SpellTests
                  End Sub)
             check(OnUi(Function() tab.Controls.OfType(Of ExtendedRichTextBox)().First()))
         Finally
-            If tab IsNot Nothing Then OnUi(Sub() Main.FATabS.RemoveTab(tab))
+            OnUi(Sub()
+                     If tab IsNot Nothing Then Main.FATabS.RemoveTab(tab)
+                     Main.FATabS.SelectedItem = before
+                 End Sub)
         End Try
     End Sub
 
-    ''' <summary>Keeps Urdu.dic and the loaded checker as they were after the action.</summary>
+    ''' <summary>Runs the action, then puts Urdu.dic and the loaded checker back as they were.</summary>
     Private Shared Sub KeepingDictionary(action As Action)
-        Dim dic = GloalFun.SpellCheckPath & "Urdu.dic"
+        Dim dic = OnUi(Function() GloalFun.SpellCheckPath & "Urdu.dic")
         Dim saved = File.ReadAllBytes(dic)
         Try
             action()
@@ -43,9 +47,9 @@ Public Class SpellTests
                                  Dim spellOn = Main.btnurduspell.Checked
                                  Main.btnurduspell.Checked = True
                                  Try
-                                     ' The word under the mouse, as rtb_MouseMove leaves it.
-                                     EditorFunctions.EditorWord = "کتابب"
-                                     Main.EeditorCMS.Show(rtb, rtb.GetPositionFromCharIndex(rtb.Text.IndexOf("کتابب")))
+                                     Dim at = rtb.GetPositionFromCharIndex(rtb.Text.IndexOf("کتابب") + 2)
+                                     GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(MouseButtons.None, 0, at.X, at.Y, 0)})
+                                     Main.EeditorCMS.Show(rtb, at)
                                      items = Main.SpellCheckMenuitem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToList()
                                      Main.SpellCheckMenuitem.DropDownItems(items.Count - 1).PerformClick()
                                  Finally
@@ -112,8 +116,8 @@ Public Class SpellTests
 
     <Fact>
     Public Sub SpellCheckDropDownLoadsTheChosenPair()
-        Dim aff = GloalFun.SpellCheckPath & "Tryout.aff"
-        Dim dic = GloalFun.SpellCheckPath & "Tryout.dic"
+        Dim aff = OnUi(Function() GloalFun.SpellCheckPath & "Tryout.aff")
+        Dim dic = OnUi(Function() GloalFun.SpellCheckPath & "Tryout.dic")
         Dim caption = OnUi(Function() Main.btnurduspell.Text)
         File.WriteAllText(aff, "SET UTF-8" & vbLf)
         File.WriteAllText(dic, "1" & vbLf & "کتابب" & vbLf)
