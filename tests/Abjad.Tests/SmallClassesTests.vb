@@ -1,0 +1,152 @@
+Imports System.Reflection
+Imports Abjad
+
+Public Class SmallClassesTests
+    ''' <summary>Raises a control's or tool-strip item's event as the mouse would, through its On... method.</summary>
+    Private Shared Sub Raise(target As Object, onMethod As String, e As EventArgs)
+        Dim m = target.GetType().GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing)
+        m.Invoke(target, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Puts the mouse on the first word of a new tab's editor, opens the editor menu and hovers the
+    ''' named dictionary's item; returns that item's tooltip and the meanings it lists.
+    ''' </summary>
+    Private Shared Function HoverDictionary(text As String, dictName As String) As Tuple(Of String, String())
+        Return OnUi(Function()
+                        Main.New_TAB()
+                        Dim tab = Main.FATabS.SelectedItem
+                        Dim rtb = tab.Controls.OfType(Of ExtendedRichTextBox)().First()
+                        rtb.Text = text
+                        Dim p = rtb.GetPositionFromCharIndex(1)
+                        Raise(rtb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
+                        Main.EeditorCMS.Show(rtb, p)
+                        Try
+                            Dim item = Main.EeditorCMS.Items.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text.StartsWith(dictName))
+                            Raise(item, "OnMouseEnter", EventArgs.Empty)
+                            Return Tuple.Create(item.ToolTipText, item.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text).ToArray())
+                        Finally
+                            Main.EeditorCMS.Close()
+                            Main.FATabS.RemoveTab(tab)
+                        End Try
+                    End Function)
+    End Function
+
+    <Fact>
+    Public Sub EditorMenuListsTheMeaningsOfTheWordUnderTheMouse()
+        Dim found = HoverDictionary("پانی بہتا ہے", "Urdu")
+        Assert.Equal({"آب", "جل", "نیر"}, found.Item2)
+    End Sub
+
+    <Fact>
+    Public Sub EnglishPluralIsLookedUpAsItsSingular()
+        Dim found = HoverDictionary("knives", "English")
+        Assert.Equal("Found Word Plural", found.Item1)
+        Assert.Equal({"چھری", "چاقو"}, found.Item2)
+    End Sub
+
+    ''' <summary>The bytes of an InPage file: a header, the text block, and other data after it.</summary>
+    Private Shared Function InpageFile(ParamArray lines As Integer()()) As String
+        Dim bytes As New List(Of Byte)({&HD0, &HCF, &H11, &HE0, &HA1, &HB1, &H1A, &HE1, 0, 0, 4, 0, 3, 0, &HFE, &HFF})
+        bytes.AddRange(New Byte(47) {})
+        For Each line In lines
+            For Each code In line
+                ' A letter is 4 and its code; a space is its own byte.
+                If code = &H20 Then
+                    bytes.Add(&H20)
+                Else
+                    bytes.AddRange({4, CByte(code)})
+                End If
+            Next
+            bytes.AddRange({&HD, 0, 0, 0, 0})
+        Next
+        bytes.AddRange({0, 0, 1, 0, 4, 0, &H81, 7, 0, 0})
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "abjad-test.inp")
+        IO.File.WriteAllBytes(path, bytes.ToArray())
+        Return path
+    End Function
+
+    ''' <summary>Opens the file as File › Open does once a .inp file is picked, then converts it.</summary>
+    Private Shared Function ImportInpage(path As String, arabic As Boolean) As String
+        Return OnUi(Function()
+                        Main.New_TAB()
+                        Dim tab = Main.FATabS.SelectedItem
+                        Try
+                            GloalFun.inpagefile = path
+                            Dim dialog = Abjad.My.MyProject.Forms.frminpage
+                            dialog.Show()
+                            If arabic Then dialog.rbtnArabic.Checked = True
+                            dialog.Button1.PerformClick()
+                            Return tab.Controls.OfType(Of ExtendedRichTextBox)().First().Text.Replace(vbCr, "")
+                        Finally
+                            Main.FATabS.RemoveTab(tab)
+                        End Try
+                    End Function)
+    End Function
+
+    <Fact>
+    Public Sub InpageFileOpensAsUnicodeUrdu()
+        ' پاکستان زندہ باد / اردو ہماری زبان ہے
+        Dim path = InpageFile({&H83, &H81, &H9C, &H92, &H84, &H81, &HA0, &H20, &H90, &HA0, &H8B, &HA6, &H20, &H82, &H81, &H8B},
+                              {&H81, &H8E, &H8B, &HA2, &H20, &HA6, &H9F, &H81, &H8E, &HA4, &H20, &H90, &H82, &H81, &HA0, &H20, &HA6, &HA5})
+        Assert.Equal("پاکستان زندہ باد" & vbLf & "اردو ہماری زبان ہے" & vbLf, ImportInpage(path, False))
+    End Sub
+
+    <Fact>
+    Public Sub InpageArabicOptionGivesArabicLetterForms()
+        ' کتاب ہے: keheh, farsi yeh and goal heh become kaf, yeh and heh.
+        Dim path = InpageFile({&H9C, &H84, &H81, &H82, &H20, &HA6, &HA4})
+        Assert.Equal("كتاب هي" & vbLf, ImportInpage(path, True))
+    End Sub
+
+    <Fact>
+    Public Sub ImageTabScrollsOneLineAndStopsAtTheTop()
+        Dim ys = OnUi(Function()
+                          Main.btnImageTyping.PerformClick()
+                          Dim tab = Main.FATabS.SelectedItem
+                          Try
+                              Dim panel As Panel = GloalFun.return_panel()
+                              CType(GloalFun.return_pb(), PictureBox).Image = New Bitmap(50, 3000)
+                              Application.DoEvents()
+                              Dim seen As New List(Of Integer)
+                              For Each d In {ScrollBarHelper.ScrollDirection.Down, ScrollBarHelper.ScrollDirection.Down,
+                                             ScrollBarHelper.ScrollDirection.Up, ScrollBarHelper.ScrollDirection.Up, ScrollBarHelper.ScrollDirection.Up}
+                                  ScrollBarHelper.Scroll(panel, d, ScrollBarHelper.ScrollSpeed.Line)
+                                  seen.Add(-panel.AutoScrollPosition.Y \ panel.VerticalScroll.SmallChange)
+                              Next
+                              Return seen
+                          Finally
+                              Main.FATabS.RemoveTab(tab)
+                          End Try
+                      End Function)
+        Assert.Equal({1, 2, 1, 0, 0}, ys)
+    End Sub
+
+    <Fact>
+    Public Sub SilverBlackRepaintsTheToolStripsSilver()
+        Dim colours = OnUi(Function()
+                               Dim oldRenderer = ToolStripManager.Renderer
+                               Dim oldBack = Main.BackColor
+                               Dim strip = Main.StatusStrip1
+                               Dim look = Function()
+                                              Using bmp As New Bitmap(strip.Width, strip.Height)
+                                                  strip.DrawToBitmap(bmp, New Rectangle(Point.Empty, strip.Size))
+                                                  Return bmp.GetPixel(strip.Width - 3, 3)
+                                              End Using
+                                          End Function
+                               Try
+                                   Dim before = look()
+                                   Main.btnSilverBlack.PerformClick()
+                                   Return Tuple.Create(ToolStripManager.Renderer, before, look())
+                               Finally
+                                   CType(Main.Ribbon1.Renderer, RibbonProfessionalRenderer).ColorTable = New RibbonProfessionalRenderer().ColorTable
+                                   Main.BackColor = oldBack
+                                   ToolStripManager.Renderer = oldRenderer
+                               End Try
+                           End Function)
+        Assert.IsType(Of OfficeClassic.OfficeClassicRendrer)(colours.Item1)
+        Dim c = colours.Item3
+        Assert.NotEqual(colours.Item2, c)
+        Assert.True(c.R = c.G AndAlso c.G = c.B AndAlso c.R > 150, c.ToString())
+    End Sub
+End Class
