@@ -159,12 +159,12 @@ Partial Public Class frmMain
                 Dim mydirinfo As New IO.DirectoryInfo(EnableDictsPath)
                 For Each files As IO.FileInfo In mydirinfo.GetFiles
                     Dim d As New DictionaryItem
-                    If LCase(files.ToString).EndsWith(".txt") Then
-                        Dim allines() As String = File.ReadAllLines(EnableDictsPath & files.ToString)
+                    If LCase(files.Name).EndsWith(".txt") Then
+                        Dim allines() As String = File.ReadAllLines(EnableDictsPath & files.Name)
                         ' A word list named like the .txt but ending ".names" is built once
                         ' and then reused. Editing the .txt does not refresh it until the
                         ' .names file is deleted.
-                        If File.Exists(EnableDictsPath & files.ToString.Substring(0, files.ToString.Length - 4) & ".names") = False Then
+                        If File.Exists(EnableDictsPath & files.Name.Substring(0, files.Name.Length - 4) & ".names") = False Then
                             Dim templist As New List(Of String)
 
                             For Each ms As String In allines
@@ -179,12 +179,12 @@ Partial Public Class frmMain
                                 End If
 
                             Next
-                            IO.File.WriteAllLines(EnableDictsPath & files.ToString.Substring(0, files.ToString.Length - 4) & ".names", templist.ToArray)
+                            IO.File.WriteAllLines(EnableDictsPath & files.Name.Substring(0, files.Name.Length - 4) & ".names", templist.ToArray)
 
                         End If
                         Dim templen As Integer
                         Dim templang As String
-                        d.WordNames = IO.File.ReadAllLines(EnableDictsPath & files.ToString.Substring(0, files.ToString.Length - 4) & ".names")
+                        d.WordNames = IO.File.ReadAllLines(EnableDictsPath & files.Name.Substring(0, files.Name.Length - 4) & ".names")
                         ' A file is loaded only if its first line contains "|". The text
                         ' before the first "|" becomes DictLang, e.g. "English|..." gives
                         ' "English". The .names file is written even for files skipped here.
@@ -192,7 +192,7 @@ Partial Public Class frmMain
                             templen = allines(0).IndexOf("|"c)
                             templang = allines(0).Substring(0, templen)
                             d.DictLang = templang
-                            d.DictName = files.ToString
+                            d.DictName = files.Name
                             d.DictData = allines
                             MyDictCollection.Items.Add(d)
                         End If

@@ -14,20 +14,24 @@ Public Class SmallClassesTests
     ''' </summary>
     Private Shared Function HoverDictionary(text As String, dictName As String) As Tuple(Of String, String())
         Return OnUi(Function()
+                        ' Under the test host Application.StartupPath is the host's folder: the dictionaries are read from beside the tests.
+                        Dim oldPath = GloalFun.EnableDictsPath
+                        GloalFun.EnableDictsPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dict", "Enabled") & IO.Path.DirectorySeparatorChar
                         Main.New_TAB()
                         Dim tab = Main.FATabS.SelectedItem
-                        Dim rtb = tab.Controls.OfType(Of ExtendedRichTextBox)().First()
-                        rtb.Text = text
-                        Dim p = rtb.GetPositionFromCharIndex(1)
-                        Raise(rtb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
-                        Main.EeditorCMS.Show(rtb, p)
                         Try
+                            Dim rtb = tab.Controls.OfType(Of ExtendedRichTextBox)().First()
+                            rtb.Text = text
+                            Dim p = rtb.GetPositionFromCharIndex(1)
+                            Raise(rtb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
+                            Main.EeditorCMS.Show(rtb, p)
                             Dim item = Main.EeditorCMS.Items.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text.StartsWith(dictName))
                             Raise(item, "OnMouseEnter", EventArgs.Empty)
                             Return Tuple.Create(item.ToolTipText, item.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text).ToArray())
                         Finally
                             Main.EeditorCMS.Close()
                             Main.FATabS.RemoveTab(tab)
+                            GloalFun.EnableDictsPath = oldPath
                         End Try
                     End Function)
     End Function
@@ -61,7 +65,7 @@ Public Class SmallClassesTests
             bytes.AddRange({&HD, 0, 0, 0, 0})
         Next
         bytes.AddRange({0, 0, 1, 0, 4, 0, &H81, 7, 0, 0})
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "abjad-test.inp")
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".inp")
         IO.File.WriteAllBytes(path, bytes.ToArray())
         Return path
     End Function
@@ -80,6 +84,7 @@ Public Class SmallClassesTests
                             Return tab.Controls.OfType(Of ExtendedRichTextBox)().First().Text.Replace(vbCr, "")
                         Finally
                             Main.FATabS.RemoveTab(tab)
+                            IO.File.Delete(path)
                         End Try
                     End Function)
     End Function
@@ -123,30 +128,38 @@ Public Class SmallClassesTests
     End Sub
 
     <Fact>
-    Public Sub SilverBlackRepaintsTheToolStripsSilver()
-        Dim colours = OnUi(Function()
-                               Dim oldRenderer = ToolStripManager.Renderer
-                               Dim oldBack = Main.BackColor
-                               Dim strip = Main.StatusStrip1
-                               Dim look = Function()
-                                              Using bmp As New Bitmap(strip.Width, strip.Height)
-                                                  strip.DrawToBitmap(bmp, New Rectangle(Point.Empty, strip.Size))
-                                                  Return bmp.GetPixel(strip.Width - 3, 3)
-                                              End Using
-                                          End Function
-                               Try
-                                   Dim before = look()
-                                   Main.btnSilverBlack.PerformClick()
-                                   Return Tuple.Create(ToolStripManager.Renderer, before, look())
-                               Finally
-                                   CType(Main.Ribbon1.Renderer, RibbonProfessionalRenderer).ColorTable = New RibbonProfessionalRenderer().ColorTable
-                                   Main.BackColor = oldBack
-                                   ToolStripManager.Renderer = oldRenderer
-                               End Try
-                           End Function)
-        Assert.IsType(Of OfficeClassic.OfficeClassicRendrer)(colours.Item1)
-        Dim c = colours.Item3
-        Assert.NotEqual(colours.Item2, c)
-        Assert.True(c.R = c.G AndAlso c.G = c.B AndAlso c.R > 150, c.ToString())
+    Public Sub SilverBlackRepaintsTheToolStrips()
+        ' A border and a background pixel of the editor menu, before and after.
+        Dim seen = OnUi(Function()
+                            Dim menu = Main.EeditorCMS
+                            Dim strips As ToolStrip() = {Main.StatusStrip1, menu, Main.ctxTray, Main.TabCMS}
+                            Dim oldModes = strips.Select(Function(s) s.RenderMode).ToArray()
+                            Dim oldRenderers = strips.Select(Function(s) s.Renderer).ToArray()
+                            Dim oldManager = ToolStripManager.Renderer
+                            Dim oldBack = Main.BackColor
+                            Dim look = Function()
+                                           Using bmp As New Bitmap(menu.Width, menu.Height)
+                                               menu.DrawToBitmap(bmp, New Rectangle(Point.Empty, menu.Size))
+                                               Return {bmp.GetPixel(0, 5), bmp.GetPixel(menu.Width - 10, 10)}
+                                           End Using
+                                       End Function
+                            Try
+                                Dim before = look()
+                                Main.btnSilverBlack.PerformClick()
+                                Return Tuple.Create(ToolStripManager.Renderer, before, look())
+                            Finally
+                                CType(Main.Ribbon1.Renderer, RibbonProfessionalRenderer).ColorTable = New RibbonProfessionalRenderer().ColorTable
+                                Main.BackColor = oldBack
+                                ToolStripManager.Renderer = oldManager
+                                For i = 0 To strips.Length - 1
+                                    If oldModes(i) = ToolStripRenderMode.Custom Then strips(i).Renderer = oldRenderers(i) Else strips(i).RenderMode = oldModes(i)
+                                Next
+                            End Try
+                        End Function)
+        Assert.IsType(Of OfficeClassic.OfficeClassicRendrer)(seen.Item1)
+        Assert.NotEqual(seen.Item2, seen.Item3)
+        Assert.Equal(Color.Black.ToArgb(), seen.Item3(0).ToArgb())
+        Dim back = seen.Item3(1)
+        Assert.True(back.R = back.G AndAlso back.G = back.B AndAlso back.R < 255, back.ToString())
     End Sub
 End Class
