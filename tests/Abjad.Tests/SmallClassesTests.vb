@@ -14,9 +14,7 @@ Public Class SmallClassesTests
     ''' </summary>
     Private Shared Function HoverDictionary(text As String, dictName As String) As Tuple(Of String, String())
         Return OnUi(Function()
-                        ' Under the test host Application.StartupPath is the host's folder: the dictionaries are read from beside the tests.
-                        Dim oldPath = GloalFun.EnableDictsPath
-                        GloalFun.EnableDictsPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dict", "Enabled") & IO.Path.DirectorySeparatorChar
+                        Dim was = Main.FATabS.SelectedItem
                         Main.New_TAB()
                         Dim tab = Main.FATabS.SelectedItem
                         Try
@@ -31,7 +29,7 @@ Public Class SmallClassesTests
                         Finally
                             Main.EeditorCMS.Close()
                             Main.FATabS.RemoveTab(tab)
-                            GloalFun.EnableDictsPath = oldPath
+                            Main.FATabS.SelectedItem = was
                         End Try
                     End Function)
     End Function
@@ -73,6 +71,7 @@ Public Class SmallClassesTests
     ''' <summary>Opens the file as File › Open does once a .inp file is picked, then converts it.</summary>
     Private Shared Function ImportInpage(path As String, arabic As Boolean) As String
         Return OnUi(Function()
+                        Dim was = Main.FATabS.SelectedItem
                         Main.New_TAB()
                         Dim tab = Main.FATabS.SelectedItem
                         Try
@@ -84,6 +83,7 @@ Public Class SmallClassesTests
                             Return tab.Controls.OfType(Of ExtendedRichTextBox)().First().Text.Replace(vbCr, "")
                         Finally
                             Main.FATabS.RemoveTab(tab)
+                            Main.FATabS.SelectedItem = was
                             IO.File.Delete(path)
                         End Try
                     End Function)
@@ -107,6 +107,7 @@ Public Class SmallClassesTests
     <Fact>
     Public Sub ImageTabScrollsOneLineAndStopsAtTheTop()
         Dim ys = OnUi(Function()
+                          Dim was = Main.FATabS.SelectedItem
                           Main.btnImageTyping.PerformClick()
                           Dim tab = Main.FATabS.SelectedItem
                           Try
@@ -122,6 +123,7 @@ Public Class SmallClassesTests
                               Return seen
                           Finally
                               Main.FATabS.RemoveTab(tab)
+                              Main.FATabS.SelectedItem = was
                           End Try
                       End Function)
         Assert.Equal({1, 2, 1, 0, 0}, ys)
