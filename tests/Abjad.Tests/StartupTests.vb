@@ -85,4 +85,24 @@ Public Class StartupTests
                  CloseTab()
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub MouseClickDictionaryShowsTheWordsMeanings()
+        OnUi(Sub()
+                 Dim was = Main.btnmouseclickdict.Checked
+                 Main.btnmouseclickdict.Checked = True
+                 Dim rtb = NewEditor()
+                 rtb.Text = "پانی بہتا ہے"
+                 Dim p = rtb.GetPositionFromCharIndex(1)
+                 GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0)})
+                 GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {EventArgs.Empty})
+                 Main.btnmouseclickdict.Checked = was
+                 Dim popup = Abjad.My.MyProject.Forms.frmdict
+                 Assert.True(popup.Visible)
+                 Assert.Equal("پانی1", popup.TabControl1.TabPages(0).Text)
+                 Assert.Contains("جل", popup.TabControl1.TabPages(0).Controls(0).Text)
+                 popup.Hide()
+                 CloseTab()
+             End Sub)
+    End Sub
 End Class
