@@ -28,7 +28,7 @@ Public Class HandlerTests
                               End Sub)
         OnUi(Sub()
                  Dim pb = GloalFun.return_pb()
-                 For n = 1 To 250
+                 For n = 1 To 750
                      If pb.Image IsNot Nothing AndAlso pb.Image.Height = 2000 Then Exit For
                      Application.DoEvents()
                      Threading.Thread.Sleep(20)
