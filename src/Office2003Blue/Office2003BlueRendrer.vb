@@ -5,6 +5,11 @@ Public Class Office2003BlueRendrer
         MyBase.New(New Office2003Blue())
     End Sub
 
+    ''' <summary>Lets another theme draw its strips with its own colour table and this renderer's text.</summary>
+    Protected Sub New(ByVal table As ProfessionalColorTable)
+        MyBase.New(table)
+    End Sub
+
     Protected Overrides Sub OnRenderItemText(ByVal e As ToolStripItemTextRenderEventArgs)
         Dim format As New StringFormat()
         Dim RightToLeft As Boolean = ((e.TextFormat And TextFormatFlags.RightToLeft) = TextFormatFlags.RightToLeft)

@@ -1,42 +1,12 @@
 Namespace OfficeClassic
+''' <summary>
+''' The tool-strip renderer of the Silver Black theme: the OfficeClassic colours, with the
+''' right-to-left-aware item text of the Office2003Blue renderer.
+''' </summary>
 Public Class OfficeClassicRendrer
-    Inherits ToolStripProfessionalRenderer
+    Inherits Office2003Blue.Office2003BlueRendrer
     Public Sub New()
         MyBase.New(New OfficeClassic())
-    End Sub
-
-    Protected Overrides Sub OnRenderItemText(ByVal e As ToolStripItemTextRenderEventArgs)
-        Dim format As New StringFormat()
-        Dim RightToLeft As Boolean = ((e.TextFormat And TextFormatFlags.RightToLeft) = TextFormatFlags.RightToLeft)
-
-        If RightToLeft Then
-            format.FormatFlags = StringFormatFlags.DirectionRightToLeft
-
-            ' Bit 2 is TextFormatFlags.Right. DirectionRightToLeft mirrors Near and Far, so the
-            ' bit is flipped first: right-aligned text then stays Near, the right edge, and
-            ' left-aligned text goes Far.
-            If (e.TextFormat And 2) = 2 Then
-                e.TextFormat -= 2
-            Else
-                e.TextFormat += 2
-            End If
-        End If
-
-        If (e.TextFormat And TextFormatFlags.Right) = TextFormatFlags.Right Then
-            format.Alignment = StringAlignment.Far
-        End If
-
-        ' Otherwise "&" marks the underlined hotkey.
-        If (e.TextFormat And TextFormatFlags.HidePrefix) = TextFormatFlags.HidePrefix Then
-            format.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Hide
-        Else
-            format.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Show
-        End If
-
-        Using brush As New SolidBrush(e.TextColor)
-
-            e.Graphics.DrawString(e.Text, e.TextFont, brush, CType(e.TextRectangle, RectangleF), format)
-        End Using
     End Sub
 End Class
 End Namespace
