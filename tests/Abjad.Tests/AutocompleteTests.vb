@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>
@@ -11,8 +10,7 @@ Public Class AutocompleteTests
 
     ' A key as the keyboard sends it to the box: WM_KEYDOWN, then WM_CHAR for a typed character.
     Private Shared Sub Send(box As Control, msg As Integer, code As Integer)
-        Dim m = Message.Create(box.Handle, msg, New IntPtr(code), IntPtr.Zero)
-        box.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {m})
+        Raise(box, GetType(Control), "WndProc", Message.Create(box.Handle, msg, New IntPtr(code), IntPtr.Zero))
     End Sub
 
     ''' <summary>Types the keys, then pauses past the menu's AppearInterval; returns the list that opened, if any.</summary>

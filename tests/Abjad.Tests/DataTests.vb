@@ -1,13 +1,7 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>The data files shipped beside the exe, read by their jobs, and the slips mended on the way (issue 14).</summary>
 Public Class DataTests
-
-    Private Shared Sub Raise(target As Object, type As Type, name As String, e As EventArgs)
-        Dim m = type.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        m.Invoke(target, If(m.GetParameters().Length = 2, {target, e}, {e}))
-    End Sub
 
     Private Shared ReadOnly Hover As New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)
 
@@ -52,7 +46,7 @@ Public Class DataTests
     <Fact>
     Public Sub SelectedTextRuleWrapsTheSelection()
         OnUi(Sub()
-                 Raise(Main, GetType(frmMain), "SelectedTextToolStripMenuItem_MouseEnter", Nothing)
+                 Raise(Main, GetType(frmMain), "SelectedTextToolStripMenuItem_MouseEnter", Main, EventArgs.Empty)
                  Dim rtb = StartupTests.NewEditor()
                  rtb.Text = "one two"
                  rtb.Select(4, 3)
@@ -69,7 +63,7 @@ Public Class DataTests
                  Dim rtb = StartupTests.NewEditor()
                  If Directory.Exists(tmp) Then Directory.Delete(tmp, True)
                  Dim timer As New Windows.Forms.Timer With {.Tag = rtb.Tag}
-                 GetType(frmMain).GetMethod("MyTabTimer_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, {timer, EventArgs.Empty})
+                 Raise(Main, GetType(frmMain), "MyTabTimer_Tick", timer, EventArgs.Empty)
                  Assert.Single(Directory.GetFiles(tmp, "*" & rtb.Tag & ".rtf.tmp"))
                  StartupTests.CloseTab()
              End Sub)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>
@@ -25,11 +24,6 @@ Public Class EditorFormatTests
                                 End Try
                             End Sub
         If answer Is Nothing Then OnUi(run) Else OnUi(answer, run)
-    End Sub
-
-    ''' <summary>Calls a non-public method, as the control or the form's event wiring would.</summary>
-    Private Shared Sub Raise(target As Object, type As Type, name As String, ParamArray args() As Object)
-        type.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 
     Private Shared Sub PickFont(combo As RibbonComboBox, handler As String, text As String)

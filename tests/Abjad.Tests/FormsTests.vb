@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>
@@ -35,11 +34,6 @@ Public Class FormsTests
     Private Shared Function Lines(ParamArray parts() As String) As String()
         Return File.ReadAllLines(Path.Combine(parts))
     End Function
-
-    ''' <summary>Calls a protected On... event raiser, as the control does on user input.</summary>
-    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
 
     ''' <summary>An answer that closes each message box with OK and counts it.</summary>
     Private Shared Function Counting(shown As List(Of String)) As Action(Of Form)
@@ -81,7 +75,7 @@ Public Class FormsTests
                 frm.btnadd.PerformClick()
                 Assert.Equal({"Local Feed" & vbTab & feed}, File.ReadAllLines(rss))
 
-                Raise(Main.btnRssNews, "OnMouseEnter", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+                Raise(Main.btnRssNews, GetType(RibbonItem), "OnMouseEnter", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
                 Dim item = Main.btnRssNews.DropDownItems.OfType(Of RibbonButton)().Single()
                 Assert.Equal("Local Feed", item.Text)
                 Dim before = Main.FATabS.SelectedItem
@@ -118,12 +112,12 @@ Public Class FormsTests
                 Assert.True(frm.Visible)
                 frm.lstshortcuts.Items("NewMenuItemSC").Selected = True
                 ' A letter alone is no menu shortcut: refused, the old keys stay.
-                Raise(frm.txtkeys, "OnKeyDown", New KeyEventArgs(Keys.N))
+                Raise(frm.txtkeys, GetType(Control), "OnKeyDown", New KeyEventArgs(Keys.N))
                 frm.btnset.PerformClick()
                 Assert.Single(shown)
                 Assert.Equal(original, frm.lstshortcuts.Items("NewMenuItemSC").Tag)
 
-                Raise(frm.txtkeys, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.F7))
+                Raise(frm.txtkeys, GetType(Control), "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.F7))
                 frm.btnset.PerformClick()
                 frm.btnsave.PerformClick()
                 Assert.False(frm.Visible)
@@ -200,17 +194,17 @@ Public Class FormsTests
                     ' stand-in does not yet put its tabs on the main window.
                     Dim handle = explorer.lstfiles.Handle
                     explorer.txtpath.Text = Path.Combine(folder, "explore")
-                    Raise(explorer.txtpath, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                    Raise(explorer.txtpath, GetType(Control), "OnKeyDown", New KeyEventArgs(Keys.Enter))
                     Assert.Equal({"sub", "note.txt"}, explorer.lstfiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
 
                     explorer.lstfiles.Items(0).Selected = True
-                    Raise(explorer.lstfiles, "OnItemActivate", EventArgs.Empty)
+                    Raise(explorer.lstfiles, GetType(ListView), "OnItemActivate", EventArgs.Empty)
                     Assert.Empty(explorer.lstfiles.Items)
                     explorer.btnup.PerformClick()
                     Assert.Equal(2, explorer.lstfiles.Items.Count)
 
                     explorer.lstfiles.Items(1).Selected = True
-                    Raise(explorer.lstfiles, "OnItemActivate", EventArgs.Empty)
+                    Raise(explorer.lstfiles, GetType(ListView), "OnItemActivate", EventArgs.Empty)
                     opened = Main.FATabS.SelectedItem
                     Assert.NotSame(explorerTab, opened)
                     Assert.Equal(note, opened.Tag)

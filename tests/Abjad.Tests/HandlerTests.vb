@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>frmMain's other events (issue 11): image-tab menu, drop, resize, help, short-cut text, tray.</summary>
@@ -11,10 +10,6 @@ Public Class HandlerTests
                    f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
     End Function
-
-    Private Shared Sub Raise(name As String, e As EventArgs)
-        GetType(Form).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main, {e})
-    End Sub
 
     <Fact>
     Public Sub ImageTabOpensZoomsAndScrollsAPicture()
@@ -55,9 +50,9 @@ Public Class HandlerTests
                  Dim data As New DataObject(DataFormats.FileDrop, New String() {txt})
                  Assert.True(Main.AllowDrop AndAlso Main.FATabS.AllowDrop AndAlso Main.Ribbon1.AllowDrop)
                  Dim enter As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-                 Raise("OnDragEnter", enter)
+                 Raise(Main, GetType(Control), "OnDragEnter", enter)
                  Assert.Equal(DragDropEffects.Copy, enter.Effect)
-                 Raise("OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
+                 Raise(Main, GetType(Control), "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
                  Assert.Equal(txt, Main.FATabS.SelectedItem.Tag)
                  Assert.Equal("dropped text", GloalFun.return_rtb().Text)
                  StartupTests.CloseTab()
@@ -122,7 +117,7 @@ Public Class HandlerTests
     <Fact>
     Public Sub AutocompletePanelLauncherOpensTheAutocompleteSettings()
         OnUi(Sub()
-                 GetType(RibbonPanel).GetMethod("OnButtonMoreClick", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Main.pamelautocomplete, {EventArgs.Empty})
+                 Raise(Main.pamelautocomplete, GetType(RibbonPanel), "OnButtonMoreClick", EventArgs.Empty)
                  Dim f = Application.OpenForms.OfType(Of frmAutocomplete)().Single()
                  f.Close()
              End Sub)

@@ -24,8 +24,7 @@ Public Class KeyboardTests
     ''' menu with the key as SourceControl, then picks the menu item.
     ''' </summary>
     Private Shared Sub PickFromKeyMenu(btn As Button, item As Integer)
-        Dim m = Message.Create(btn.Handle, &H7B, btn.Handle, New IntPtr(-1))
-        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {m})
+        Raise(btn, GetType(Control), "WndProc", Message.Create(btn.Handle, &H7B, btn.Handle, New IntPtr(-1)))
         btn.ContextMenuStrip.Items(item).PerformClick()
         btn.ContextMenuStrip.Close()
     End Sub

@@ -1,17 +1,11 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>
 ''' The ribbon behaviour frmMain rests on, driven through the ribbon's own item controls as the pointer drives them.
 ''' </summary>
 Public Class RibbonTests
-    ' Raises a protected Control event method (OnMouseEnter, OnMouseClick, ...) as a pointer would.
-    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub Click(c As Control, p As Point)
-        Raise(c, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
+        Raise(c, GetType(Control), "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
     End Sub
 
     Private Shared Function ViewOf(item As RibbonItem) As ItemView
@@ -51,7 +45,7 @@ Public Class RibbonTests
     Public Sub HoverFillsADropDownBeforeItOpensAndTheOpenDropDownShowsTheItems()
         OnUi(Sub()
                  Dim view = ViewOf(Main.btnnumbers)
-                 Raise(view, "OnMouseEnter", EventArgs.Empty)
+                 Raise(view, GetType(Control), "OnMouseEnter", EventArgs.Empty)
                  Assert.True(Main.btnnumbers.Selected)
                  Click(view, New Point(3, 3))
                  Try
@@ -62,7 +56,7 @@ Public Class RibbonTests
                      Assert.Equal("None", view.DropDown.Items(1).Text)
                  Finally
                      view.DropDown.Close()
-                     Raise(view, "OnMouseLeave", EventArgs.Empty)
+                     Raise(view, GetType(Control), "OnMouseLeave", EventArgs.Empty)
                  End Try
                  Assert.False(Main.btnnumbers.Selected)
              End Sub)
@@ -76,7 +70,7 @@ Public Class RibbonTests
                  Dim handler As RibbonItemEventHandler = Sub(s, e) seen = Main.cbofontsize.TextBoxText
                  AddHandler Main.cbofontsize.DropDownItemClicked, handler
                  Try
-                     Raise(view, "OnMouseEnter", EventArgs.Empty)
+                     Raise(view, GetType(Control), "OnMouseEnter", EventArgs.Empty)
                      Click(view, New Point(view.Width - 3, 5))
                      Dim list = DirectCast(DirectCast(view.DropDown.Items(0), ToolStripControlHost).Control, ListBox)
                      Dim i = list.Items.IndexOf("12")
@@ -86,7 +80,7 @@ Public Class RibbonTests
                      Assert.Equal("12", view.Controls.OfType(Of TextBox)().Single().Text)
                  Finally
                      RemoveHandler Main.cbofontsize.DropDownItemClicked, handler
-                     Raise(view, "OnMouseLeave", EventArgs.Empty)
+                     Raise(view, GetType(Control), "OnMouseLeave", EventArgs.Empty)
                      Main.cbofontsize.TextBoxText = ""
                  End Try
              End Sub)

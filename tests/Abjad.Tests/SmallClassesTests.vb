@@ -1,13 +1,6 @@
-Imports System.Reflection
 Imports Abjad
 
 Public Class SmallClassesTests
-    ''' <summary>Raises a control's or tool-strip item's event as the mouse would, through its On... method.</summary>
-    Private Shared Sub Raise(target As Object, onMethod As String, e As EventArgs)
-        Dim m = target.GetType().GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing)
-        m.Invoke(target, {e})
-    End Sub
-
     ''' <summary>
     ''' Puts the mouse on the first word of a new tab's editor, opens the editor menu and hovers the
     ''' named dictionary's item; returns that item's tooltip and the meanings it lists.
@@ -21,10 +14,10 @@ Public Class SmallClassesTests
                             Dim rtb = tab.Controls.OfType(Of ExtendedRichTextBox)().First()
                             rtb.Text = text
                             Dim p = rtb.GetPositionFromCharIndex(1)
-                            Raise(rtb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
+                            Raise(rtb, GetType(Control), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
                             Main.EeditorCMS.Show(rtb, p)
                             Dim item = Main.EeditorCMS.Items.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text.StartsWith(dictName))
-                            Raise(item, "OnMouseEnter", EventArgs.Empty)
+                            Raise(item, GetType(ToolStripItem), "OnMouseEnter", EventArgs.Empty)
                             Return Tuple.Create(item.ToolTipText, item.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text).ToArray())
                         Finally
                             Main.EeditorCMS.Close()

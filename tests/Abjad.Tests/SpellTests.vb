@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 Public Class SpellTests
@@ -48,7 +47,7 @@ Public Class SpellTests
                                  Main.btnurduspell.Checked = True
                                  Try
                                      Dim at = rtb.GetPositionFromCharIndex(rtb.Text.IndexOf("کتابب") + 2)
-                                     GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(MouseButtons.None, 0, at.X, at.Y, 0)})
+                                     Raise(rtb, GetType(Control), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, at.X, at.Y, 0))
                                      Main.EeditorCMS.Show(rtb, at)
                                      items = Main.SpellCheckMenuitem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToList()
                                      Main.SpellCheckMenuitem.DropDownItems(items.Count - 1).PerformClick()
@@ -124,8 +123,7 @@ Public Class SpellTests
         Try
             OnUi(Sub()
                      Main.btnurduspell.DropDownItems.Clear()
-                     GetType(System.Windows.Forms.RibbonItem).GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).
-                         Invoke(Main.btnurduspell, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)})
+                     Raise(Main.btnurduspell, GetType(System.Windows.Forms.RibbonItem), "OnMouseEnter", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
                      Dim names = Main.btnurduspell.DropDownItems.Select(Function(i) i.Text).ToList()
                      Assert.Contains("Urdu", names)
                      CType(Main.btnurduspell.DropDownItems(names.IndexOf("Tryout")), System.Windows.Forms.RibbonButton).PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 
 ''' <summary>frmMain's start-up and its editor handlers (issue 10).</summary>
@@ -6,10 +5,8 @@ Public Class StartupTests
 
     ''' <summary>Sends each character to the box as a typed key (WM_CHAR), as the keyboard does.</summary>
     Friend Shared Sub TypeKeys(box As Control, keys As String)
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each ch In keys
-            Dim m = Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
-            wndProc.Invoke(box, New Object() {m})
+            Raise(box, GetType(Control), "WndProc", Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero))
         Next
     End Sub
 
@@ -72,12 +69,9 @@ Public Class StartupTests
         OnUi(Sub()
                  Dim rtb = NewEditor()
                  Main.btnimagetool.PerformClick()
-                 Dim raise = Sub(name As String, b As MouseButtons, x As Integer, y As Integer)
-                                 GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(b, 1, x, y, 0)})
-                             End Sub
-                 raise("OnMouseDown", MouseButtons.Left, 5, 5)
-                 raise("OnMouseMove", MouseButtons.Left, 60, 40)
-                 raise("OnMouseUp", MouseButtons.Left, 60, 40)
+                 Raise(rtb, GetType(Control), "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                 Raise(rtb, GetType(Control), "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
+                 Raise(rtb, GetType(Control), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
                  Assert.True(Main.CMSimagetool.Visible)
                  Assert.Equal(New Size(55, 35), EditorFunctions.cropBitmap.Size)
                  Main.CMSimagetool.Close()
@@ -94,8 +88,8 @@ Public Class StartupTests
                  Dim rtb = NewEditor()
                  rtb.Text = "پانی بہتا ہے"
                  Dim p = rtb.GetPositionFromCharIndex(1)
-                 GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0)})
-                 GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtb, {EventArgs.Empty})
+                 Raise(rtb, GetType(Control), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y + 2, 0))
+                 Raise(rtb, GetType(Control), "OnClick", EventArgs.Empty)
                  Main.btnmouseclickdict.Checked = was
                  Dim popup = Abjad.My.MyProject.Forms.frmdict
                  Assert.True(popup.Visible)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Abjad
 Imports FarsiLibrary.Win
 
@@ -19,7 +18,7 @@ Public Class TabStripTests
 
     ' Mouse input as the strip receives it (its protected On... handlers).
     Private Shared Sub Mouse(handler As String, e As EventArgs)
-        GetType(FATabStrip).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.FATabS, New Object() {e})
+        Raise(Main.FATabS, GetType(FATabStrip), handler, e)
     End Sub
 
     <Fact>

@@ -61,6 +61,14 @@ Public Module Ui
         File.Delete(Path.Combine(Application.StartupPath, "tmp", "tmp.tmp"))
     End Sub
 
+    ''' <summary>
+    ''' Calls a non-public method that type declares or inherits (a control's On... event raiser, WndProc,
+    ''' or a form's handler) on target, as the control's input or the form's event wiring would.
+    ''' </summary>
+    Public Sub Raise(target As Object, type As Type, name As String, ParamArray args() As Object)
+        type.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
+    End Sub
+
     ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
     Public Sub OnUi(action As Action)
         Dim f = Main
