@@ -759,6 +759,9 @@ nextfile:
     End Sub
 
     Public Sub keep_font(ByVal rtb As Object)
+        ' Reading Handle creates the hidden Keep1's window, as RichEdit does on first use; Mono's box
+        ' selects its whole text only once that window exists.
+        Dim keepHandle As IntPtr = frmMain.Keep1.Handle
         frmMain.Keep1.Rtf = ""
         ' Keep1 holds the formatted copy of the selection that give_font later applies. It is
         ' emptied first so no earlier copy remains.
@@ -766,9 +769,11 @@ nextfile:
     End Sub
 
     Public Sub give_font(ByVal rtb As Object)
-        ' The target's plain text is put into Keep1 so it takes Keep1's formatting, and the result
-        ' then replaces the target selection.
-        frmMain.Keep1.Text = rtb.selectedtext
+        ' The target's plain text replaces all of Keep1's text as a selection, so it takes Keep1's
+        ' formatting (Mono's box resets the format when Text is set), and the result then replaces
+        ' the target selection.
+        frmMain.Keep1.SelectAll()
+        frmMain.Keep1.SelectedText = rtb.selectedtext
         frmMain.Keep1.SelectAll()
         rtb.SelectedRtf = frmMain.Keep1.SelectedRtf
     End Sub

@@ -4,9 +4,9 @@
 ''' </summary>
 Public Class frmDictadder
     Private Sub rtburdumean_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdumean.KeyPress
-        ' Backspace is left unconverted so deleting still works; every other key, Enter included,
-        ' goes through the mapping.
-        If e.KeyChar <> vbBack Then
+        ' Backspace, Enter and the other control keys pass through unchanged, so deleting and new
+        ' lines still work; every other key goes through the mapping.
+        If Not Char.IsControl(e.KeyChar) Then
             ' Setting KeyChar makes the box insert the mapped letter instead of the typed key;
             ' ChrW(AscW(...)) keeps a single character.
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
@@ -74,31 +74,31 @@ Public Class frmDictadder
     End Sub
 
     Private Sub rtburduword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburduword.KeyPress
-        If e.KeyChar <> vbBack Then
+        If Not Char.IsControl(e.KeyChar) Then
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdupron_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdupron.KeyPress
-        If e.KeyChar <> vbBack Then
+        If Not Char.IsControl(e.KeyChar) Then
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdumurak_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdumurak.KeyPress
-        If e.KeyChar <> vbBack Then
+        If Not Char.IsControl(e.KeyChar) Then
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdulang_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdulang.KeyPress
-        If e.KeyChar <> vbBack Then
+        If Not Char.IsControl(e.KeyChar) Then
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub
 
     Private Sub rtburdumutra_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtburdumutra.KeyPress
-        If e.KeyChar <> vbBack Then
+        If Not Char.IsControl(e.KeyChar) Then
             e.KeyChar = ChrW(AscW(Ascii2Urdu.AsciiToUrdu(AscW(e.KeyChar))))
         End If
     End Sub

@@ -7,9 +7,13 @@ Public Class frmDropBasket
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer ticks every millisecond and hides both carets again each time, so the drop
-        ' targets never show a text cursor.
-        HideCaret(RichTextBox1.Handle)
-        HideCaret(RichTextBox2.Handle)
+        ' targets never show a text cursor. Where user32 is missing (Mono on Linux) the calls throw
+        ' and the carets stay.
+        Try
+            HideCaret(RichTextBox1.Handle)
+            HideCaret(RichTextBox2.Handle)
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub HideDropBasketToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HideDropBasketToolStripMenuItem.Click

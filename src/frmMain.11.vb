@@ -609,9 +609,9 @@ Partial Public Class frmMain
         Dim myflag As Boolean = Check_rtb2()
         If myflag = True Then
             ' Input that passes IsNumeric is rounded by CInt (2.5 becomes 2), and values outside
-            ' the Integer range make CInt throw. The column is always 0.
+            ' the Integer range make CInt throw. Line 1 is index 0; the column is always 0.
             If IsNumeric(ToolStripTextBox1.Text) Then
-                EditorFunctions.GoToLineAndColumn(return_rtb, CInt(ToolStripTextBox1.Text), 0)
+                EditorFunctions.GoToLineAndColumn(return_rtb, CInt(ToolStripTextBox1.Text) - 1, 0)
             End If
         End If
     End Sub

@@ -155,15 +155,15 @@ Partial Public Class frmMain
 
             CMSimagetool.RightToLeft = Windows.Forms.RightToLeft.No
 
-            If My.Application.CommandLineArgs.Count > 0 Then
-                For Each arg In My.Application.CommandLineArgs
-                    open_File(return_rtb, arg)
-                Next
-            End If
             return_rtb.text = "ابجد کو ڈاؤنلوڈ کرنے کا شکریہ۔ یہ عارضی اشاعت ہے، اس میں خامیاں ہو سکتی ہیں۔ ابجد کو مزید بہتر بنانے کے لیے ان خامیوں کی رپورٹ کریں۔ "
             ' The note about installing the font is added only when UrduLink is not found.
             If font_exist("UrduLink") = False Then
                 return_rtb.appendtext(vbCrLf & "یہ ابجد کا پورٹ ایبل ورژن ہے اس کو انسٹال کرنے کی ضرورت نہیں۔ اس میں عارضی طور پر اردو لنک فونٹ استعمال کیا گیا ہے جو اس اشاعت کے نسخے میں شامل ہے۔ برائے مہربانی پہلے فانٹ کو انسٹال کریں اور سافٹ وئیر کو دوبارہ چلائیں۔ فانٹ انسٹال کرنے لیے UrduLink.ttf فائل کو ""C:\Windows\Fonts"" کے فولڈر میں کاپی کر دیں۔")
+            End If
+            If My.Application.CommandLineArgs.Count > 0 Then
+                For Each arg In My.Application.CommandLineArgs
+                    open_File(return_rtb, arg)
+                Next
             End If
             ' The handle SetClipboardViewer returns is the next viewer in the clipboard chain,
             ' kept in nextClipboardViewer. Where user32 is missing (Mono on Linux) the call throws:

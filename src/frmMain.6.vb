@@ -514,6 +514,11 @@ Partial Public Class frmMain
                 Catch ex As Exception
                 End Try
             End If
+            ' With the format painter on, the selection made with the mouse takes the kept format.
+            If btnformat.Checked = True AndAlso return_rtb.SelectionLength > 0 Then
+                give_font(return_rtb())
+                btnformat.Checked = False
+            End If
         End If
 
     End Sub

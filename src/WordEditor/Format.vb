@@ -26,11 +26,53 @@ Namespace WordEditor
             End Set
         End Property
 
+        Private Const EM_SETPARAFORMAT As Integer = &H447
+        Private Const PFM_LINESPACING As Integer = &H100
+
+        ''' <summary>RichEdit's PARAFORMAT2 (188 bytes); only its mask and line-spacing rule are set here.</summary>
+        Private Structure PARAFORMAT2
+            Public cbSize As Integer
+            Public dwMask As Integer
+            Public wNumbering As Short
+            Public wEffects As Short
+            Public dxStartIndent As Integer
+            Public dxRightIndent As Integer
+            Public dxOffset As Integer
+            Public wAlignment As Short
+            Public cTabCount As Short
+            <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=32)> Public rgxTabs() As Integer
+            Public dySpaceBefore As Integer
+            Public dySpaceAfter As Integer
+            Public dyLineSpacing As Integer
+            Public sStyle As Short
+            Public bLineSpacingRule As Byte
+            Public bOutlineLevel As Byte
+            Public wShadingWeight As Short
+            Public wShadingStyle As Short
+            Public wNumberingStart As Short
+            Public wNumberingStyle As Short
+            Public wNumberingTab As Short
+            Public wBorderSpace As Short
+            Public wBorderWidth As Short
+            Public wBorders As Short
+        End Structure
+
+        Private Declare Function SendMessage Lib "user32.dll" Alias "SendMessageW" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByRef lParam As PARAFORMAT2) As IntPtr
+
         ''' <summary>
-        ''' Line spacing is set by RichEdit's paragraph format message alone: the managed RichTextBox
-        ''' has no form of it, and Mono's box lays every line at its font's height, so nothing changes.
+        ''' Sets the selection's line-spacing rule (Single, OneAndHalf or Double) with RichEdit's
+        ''' paragraph format message. Where user32 is missing (Mono on Linux) the call throws and
+        ''' the spacing stays as it was.
         ''' </summary>
         Public Sub SetSelectionLineSpacing(spacing As Integer)
+            Dim pf As New PARAFORMAT2
+            pf.cbSize = Runtime.InteropServices.Marshal.SizeOf(pf)
+            pf.dwMask = PFM_LINESPACING
+            pf.bLineSpacingRule = CByte(spacing)
+            Try
+                SendMessage(box.Handle, EM_SETPARAFORMAT, 0, pf)
+            Catch ex As Exception
+            End Try
         End Sub
     End Class
 End Namespace

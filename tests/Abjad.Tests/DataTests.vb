@@ -112,16 +112,21 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub TextDroppedOnTheBasketOpensOneTab()
+    Public Sub BasketOpensFromTheRibbonAndTextDroppedOnItOpensOneTab()
         OnUi(Sub()
-                 Dim basket As New frmDropBasket
-                 basket.Timer1.Enabled = False
-                 Dim before = Main.FATabS.Items.Count
-                 basket.RichTextBox1.Text = "basket text"
-                 Assert.Equal(before + 1, Main.FATabS.Items.Count)
-                 Assert.Equal("basket text", GloalFun.return_rtb().Text)
-                 basket.Dispose()
-                 StartupTests.CloseTab()
+                 Main.btnbasket.PerformClick()
+                 Dim basket = Abjad.My.MyProject.Forms.frmDropBasket
+                 Try
+                     ' The caret-hiding timer ticks while the basket is open (user32 is missing here).
+                     Raise(basket, GetType(frmDropBasket), "Timer1_Tick", basket.Timer1, EventArgs.Empty)
+                     Dim before = Main.FATabS.Items.Count
+                     basket.RichTextBox1.Text = "basket text"
+                     Assert.Equal(before + 1, Main.FATabS.Items.Count)
+                     Assert.Equal("basket text", GloalFun.return_rtb().Text)
+                     StartupTests.CloseTab()
+                 Finally
+                     Main.btnbasket.PerformClick()
+                 End Try
              End Sub)
     End Sub
 End Class

@@ -52,6 +52,29 @@ Public Class EditorFormatTests
     End Sub
 
     <Fact>
+    Public Sub FormatPainterGivesTheKeptFormatToTheNextMouseSelection()
+        WithEditor("alpha beta gamma", Sub(box)
+                                           box.Select(6, 4)
+                                           box.SelectionFont = New Font(Serif, 12, FontStyle.Bold Or FontStyle.Italic)
+                                           Main.btnformat.PerformClick()
+                                           box.Select(11, 5)
+                                           Raise(box, GetType(Control), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                           Assert.Equal("alpha beta gamma", box.Text)
+                                           Assert.Equal(FontStyle.Bold Or FontStyle.Italic, FontAt(box, 11, 5).Style)
+                                           Assert.False(Main.btnformat.Checked)
+                                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GoToLineOneIsTheFirstLine()
+        WithEditor("one" & vbLf & "two" & vbLf & "three", Sub(box)
+                                                              Main.ToolStripTextBox1.Text = "2"
+                                                              Main.LinesStatusBarItem.PerformClick()
+                                                              Assert.Equal(4, box.SelectionStart)
+                                                          End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UnderlineDropDownUnderlinesEachRunAndNoneTakesItOff()
         WithEditor("one two", Sub(box)
                                   box.Select(0, 3)

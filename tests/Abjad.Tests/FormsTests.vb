@@ -288,6 +288,19 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub EnterInTheAddWordFormStartsANewMeaningLine()
+        OnUi(Sub()
+            Dim adder = Abjad.My.MyProject.Forms.frmDictadder
+            adder.Show()
+            adder.rtburdumean.Text = ""
+            StartupTests.TypeKeys(adder.rtburdumean, "a" & vbCr & "s")
+            Assert.Equal("ا" & vbLf & "س", adder.rtburdumean.Text)
+            Assert.Equal("ا, س", adder.join_lines(adder.rtburdumean))
+            adder.Close()
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UrduEntriesGoOnlyToAnUrduDictionaryWithAllTheirFields()
         WithData(Sub(folder)
             File.WriteAllText(EnableDictsPath & "English.txt", EnglishDict)

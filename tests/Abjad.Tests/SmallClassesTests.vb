@@ -3,9 +3,9 @@ Imports Abjad
 Public Class SmallClassesTests
     ''' <summary>
     ''' Puts the mouse on the first word of a new tab's editor, opens the editor menu and hovers the
-    ''' named dictionary's item; returns that item's tooltip and the meanings it lists.
+    ''' named dictionary's item; returns that item, filled with the meanings (or the field menus) it lists.
     ''' </summary>
-    Private Shared Function HoverDictionary(text As String, dictName As String) As Tuple(Of String, String())
+    Private Shared Function HoverDictionary(text As String, dictName As String) As ToolStripMenuItem
         Return OnUi(Function()
                         Dim was = Main.FATabS.SelectedItem
                         Main.New_TAB()
@@ -18,7 +18,7 @@ Public Class SmallClassesTests
                             Main.EeditorCMS.Show(rtb, p)
                             Dim item = Main.EeditorCMS.Items.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text.StartsWith(dictName))
                             Raise(item, GetType(ToolStripItem), "OnMouseEnter", EventArgs.Empty)
-                            Return Tuple.Create(item.ToolTipText, item.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text).ToArray())
+                            Return item
                         Finally
                             Main.EeditorCMS.Close()
                             Main.FATabS.RemoveTab(tab)
@@ -28,16 +28,19 @@ Public Class SmallClassesTests
     End Function
 
     <Fact>
-    Public Sub EditorMenuListsTheMeaningsOfTheWordUnderTheMouse()
+    Public Sub EditorMenuListsTheMeaningsOfTheWordUnderTheMouseByField()
+        ' The shipped Urdu dictionary has the fields the Urdu tabs of the word forms write.
+        Assert.EndsWith("Urdu.txt", frmDictadder.find_dict(False, 6))
         Dim found = HoverDictionary("پانی بہتا ہے", "Urdu")
-        Assert.Equal({"آب", "جل", "نیر"}, found.Item2)
+        Dim synonyms = found.DropDownItems.OfType(Of ToolStripMenuItem)().Single(Function(m) m.Text = "مترادفات")
+        Assert.Equal({"آب", "جل", "نیر"}, synonyms.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text))
     End Sub
 
     <Fact>
     Public Sub EnglishPluralIsLookedUpAsItsSingular()
         Dim found = HoverDictionary("knives", "English")
-        Assert.Equal("Found Word Plural", found.Item1)
-        Assert.Equal({"چھری", "چاقو"}, found.Item2)
+        Assert.Equal("Found Word Plural", found.ToolTipText)
+        Assert.Equal({"چھری", "چاقو"}, found.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text))
     End Sub
 
     ''' <summary>The bytes of an InPage file: a header, the text block, and other data after it.</summary>
