@@ -91,18 +91,18 @@ Public Class Converter
 
     'Main convert function of South Asia
     Private Function SouthAsianStyle()
-        Dim Stream As String = Amount.ToString
+        Dim Stream As String = Amount.ToString.TrimStart("-"c)
         Dim NumberArray() As Integer
         Dim Code As String = String.Empty
         Dim SingleDigit As Integer = 0
         Dim HigherDigit As String = String.Empty
         Dim Startindex As Integer = 0
-        Dim NumberString As String = String.Empty
+        Dim NumberString As String = If(Amount < 0, "Minus ", String.Empty)
         Dim Devider As String = String.Empty
         Dim HigherDigitIndex As Integer = 0
         Dim TenthDigit As Integer
 
-        ' Expects a non-negative amount, since every character of the string is parsed as a digit.
+        ' The sign is kept out of the string, since every character of it is parsed as a digit.
         If Amount = 0 Then
             Return "Zero"
         ElseIf Stream.Length > 15 Then
@@ -148,13 +148,13 @@ Public Class Converter
 
     'Main convert function of Urdu
     Private Function UrduStyle() As String
-        Dim Stream As String = Amount.ToString
+        Dim Stream As String = Amount.ToString.TrimStart("-"c)
         Dim NumberArray() As Integer
         Dim Code As String = String.Empty
         Dim SingleDigit As Integer = 0
         Dim HigherDigit As String = String.Empty
         Dim Startindex As Integer = 0
-        Dim NumberString As String = String.Empty
+        Dim NumberString As String = If(Amount < 0, "منفی ", String.Empty)
         Dim Devider As String = String.Empty
         Dim HigherDigitIndex As Integer = 0
         Dim TenthDigit As Integer
