@@ -282,7 +282,7 @@ Public tmpword As String
                 If savefile.FilterIndex = 2 Then
                     If Not LCase(savefile.FileName).EndsWith(LCase(".txt")) Then
                         savefile.FileName = savefile.FileName & ".txt"
-                        tit = savefile.FileName
+                        tit = System.IO.Path.GetFileName(savefile.FileName)
                     End If
                     If Not tabstrip.SelectedItem.Title.Contains("|") Then
 
@@ -316,8 +316,8 @@ Public tmpword As String
                     End If
                     rtb.Modified = False
 
-                    If p.EndsWith("*") Then
-                        tabstrip.SelectedItem.Title = p.Substring(0, p.Length - 1)
+                    If tabstrip.SelectedItem.Title.EndsWith("*") Then
+                        tabstrip.SelectedItem.Title = tabstrip.SelectedItem.Title.Substring(0, tabstrip.SelectedItem.Title.Length - 1)
                     End If
                 End If
                 ' This is not an ElseIf, but after the text branch the name always ends in ".txt",
@@ -338,8 +338,8 @@ Public tmpword As String
                     End If
                     rtb.Modified = False
 
-                    If p.EndsWith("*") Then
-                        tabstrip.SelectedItem.Title = p.Substring(0, p.Length - 1)
+                    If tabstrip.SelectedItem.Title.EndsWith("*") Then
+                        tabstrip.SelectedItem.Title = tabstrip.SelectedItem.Title.Substring(0, tabstrip.SelectedItem.Title.Length - 1)
                     End If
 
                 End If
@@ -687,18 +687,19 @@ nextfile:
             ' Call ShowDialog
             If x.ShowDialog() = DialogResult.OK Then
                 Dim picture As String = x.FileName
-                Dim pic As New System.Drawing.Bitmap(picture)
+                Using pic As New System.Drawing.Bitmap(picture)
 
-                ' The picture is inserted by pasting through the clipboard, so it replaces
-                ' whatever the clipboard held. If the box cannot paste a bitmap, nothing is
-                ' inserted.
-                System.Windows.Forms.Clipboard.SetImage(pic)
+                    ' The picture is inserted by pasting through the clipboard, so it replaces
+                    ' whatever the clipboard held. If the box cannot paste a bitmap, nothing is
+                    ' inserted.
+                    System.Windows.Forms.Clipboard.SetImage(pic)
 
-                Dim Fmt = DataFormats.GetFormat(System.Windows.Forms.DataFormats.Bitmap)
-                If rtb.CanPaste(Fmt) Then
-                    rtb.Paste(Fmt)
-                    rtb.focus()
-                End If
+                    Dim Fmt = DataFormats.GetFormat(System.Windows.Forms.DataFormats.Bitmap)
+                    If rtb.CanPaste(Fmt) Then
+                        rtb.Paste(Fmt)
+                        rtb.focus()
+                    End If
+                End Using
             End If
 
         Catch ex As Exception
@@ -979,7 +980,9 @@ nextfile:
                 e.DrawBackground()
                 br = Brushes.White
             Else
-                e.Graphics.FillRectangle(New SolidBrush(e.BackColor), e.Bounds)
+                Using bgBrush As New SolidBrush(e.BackColor)
+                    e.Graphics.FillRectangle(bgBrush, e.Bounds)
+                End Using
                 br = Brushes.Black
 
             End If
@@ -1162,7 +1165,7 @@ nextfile:
 
     Public Sub zoomout(ByVal rtb As Object)
         Try
-            If Not rtb.ZoomFactor >= 63 Then
+            If rtb.ZoomFactor > 1 Then
                 rtb.ZoomFactor -= 1
             End If
 

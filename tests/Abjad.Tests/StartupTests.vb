@@ -51,10 +51,14 @@ Public Class StartupTests
         OnUi(HandlerTests.FileAnswer(doc), Sub()
                                                Dim rtb = NewEditor()
                                                rtb.Text = "first"
+                                               rtb.Modified = True
+                                               Raise(rtb, GetType(Control), "OnTextChanged", EventArgs.Empty)
+                                               Assert.Equal("Untitled*", Main.FATabS.SelectedItem.Title)
                                                Main.menusave.PerformClick()
                                            End Sub)
         OnUi(Sub()
                  Assert.Equal(doc, Main.FATabS.SelectedItem.Tag)
+                 Assert.Equal("abjad-save.rtf", Main.FATabS.SelectedItem.Title)
                  Assert.Contains("first", File.ReadAllText(doc))
                  GloalFun.return_rtb().Text = "second"
                  Main.btnSave.PerformClick()
