@@ -399,6 +399,7 @@ Module GloalFun
                         ElseIf result = DialogResult.No Then
                             write_history()
                             tabstrip.RemoveTab(tabstrip.SelectedItem)
+                            Continue For
                         ElseIf result = DialogResult.Cancel Then
                             ' Cancel stops the whole close. Tabs already handled stay closed, and
                             ' the application keeps running.
@@ -948,14 +949,15 @@ Module GloalFun
 #Region "Check if font exist"
     Public Function font_exist(ByVal fontname As String)
         Dim f_size As Single = 12
-        Dim fe As New Font(fontname, f_size, FontStyle.Regular, GraphicsUnit.Pixel)
-        ' GDI+ substitutes another family when the name is not installed, so a differing Name
-        ' means the font is absent.
-        If fe.Name = fontname Then
-            Return True
-        Else
-            Return False
-        End If
+        Using fe As New Font(fontname, f_size, FontStyle.Regular, GraphicsUnit.Pixel)
+            ' GDI+ substitutes another family when the name is not installed, so a differing Name
+            ' means the font is absent.
+            If fe.Name = fontname Then
+                Return True
+            Else
+                Return False
+            End If
+        End Using
     End Function
 #End Region
 #Region "Create Shortcut"
