@@ -25,5 +25,6 @@ Public Class MyRenderer
 
             e.Graphics.DrawString(e.Text, e.TextFont, brush, New RectangleF(e.TextRectangle.Location, e.TextRectangle.Size), format)
         End Using
+        format.Dispose()
     End Sub
 End Class
