@@ -37,6 +37,7 @@ Public Class OOffice2007AzureRendrer
 
             e.Graphics.DrawString(e.Text, e.TextFont, brush, CType(e.TextRectangle, RectangleF), format)
         End Using
+        format.Dispose()
     End Sub
 End Class
 End Namespace
