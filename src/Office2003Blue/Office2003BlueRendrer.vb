@@ -42,6 +42,7 @@ Public Class Office2003BlueRendrer
 
             e.Graphics.DrawString(e.Text, e.TextFont, brush, CType(e.TextRectangle, RectangleF), format)
         End Using
+        format.Dispose()
     End Sub
 End Class
 End Namespace
