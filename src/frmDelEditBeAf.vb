@@ -35,7 +35,7 @@ Public Class frmDelEditBeAf
             ' One over-long line stops the whole save before the rules file is touched.
             If item.Length > 81 Then
 
-                MsgBox(item.Substring(80) & ".... Is Too Big And Cannot Be Added, Please Re Edit.")
+                MsgBox(item.Substring(0, 80) & ".... Is Too Big And Cannot Be Added, Please Re Edit.")
                 Return
             End If
 
