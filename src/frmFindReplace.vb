@@ -51,6 +51,15 @@ Public Class frmFindReplace
         Return reg_ex
     End Function
 
+    Private Function TryGetRegExpression() As Text.RegularExpressions.Regex
+        Try
+            Return GetRegExpression()
+        Catch ex As ArgumentException
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return Nothing
+        End Try
+    End Function
+
     Private Sub FindText()
         If Check_rtb() = True Then
             Dim a = return_rtb()
@@ -59,7 +68,8 @@ Public Class frmFindReplace
             If isFirstFind = True Then
                 'Create a regular expression based on
                 'the options specified by the user in the dialog box.
-                regex = GetRegExpression()
+                regex = TryGetRegExpression()
+                If regex Is Nothing Then Return
                 'Start finding matches from beginning.
                 match = regex.Match(a.Text)
                 'Set the "isFirstFind" variable to false so that
@@ -95,7 +105,8 @@ Public Class frmFindReplace
     Private Sub replaceButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles replaceButton.Click
         If Not Check_rtb() = True Then Return
         Dim a = return_rtb()
-        Dim replace_regex = GetRegExpression()
+        Dim replace_regex = TryGetRegExpression()
+        If replace_regex Is Nothing Then Return
         ' This local match hides the field, so checking the selection does not move the Find
         ' position.
         Dim match As Text.RegularExpressions.Match = replace_regex.Match(a.SelectedText)
@@ -109,11 +120,14 @@ Public Class frmFindReplace
     Private Sub replaceAllButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles replaceAllButton.Click
         If Not Check_rtb() = True Then Return
         Dim a = return_rtb()
-        Dim replace_regex = GetRegExpression()
+        Dim replace_regex = TryGetRegExpression()
+        If replace_regex Is Nothing Then Return
         Dim begin_index As Integer = a.SelectionStart
-        ' The replacement text goes through Regex.Replace, so "$" sequences such as "$1" or "$0"
-        ' are read as substitutions, not as literal text.
-        Dim replaced_text As String = replace_regex.Replace(a.Text, replaceTextBox.Text)
+        ' Outside regular expression mode "$" is doubled so the replacement text is inserted
+        ' literally; in regular expression mode "$" sequences such as "$1" are substitutions.
+        Dim replace_with As String = replaceTextBox.Text
+        If Not Me.useRegulatExpressionCheckBox.Checked Then replace_with = replace_with.Replace("$", "$$")
+        Dim replaced_text As String = replace_regex.Replace(a.Text, replace_with)
         ' Unchanged text is reported as "Cannot find", also when every match is replaced by
         ' identical text.
         If Not a.Text = replaced_text Then

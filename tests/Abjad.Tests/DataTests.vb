@@ -112,6 +112,26 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub ReplaceAllPutsInTheTextAsTypedAndABadWildcardPatternIsReported()
+        OnUi(Reply(DialogResult.OK), Sub()
+                                         Dim rtb = StartupTests.NewEditor()
+                                         rtb.Text = "f(x) costs 5"
+                                         Main.btnreplace.PerformClick()
+                                         Dim f = Abjad.My.MyProject.Forms.frmFindReplace
+                                         f.searchTextBox.Text = "5"
+                                         f.replaceTextBox.Text = "$0.50"
+                                         f.replaceAllButton.PerformClick()
+                                         Assert.Equal("f(x) costs $0.50", rtb.Text)
+                                         f.useWildcardsCheckBox.Checked = True
+                                         f.searchTextBox.Text = "f(x"
+                                         f.findButton.PerformClick()
+                                         f.useWildcardsCheckBox.Checked = False
+                                         f.Close()
+                                         StartupTests.CloseTab()
+                                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BasketOpensFromTheRibbonAndTextDroppedOnItOpensOneTab()
         OnUi(Sub()
                  Main.btnbasket.PerformClick()
