@@ -407,10 +407,14 @@ Partial Public Class frmMain
                 ' state changes only after the registry call succeeds. Any failure, such as a
                 ' missing key or a missing value on delete, is swallowed and leaves the button as
                 ' it was.
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(Application.ProductName)
+                Using runKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    runKey.DeleteValue(Application.ProductName)
+                End Using
                 btnstartup.Checked = False
             Else
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).SetValue(Application.ProductName, Application.ExecutablePath)
+                Using runKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    runKey.SetValue(Application.ProductName, Application.ExecutablePath)
+                End Using
                 btnstartup.Checked = True
             End If
             save_settings()
@@ -518,8 +522,8 @@ Partial Public Class frmMain
                         btnnew.Tag = sYear + fi.Name.ToString
                         ' Drops the last four characters, a dot plus a three-letter extension:
                         ' "Letter.rtf" becomes "Letter". A name shorter than four characters
-                        ' throws and is reported by the message box.
-                        btnnew.Text = fi.Name.ToString.Substring(0, fi.Name.ToString.ToString.Length - 4)
+                        ' shows as an empty item.
+                        btnnew.Text = fi.Name.ToString.Substring(0, Math.Max(0, fi.Name.ToString.ToString.Length - 4))
 
                         sender.DropDownItems.Add(btnnew)
                         ' Every file gets a click handler, but TemplateFile_Click loads only
