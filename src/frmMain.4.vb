@@ -257,10 +257,10 @@ Partial Public Class frmMain
             Select Case m.Msg
 
                 Case &H308
-                    DisplayClipboardData()
                     ' Each viewer must pass WM_DRAWCLIPBOARD on to the next one in the chain, or
                     ' the windows after this one stop getting clipboard updates.
                     SendMessage(nextClipboardViewer, m.Msg, m.WParam, m.LParam)
+                    DisplayClipboardData()
 
                 Case &H30D
                     ' If the window leaving the chain is our direct successor, we link to the one
@@ -306,6 +306,7 @@ Partial Public Class frmMain
                             Case vbNo
                                 write_history()
                                 FATabS.RemoveTab(FATabS.SelectedItem)
+                                Continue For
                             Case vbCancel
                                 ' Cancel stops the shutdown here, and the tabs not yet visited
                                 ' stay open.
