@@ -43,7 +43,7 @@ Partial Public Class frmMain
                     End If
                 End If
 
-                If return_rtb2.SelectionFont.Bold = True Then
+                If return_rtb2.SelectionFont IsNot Nothing AndAlso return_rtb2.SelectionFont.Bold = True Then
                     If Not btnbold.Checked Then
                         btnbold.Checked = True
                     End If
@@ -53,7 +53,7 @@ Partial Public Class frmMain
                     End If
                 End If
 
-                If return_rtb2.SelectionFont.Italic = True Then
+                If return_rtb2.SelectionFont IsNot Nothing AndAlso return_rtb2.SelectionFont.Italic = True Then
                     If Not btnitalic.Checked Then
                         btnitalic.Checked = True
                     End If
@@ -63,7 +63,7 @@ Partial Public Class frmMain
                     End If
                 End If
 
-                If return_rtb2.SelectionFont.Strikeout = True Then
+                If return_rtb2.SelectionFont IsNot Nothing AndAlso return_rtb2.SelectionFont.Strikeout = True Then
                     If Not btnstrike.Checked Then
                         btnstrike.Checked = True
                     End If
@@ -73,7 +73,7 @@ Partial Public Class frmMain
                     End If
                 End If
 
-                If return_rtb2.SelectionFont.Underline = True Then
+                If return_rtb2.SelectionFont IsNot Nothing AndAlso return_rtb2.SelectionFont.Underline = True Then
                     If Not btnunderline.Checked Then
                         btnunderline.Checked = True
                     End If
@@ -154,15 +154,20 @@ Partial Public Class frmMain
                 End Select
 
 
-                If cbofontsize.TextBoxText <> return_rtb2.SelectionFont.Size.ToString Then
-                    cbofontsize.TextBoxText = return_rtb2.SelectionFont.Size
-                End If
-                Dim mystr As String = return_rtb2.SelectionFont.Name.ToString
-                ' In VB a string compared with Nothing is compared with "", so an empty font name
-                ' leaves the font box untouched.
-                If mystr <> Nothing Then
-                    If cbofont.TextBoxText <> return_rtb2.SelectionFont.Name.ToString Then
-                        cbofont.TextBoxText = return_rtb2.SelectionFont.Name.ToString
+                If return_rtb2.SelectionFont Is Nothing Then
+                    cbofontsize.TextBoxText = ""
+                    cbofont.TextBoxText = ""
+                Else
+                    If cbofontsize.TextBoxText <> return_rtb2.SelectionFont.Size.ToString Then
+                        cbofontsize.TextBoxText = return_rtb2.SelectionFont.Size
+                    End If
+                    Dim mystr As String = return_rtb2.SelectionFont.Name.ToString
+                    ' In VB a string compared with Nothing is compared with "", so an empty font name
+                    ' leaves the font box untouched.
+                    If mystr <> Nothing Then
+                        If cbofont.TextBoxText <> return_rtb2.SelectionFont.Name.ToString Then
+                            cbofont.TextBoxText = return_rtb2.SelectionFont.Name.ToString
+                        End If
                     End If
                 End If
             Catch ex As Exception
