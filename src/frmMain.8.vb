@@ -25,13 +25,13 @@ Partial Public Class frmMain
             Dim oword As String = word
             If CheckIfWordExistinArray(word, WordNames) = False Then
                 word = oword
-                ' The first pass covers "wolves" -> "wolf" and trailing "s". Because of the
-                ' ElseIf order, a word containing "oo" never loses its "s" here.
+                ' The first pass covers "wolves" -> "wolf", "feet" -> "foot" and trailing "s".
+                ' A word ending in "s" never gets the "ee" replacement here.
                 If word.EndsWith("ves") Then
                     word = word.Substring(0, word.Length - 3) & "f"
-                ElseIf word.Contains("oo") Then
-                    ' This replaces every "oo" in the word, not just the last one.
-                    word = word.Replace("oo", "ee")
+                ElseIf word.Contains("ee") AndAlso Not word.EndsWith("s") Then
+                    ' This replaces every "ee" in the word, not just the last one.
+                    word = word.Replace("ee", "oo")
                 ElseIf word.EndsWith("s") Then
                     word = word.Substring(0, word.Length - 1)
 

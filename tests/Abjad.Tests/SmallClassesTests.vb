@@ -41,6 +41,7 @@ Public Class SmallClassesTests
         Dim found = HoverDictionary("knives", "English")
         Assert.Equal("Found Word Plural", found.ToolTipText)
         Assert.Equal({"چھری", "چاقو"}, found.DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text))
+        Assert.Equal({"کتاب"}, HoverDictionary("books", "English").DropDownItems.Cast(Of ToolStripItem)().Select(Function(m) m.Text))
     End Sub
 
     ''' <summary>The bytes of an InPage file: a header, the text block, and other data after it.</summary>
