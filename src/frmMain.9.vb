@@ -64,7 +64,7 @@ Partial Public Class frmMain
 
     Private Sub btnLowercase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLowercase.Click
         If Check_rtb2() = True Then
-            return_rtb.SelectedText = StrConv(return_rtb2.SelectedText, VbStrConv.Lowercase)
+            return_rtb2.SelectedText = StrConv(return_rtb2.SelectedText, VbStrConv.Lowercase)
         End If
     End Sub
 
