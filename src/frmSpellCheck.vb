@@ -18,10 +18,11 @@ Public Class frmSpellCheck
         lstSuggestion.Items.Clear()
         ' The text is split again on every call, so countchecked indexes the current text. A
         ' suggestion containing a space shifts later words by one.
-        spelltext = text.Replace(vbNewLine, " ").Split(" ")
-        ' The check ends once countchecked reaches the last index; an empty text splits to one
-        ' entry and ends at once.
-        If countchecked < spelltext.Length - 1 Then
+        spelltext = text.Replace(vbNewLine, " ").Replace(vbLf, " ").Split(" ")
+        ' The check ends once countchecked passes the last index or no further word is flagged;
+        ' an empty text splits to one empty entry.
+        If countchecked < spelltext.Length Then
+            Dim flagged As Boolean = False
             For i As Integer = countchecked To spelltext.Length - 1
                 countchecked += 1
                 correct = GloalFun.urduspell.Spell(spelltext(i))
@@ -45,11 +46,17 @@ Public Class frmSpellCheck
                         ' Stops after highlighting one match so the user can act on it. If the
                         ' word is not found, the scan moves on and its suggestions stay in the
                         ' list.
+                        flagged = True
                         Exit For
                     End While
                 End If
 
             Next
+            If Not flagged Then
+                If MessageBox.Show("Spell Check Complete", "Spell Check", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
+                    Close()
+                End If
+            End If
         Else
             ' Only OK can be returned here, so the window always closes.
             If MessageBox.Show("Spell Check Complete", "Spell Check", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
@@ -74,16 +81,16 @@ Public Class frmSpellCheck
 
         Dim start As Integer = 0
         Dim strtofind As String = ErrorWordTem
-        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase)
+        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
         While start <> -1
             If rtbInput.SelectedText = strtofind Then
                 rtbInput.SelectionLength = strtofind.Length
                 rtbInput.SelectionColor = Color.Black
                 ' With no suggestion selected, lstSuggestion.Text is empty and the word is
-                ' deleted.
-                rtbInput.SelectedText = lstSuggestion.Text
+                ' kept.
+                If lstSuggestion.Text <> "" Then rtbInput.SelectedText = lstSuggestion.Text
             End If
-            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase)
+            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
             ' Replaces only the first occurrence; Change All omits this exit.
             Exit While
         End While
@@ -95,14 +102,14 @@ Public Class frmSpellCheck
     Private Sub OpenNewMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenNewMenuItem.Click
         Dim start As Integer = 0
         Dim strtofind As String = ErrorWordTem
-        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase)
+        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
         While start <> -1
             If rtbInput.SelectedText = strtofind Then
                 rtbInput.SelectionLength = strtofind.Length
                 rtbInput.SelectionColor = Color.Black
-                rtbInput.SelectedText = lstSuggestion.Text
+                If lstSuggestion.Text <> "" Then rtbInput.SelectedText = lstSuggestion.Text
             End If
-            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase)
+            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
         End While
         CheckSpelling(rtbInput.Text)
     End Sub
@@ -159,7 +166,7 @@ Public Class frmSpellCheck
     Private Sub lstSuggestion_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSuggestion.DoubleClick
         Dim start As Integer = 0
         Dim strtofind As String = ErrorWordTem
-        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase)
+        start = rtbInput.Find(strtofind, start, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
         While start <> -1
             If rtbInput.SelectedText = strtofind Then
                 rtbInput.SelectionLength = strtofind.Length
@@ -167,7 +174,7 @@ Public Class frmSpellCheck
                 rtbInput.SelectedText = lstSuggestion.Text
 
             End If
-            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase)
+            start = rtbInput.Find(strtofind, start + 1, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
             Exit While
         End While
         CheckSpelling(rtbInput.Text)
