@@ -44,7 +44,7 @@ Public Class frmSpellChecking
                         lstSuggestion.Items.AddRange(urduspell.Suggest(ErrorWordTem).ToArray)
                         Dim myword As String = Word
 
-                        If pos <> 0 Then
+                        If pos <> 0 OrElse i > 0 Then
                             ' Resume the search past the previous match by the length of the
                             ' preceding token, so an earlier copy of the same word on this line is
                             ' not matched again.
@@ -106,6 +106,11 @@ Public Class frmSpellChecking
             End If
 
         Catch ex As Exception
+            lstSuggestion.Items.Clear()
+            btnmanual.Enabled = False
+            btnchange.Enabled = False
+            btnchangeall.Enabled = False
+            MessageBox.Show(ex.Message, "Spell Check")
         End Try
     End Sub
     Private Sub frmSpellChecking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -89,6 +89,28 @@ Public Class SpellTests
     End Sub
 
     <Fact>
+    Public Sub IgnoreOnceMovesOnToTheNextCopyOfTheWordOnTheLine()
+        InNewTab("قلمم اچھی قلمم",
+            Sub(rtb)
+                OnUi(Sub(f)
+                         Dim dialog = TryCast(f, frmSpellChecking)
+                         If dialog Is Nothing Then
+                             f.Close()
+                         Else
+                             dialog.BeginInvoke(CType(Sub()
+                                                          dialog.btnignoreonce.PerformClick()
+                                                          dialog.lstSuggestion.SelectedItem = "قلم"
+                                                          dialog.btnchange.PerformClick()
+                                                          dialog.Close()
+                                                      End Sub, MethodInvoker))
+                         End If
+                     End Sub,
+                     Sub() Main.btnSpellCheck.PerformClick())
+                Assert.Equal("قلمم اچھی قلم", OnUi(Function() rtb.Text))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AddToDictionaryInTheDialogAcceptsTheWordAndWritesUrduDic()
         KeepingDictionary(
             Sub()
