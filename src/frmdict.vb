@@ -47,7 +47,7 @@ Public Class frmdict
                 ' With no selection, the whole text is copied. With several boxes, the last one's
                 ' text stays on the clipboard.
                 If co.SelectedText = "" Then
-                    System.Windows.Forms.Clipboard.SetText(co.Text)
+                    If co.Text <> "" Then System.Windows.Forms.Clipboard.SetText(co.Text)
                 Else
                     System.Windows.Forms.Clipboard.SetText(co.SelectedText)
                 End If
