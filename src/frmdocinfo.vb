@@ -62,7 +62,7 @@ Public Class frmdocinfo
         If StringToSearch = Nothing Then
             InstanceCount = 0
         Else
-            Dim regex As New System.Text.RegularExpressions.Regex("," + StringsToFind + ",")
+            Dim regex As New System.Text.RegularExpressions.Regex("(?<=,)" + System.Text.RegularExpressions.Regex.Escape(StringsToFind) + "(?=,)")
             Dim match = regex.Matches(StringToSearch)
             InstanceCount = CLng(match.Count.ToString)
         End If
