@@ -375,7 +375,9 @@ Partial Public Class frmeditor
             ' The 7-pixel cut from the width leaves a right margin, so right-to-left text does not
             ' run into the border.
             Dim rc As New Rectangle(0, 0, e.Bounds.Width - 7, e.Bounds.Height)
-            e.Graphics.DrawString(e.ToolTipText, New Font("Urdulink", 12), New SolidBrush(Color.Black), rc, sf)
+            Using drawFont As New Font("Urdulink", 12)
+                e.Graphics.DrawString(e.ToolTipText, drawFont, Brushes.Black, rc, sf)
+            End Using
         End Using
     End Sub
 
