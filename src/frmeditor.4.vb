@@ -127,6 +127,14 @@ Partial Public Class frmeditor
 
         End If
 
+        ' No box carries this timer's tag any more, so its tab is closed and the timer is released.
+        Dim tabTimer As System.Windows.Forms.Timer = TryCast(sender, System.Windows.Forms.Timer)
+        If tabTimer IsNot Nothing Then
+            RemoveHandler tabTimer.Tick, AddressOf MyTabTimer_Tick
+            tabTimer.Stop()
+            tabTimer.Dispose()
+        End If
+
     End Sub
 
     ''' <summary>
