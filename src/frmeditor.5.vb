@@ -351,7 +351,7 @@ Partial Public Class frmeditor
 
         ' The popup is rebuilt on every lookup: one tab per matching line, titled with the word
         ' plus a running number, such as "word1" and "word2".
-        frmdict.TabControl1.TabPages.Clear()
+        ClearDictTabs()
 
         For Each wor As String In UrduDicWord
 
@@ -381,7 +381,7 @@ Partial Public Class frmeditor
                 For Each word As String In s
 
                     If c = 1 Then
-                        rtb.AppendText(word & word & "۔" & vbNewLine)
+                        rtb.AppendText(word & "۔" & vbNewLine)
                     End If
                     If c = 2 Then
                         rtb.AppendText(word & " ")
@@ -434,7 +434,7 @@ Partial Public Class frmeditor
 
     Sub ClipboardEnglish2(ByVal StrSearch As String)
         load_eng_dict()
-        frmdict.TabControl1.TabPages.Clear()
+        ClearDictTabs()
 
         Dim k As Integer = 1
 
@@ -475,6 +475,14 @@ Partial Public Class frmeditor
             frmdict.Close()
         End If
 
+    End Sub
+
+    Private Sub ClearDictTabs()
+        Dim pages As New List(Of TabPage)(frmdict.TabControl1.TabPages.Cast(Of TabPage)())
+        frmdict.TabControl1.TabPages.Clear()
+        For Each p As TabPage In pages
+            p.Dispose()
+        Next
     End Sub
 
     Sub show_frmdict()
