@@ -21,12 +21,9 @@ Partial Public Class frmeditor
 
     Private Sub start_Type_timer()
 
-        ' Builds an h:mm:ss string from the minutes in the combo box, e.g. "5" gives "0:05:00", a
-        ' five minute span.
-        Dim stringdate As String = "0:0" & ToolStripComboBox9.Text & ":00"
-
+        ' The minutes in the combo box, e.g. "5", give a five minute span.
         Dim span As TimeSpan
-        span = TimeSpan.Parse(stringdate)
+        span = TimeSpan.FromMinutes(CDbl(ToolStripComboBox9.Text))
         ' The stop time is fixed here, from the moment Start is clicked.
         m_StopTime = Date.Now.Add(span)
         StartToolStripMenuItem.Checked = True
@@ -160,7 +157,7 @@ Partial Public Class frmeditor
                             .Tag = mydir + myfile.Name.ToString
                             ' Drops the last four characters, the extension, e.g. "Letter.rtf"
                             ' shows as "Letter".
-                            .Text = (myfile.Name.ToString).Substring(0, ((myfile.Name.ToString.ToString.Length) - 4))
+                            .Text = (myfile.Name.ToString).Substring(0, Math.Max(0, (myfile.Name.ToString.ToString.Length) - 4))
                             sender.DropDownItems.add(subitem)
                             ' Every file gets listed, but TemplateFile_Click only opens tags
                             ' ending in .rtf.
@@ -235,8 +232,10 @@ Partial Public Class frmeditor
         If Check_rtb() = True Then
             ' Writing the clipboard's text back over itself drops any formatting, so the paste
             ' that follows inserts plain text.
-            Clipboard.SetText(Clipboard.GetText)
-            return_rtb.paste()
+            If Clipboard.ContainsText() Then
+                Clipboard.SetText(Clipboard.GetText)
+                return_rtb.paste()
+            End If
         End If
 
     End Sub
@@ -410,7 +409,7 @@ Partial Public Class frmeditor
 
     Private Sub ThickDashDotToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThickDashDotToolStripMenuItem.Click
         If Check_rtb() = True Then
-            ThickDashDotDot(return_rtb)
+            ThickDashDot(return_rtb)
         End If
     End Sub
 
