@@ -47,7 +47,7 @@ Partial Class frmeditor
         '
         Me.HindiLanguageMenuItem.Image = My.Resources.Resources._select
         Me.HindiLanguageMenuItem.Name = "HindiLanguageMenuItem"
-        Me.HindiLanguageMenuItem.ShortcutKeys = My.MySettings.Default.ZoominMenuItemSC
+        Me.HindiLanguageMenuItem.ShortcutKeys = My.MySettings.Default.HindiLanguageMenuItemSC
         Me.HindiLanguageMenuItem.Size = New System.Drawing.Size(200, 22)
         Me.HindiLanguageMenuItem.Text = "Set As Language"
         Me.HindiLanguageMenuItem.ToolTipText = "Select Hindi Language"
