@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class frminpage
     Dim FinalOutPut As String
+    Private ConversionFailed As Boolean = False
     ''' <summary>
     ''' Nothing in this class changes it, so the hamza and spacing corrections always run.
     ''' </summary>
@@ -72,9 +73,9 @@ Public Class frminpage
         ElseIf chkRDigits.Checked = True And chkThousSeparator.Checked = False Then
             Dim match1 As System.Text.RegularExpressions.MatchCollection
             Dim str As String
-            ' Only the Urdu option picks extended digits here; both other options use Arabic-Indic
+            ' Only the Arabic option picks Arabic-Indic digits here; both other options use extended
             ' digits.
-            If rbtnUrdu.Checked = True Then
+            If rbtnArabic.Checked = False Then
                 match1 = System.Text.RegularExpressions.Regex.Matches(FinalOutPut, pattern7)
             Else
                 match1 = System.Text.RegularExpressions.Regex.Matches(FinalOutPut, pattern8)
@@ -181,10 +182,9 @@ Public Class frminpage
                     end_index(cun2) = ens.Index
                     cun2 = cun2 + 1
                 Next
-                ' start_index and end_index are read once before this loop, so later pairs stay
-                ' aligned only while each span keeps its length; the one-for-one letter and digit
-                ' swaps below do.
-                For i = 0 To start_index.Length - 1
+                ' start_index and end_index are read once before this loop, so the pairs are taken
+                ' from last to first; a span that changes length then shifts no pair still to come.
+                For i = start_index.Length - 1 To 0 Step -1
                     ' The span begins at "[ar_s]" and stops before "[ar_e]", so both markers stay
                     ' in the text; each end marker must follow its paired start, or the length is
                     ' negative.
@@ -209,7 +209,7 @@ Public Class frminpage
                     Replaced_string = Replace(Replaced_string, "۸", "٨")
                     Replaced_string = Replace(Replaced_string, "۹", "٩")
 
-                    Replaced_string = System.Text.RegularExpressions.Regex.Replace(Replaced_string, "(ي )" & pattern9, "(ي)$2")
+                    Replaced_string = System.Text.RegularExpressions.Regex.Replace(Replaced_string, "(ي )" & pattern9, "ي$2")
 
                     FinalOutPut = FinalOutPut.Remove(start_index(i), end_index(i) - start_index(i))
                     FinalOutPut = FinalOutPut.Insert(start_index(i), Replaced_string)
@@ -285,10 +285,11 @@ Public Class frminpage
     End Function
 
     ''' <summary>
-    ''' Any failure while reading or converting is caught and dropped, so the editor keeps its old
-    ''' text.
+    ''' Any failure while reading or converting is caught and shown in a message, so the editor keeps
+    ''' its old text.
     ''' </summary>
     Public Sub Inpage2Unicode(ByVal my_sourceFName As String)
+        ConversionFailed = False
         Try
             Dim fi As New System.IO.FileInfo(my_sourceFName)
             Dim num As Long = fi.Length
@@ -306,7 +307,8 @@ Public Class frminpage
 
             correctiion()
         Catch ex As Exception
-
+            ConversionFailed = True
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -316,9 +318,14 @@ Public Class frminpage
                 Dim rtb As Object = g
                 ' Refresh repaints the caption now, since the conversion blocks the UI thread
                 ' until it ends.
+                Dim caption As String = Button1.Text
                 Button1.Text = "Converting ..."
                 Me.Refresh()
                 Inpage2Unicode(inpagefile)
+                If ConversionFailed Then
+                    Button1.Text = caption
+                    Exit Sub
+                End If
                 inpagefile = ""
                 ' Marks the tab's text as changed; the call is late-bound through Object.
                 rtb.Modified = True
