@@ -56,6 +56,7 @@ Public Class frmstyles
             counter1 = counter1 + 76
             btnd.Text = "Default"
             AddHandler btnd.Click, AddressOf btndefault_Click
+            Me.Panel1.Controls.Add(btnd)
         End If
     End Sub
     Private Sub btndefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
