@@ -229,286 +229,286 @@ Module Ascii2Urdu
         If line.StartsWith("a=") Then
           ' Replace removes every occurrence of the prefix, not just the leading one. For example,
           ' "a=xa=y" gives "xy". A value therefore cannot contain its own key followed by "=".
-          line = Replace(line, "a=", "")
+          line = Mid(line, 3)
           A = line
         ElseIf line.StartsWith("b=") Then
-          line = Replace(line, "b=", "")
+          line = Mid(line, 3)
           B = line
         ElseIf line.StartsWith("c=") Then
-          line = Replace(line, "c=", "")
+          line = Mid(line, 3)
           C = line
         ElseIf line.StartsWith("d=") Then
-          line = Replace(line, "d=", "")
+          line = Mid(line, 3)
           D = line
         ElseIf line.StartsWith("e=") Then
-          line = Replace(line, "e=", "")
+          line = Mid(line, 3)
           E = line
         ElseIf line.StartsWith("f=") Then
-          line = Replace(line, "f=", "")
+          line = Mid(line, 3)
           F = line
         ElseIf line.StartsWith("g=") Then
-          line = Replace(line, "g=", "")
+          line = Mid(line, 3)
           G = line
         ElseIf line.StartsWith("h=") Then
-          line = Replace(line, "h=", "")
+          line = Mid(line, 3)
           H = line
         ElseIf line.StartsWith("i=") Then
-          line = Replace(line, "i=", "")
+          line = Mid(line, 3)
           I = line
         ElseIf line.StartsWith("j=") Then
-          line = Replace(line, "j=", "")
+          line = Mid(line, 3)
           J = line
         ElseIf line.StartsWith("k=") Then
-          line = Replace(line, "k=", "")
+          line = Mid(line, 3)
           K = line
         ElseIf line.StartsWith("l=") Then
-          line = Replace(line, "l=", "")
+          line = Mid(line, 3)
           L = line
         ElseIf line.StartsWith("m=") Then
-          line = Replace(line, "m=", "")
+          line = Mid(line, 3)
           M = line
         ElseIf line.StartsWith("n=") Then
-          line = Replace(line, "n=", "")
+          line = Mid(line, 3)
           N = line
         ElseIf line.StartsWith("o=") Then
-          line = Replace(line, "o=", "")
+          line = Mid(line, 3)
           O = line
         ElseIf line.StartsWith("p=") Then
-          line = Replace(line, "p=", "")
+          line = Mid(line, 3)
           P = line
         ElseIf line.StartsWith("q=") Then
-          line = Replace(line, "q=", "")
+          line = Mid(line, 3)
           Q = line
         ElseIf line.StartsWith("r=") Then
-          line = Replace(line, "r=", "")
+          line = Mid(line, 3)
           R = line
         ElseIf line.StartsWith("s=") Then
-          line = Replace(line, "s=", "")
+          line = Mid(line, 3)
           S = line
         ElseIf line.StartsWith("t=") Then
-          line = Replace(line, "t=", "")
+          line = Mid(line, 3)
           T = line
         ElseIf line.StartsWith("u=") Then
-          line = Replace(line, "u=", "")
+          line = Mid(line, 3)
           U = line
         ElseIf line.StartsWith("v=") Then
-          line = Replace(line, "v=", "")
+          line = Mid(line, 3)
           V = line
         ElseIf line.StartsWith("w=") Then
-          line = Replace(line, "w=", "")
+          line = Mid(line, 3)
           W = line
         ElseIf line.StartsWith("x=") Then
-          line = Replace(line, "x=", "")
+          line = Mid(line, 3)
           X = line
         ElseIf line.StartsWith("y=") Then
-          line = Replace(line, "y=", "")
+          line = Mid(line, 3)
           Y = line
         ElseIf line.StartsWith("z=") Then
-          line = Replace(line, "z=", "")
+          line = Mid(line, 3)
           Z = line
         ElseIf line.StartsWith("A=") Then
-          line = Replace(line, "A=", "")
+          line = Mid(line, 3)
           CA = line
         ElseIf line.StartsWith("B=") Then
-          line = Replace(line, "B=", "")
+          line = Mid(line, 3)
           CB = line
         ElseIf line.StartsWith("C=") Then
-          line = Replace(line, "C=", "")
+          line = Mid(line, 3)
           CC = line
         ElseIf line.StartsWith("D=") Then
-          line = Replace(line, "D=", "")
+          line = Mid(line, 3)
           CD = line
         ElseIf line.StartsWith("E=") Then
-          line = Replace(line, "E=", "")
+          line = Mid(line, 3)
           CE = line
         ElseIf line.StartsWith("F=") Then
-          line = Replace(line, "F=", "")
+          line = Mid(line, 3)
           CF = line
         ElseIf line.StartsWith("G=") Then
-          line = Replace(line, "G=", "")
+          line = Mid(line, 3)
           CG = line
         ElseIf line.StartsWith("H=") Then
-          line = Replace(line, "H=", "")
+          line = Mid(line, 3)
           CH = line
         ElseIf line.StartsWith("I=") Then
-          line = Replace(line, "I=", "")
+          line = Mid(line, 3)
           CI = line
         ElseIf line.StartsWith("J=") Then
-          line = Replace(line, "J=", "")
+          line = Mid(line, 3)
           CJ = line
         ElseIf line.StartsWith("K=") Then
-          line = Replace(line, "K=", "")
+          line = Mid(line, 3)
           CK = line
         ElseIf line.StartsWith("L=") Then
-          line = Replace(line, "L=", "")
+          line = Mid(line, 3)
           CL = line
         ElseIf line.StartsWith("M=") Then
-          line = Replace(line, "M=", "")
+          line = Mid(line, 3)
           CM = line
         ElseIf line.StartsWith("N=") Then
-          line = Replace(line, "N=", "")
+          line = Mid(line, 3)
           CN = line
         ElseIf line.StartsWith("O=") Then
-          line = Replace(line, "O=", "")
+          line = Mid(line, 3)
           CO = line
         ElseIf line.StartsWith("P=") Then
-          line = Replace(line, "P=", "")
+          line = Mid(line, 3)
           CP = line
         ElseIf line.StartsWith("Q=") Then
-          line = Replace(line, "Q=", "")
+          line = Mid(line, 3)
           CQ = line
         ElseIf line.StartsWith("R=") Then
-          line = Replace(line, "R=", "")
+          line = Mid(line, 3)
           CR = line
         ElseIf line.StartsWith("S=") Then
-          line = Replace(line, "S=", "")
+          line = Mid(line, 3)
           CS = line
         ElseIf line.StartsWith("T=") Then
-          line = Replace(line, "T=", "")
+          line = Mid(line, 3)
           CT = line
         ElseIf line.StartsWith("U=") Then
-          line = Replace(line, "U=", "")
+          line = Mid(line, 3)
           CU = line
         ElseIf line.StartsWith("V=") Then
-          line = Replace(line, "V=", "")
+          line = Mid(line, 3)
           CV = line
         ElseIf line.StartsWith("W=") Then
-          line = Replace(line, "W=", "")
+          line = Mid(line, 3)
           CW = line
         ElseIf line.StartsWith("X=") Then
-          line = Replace(line, "X=", "")
+          line = Mid(line, 3)
           CX = line
         ElseIf line.StartsWith("Y=") Then
-          line = Replace(line, "Y=", "")
+          line = Mid(line, 3)
           CY = line
         ElseIf line.StartsWith("Z=") Then
-          line = Replace(line, "Z=", "")
+          line = Mid(line, 3)
           CZ = line
         ElseIf line.StartsWith("0=") Then
-          line = Replace(line, "0=", "")
+          line = Mid(line, 3)
           num0 = line
         ElseIf line.StartsWith("1=") Then
-          line = Replace(line, "1=", "")
+          line = Mid(line, 3)
           num1 = line
         ElseIf line.StartsWith("2=") Then
-          line = Replace(line, "2=", "")
+          line = Mid(line, 3)
           num2 = line
         ElseIf line.StartsWith("3=") Then
-          line = Replace(line, "3=", "")
+          line = Mid(line, 3)
           num3 = line
         ElseIf line.StartsWith("4=") Then
-          line = Replace(line, "4=", "")
+          line = Mid(line, 3)
           num4 = line
         ElseIf line.StartsWith("5=") Then
-          line = Replace(line, "5=", "")
+          line = Mid(line, 3)
           num5 = line
         ElseIf line.StartsWith("6=") Then
-          line = Replace(line, "6=", "")
+          line = Mid(line, 3)
           num6 = line
         ElseIf line.StartsWith("7=") Then
-          line = Replace(line, "7=", "")
+          line = Mid(line, 3)
           num7 = line
         ElseIf line.StartsWith("8=") Then
-          line = Replace(line, "8=", "")
+          line = Mid(line, 3)
           num8 = line
         ElseIf line.StartsWith("9=") Then
-          line = Replace(line, "9=", "")
+          line = Mid(line, 3)
           num9 = line
         ElseIf line.StartsWith("`=") Then
-          line = Replace(line, "`=", "")
+          line = Mid(line, 3)
           rhymes = line
         ElseIf line.StartsWith("~=") Then
-          line = Replace(line, "~=", "")
+          line = Mid(line, 3)
           tilde = line
         ElseIf line.StartsWith("!=") Then
-          line = Replace(line, "!=", "")
+          line = Mid(line, 3)
           exclmation = line
         ElseIf line.StartsWith("@=") Then
-          line = Replace(line, "@=", "")
+          line = Mid(line, 3)
           at = line
         ElseIf line.StartsWith("#=") Then
-          line = Replace(line, "#=", "")
+          line = Mid(line, 3)
           hash = line
         ElseIf line.StartsWith("$=") Then
-          line = Replace(line, "$=", "")
+          line = Mid(line, 3)
           dollor = line
         ElseIf line.StartsWith("%=") Then
-          line = Replace(line, "%=", "")
+          line = Mid(line, 3)
           percent = line
         ElseIf line.StartsWith("^=") Then
-          line = Replace(line, "^=", "")
+          line = Mid(line, 3)
           caret = line
         ElseIf line.StartsWith("&=") Then
-          line = Replace(line, "&=", "")
+          line = Mid(line, 3)
           ampersand = line
         ElseIf line.StartsWith("*=") Then
-          line = Replace(line, "*=", "")
+          line = Mid(line, 3)
           asterisk = line
         ElseIf line.StartsWith("(=") Then
-          line = Replace(line, "(=", "")
+          line = Mid(line, 3)
           braceleft = line
         ElseIf line.StartsWith(")=") Then
-          line = Replace(line, ")=", "")
+          line = Mid(line, 3)
           braceright = line
         ElseIf line.StartsWith("-=") Then
-          line = Replace(line, "-=", "")
+          line = Mid(line, 3)
           hyphen = line
         ElseIf line.StartsWith("==") Then
-          line = Replace(line, "==", "")
+          line = Mid(line, 3)
           equal = line
         ElseIf line.StartsWith("_=") Then
-          line = Replace(line, "_=", "")
+          line = Mid(line, 3)
           underscore = line
         ElseIf line.StartsWith("+=") Then
-          line = Replace(line, "+=", "")
+          line = Mid(line, 3)
           plus = line
         ElseIf line.StartsWith("[=") Then
-          line = Replace(line, "[=", "")
+          line = Mid(line, 3)
           squareleft = line
         ElseIf line.StartsWith("]=") Then
-          line = Replace(line, "]=", "")
+          line = Mid(line, 3)
           squareright = line
         ElseIf line.StartsWith("\=") Then
-          line = Replace(line, "\=", "")
+          line = Mid(line, 3)
           forwerdslash = line
         ElseIf line.StartsWith(";=") Then
-          line = Replace(line, ";=", "")
+          line = Mid(line, 3)
           semicollon = line
         ElseIf line.StartsWith("'=") Then
-          line = Replace(line, "'=", "")
+          line = Mid(line, 3)
           apostrophe = line
         ElseIf line.StartsWith(",=") Then
-          line = Replace(line, ",=", "")
+          line = Mid(line, 3)
           comma = line
         ElseIf line.StartsWith(".=") Then
-          line = Replace(line, ".=", "")
+          line = Mid(line, 3)
           dotsign = line
         ElseIf line.StartsWith("/=") Then
-          line = Replace(line, "/=", "")
+          line = Mid(line, 3)
           backslash = line
         ElseIf line.StartsWith("?=") Then
-          line = Replace(line, "?=", "")
+          line = Mid(line, 3)
           questinmark = line
         ElseIf line.StartsWith(">=") Then
-          line = Replace(line, ">=", "")
+          line = Mid(line, 3)
           rightangled = line
         ElseIf line.StartsWith("<=") Then
-          line = Replace(line, "<=", "")
+          line = Mid(line, 3)
           leftangled = line
         ElseIf line.StartsWith("""=") Then
-          line = Replace(line, """=", "")
+          line = Mid(line, 3)
           invertedcommas = line
         ElseIf line.StartsWith(":=") Then
-          line = Replace(line, ":=", "")
+          line = Mid(line, 3)
           collon = line
         ElseIf line.StartsWith("|=") Then
-          line = Replace(line, "|=", "")
+          line = Mid(line, 3)
           pipesign = line
         ElseIf line.StartsWith("}=") Then
-          line = Replace(line, "}=", "")
+          line = Mid(line, 3)
           rightparenthesis = line
         ElseIf line.StartsWith("{=") Then
-          line = Replace(line, "{=", "")
+          line = Mid(line, 3)
           leftparenthesis = line
         End If
       Next

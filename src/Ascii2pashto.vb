@@ -230,286 +230,286 @@ Module Ascii2pashto
                     ' For example, "a=xa=y" yields "xy", so a value must not itself contain its
                     ' own prefix. The rest of the line is kept untrimmed, and "a=" alone maps the
                     ' key to an empty string.
-                    line = Replace(line, "a=", "")
+                    line = Mid(line, 3)
                     a = line
                 ElseIf line.StartsWith("b=") Then
-                    line = Replace(line, "b=", "")
+                    line = Mid(line, 3)
                     b = line
                 ElseIf line.StartsWith("c=") Then
-                    line = Replace(line, "c=", "")
+                    line = Mid(line, 3)
                     c = line
                 ElseIf line.StartsWith("d=") Then
-                    line = Replace(line, "d=", "")
+                    line = Mid(line, 3)
                     d = line
                 ElseIf line.StartsWith("e=") Then
-                    line = Replace(line, "e=", "")
+                    line = Mid(line, 3)
                     e = line
                 ElseIf line.StartsWith("f=") Then
-                    line = Replace(line, "f=", "")
+                    line = Mid(line, 3)
                     f = line
                 ElseIf line.StartsWith("g=") Then
-                    line = Replace(line, "g=", "")
+                    line = Mid(line, 3)
                     g = line
                 ElseIf line.StartsWith("h=") Then
-                    line = Replace(line, "h=", "")
+                    line = Mid(line, 3)
                     h = line
                 ElseIf line.StartsWith("i=") Then
-                    line = Replace(line, "i=", "")
+                    line = Mid(line, 3)
                     i = line
                 ElseIf line.StartsWith("j=") Then
-                    line = Replace(line, "j=", "")
+                    line = Mid(line, 3)
                     j = line
                 ElseIf line.StartsWith("k=") Then
-                    line = Replace(line, "k=", "")
+                    line = Mid(line, 3)
                     k = line
                 ElseIf line.StartsWith("l=") Then
-                    line = Replace(line, "l=", "")
+                    line = Mid(line, 3)
                     l = line
                 ElseIf line.StartsWith("m=") Then
-                    line = Replace(line, "m=", "")
+                    line = Mid(line, 3)
                     m = line
                 ElseIf line.StartsWith("n=") Then
-                    line = Replace(line, "n=", "")
+                    line = Mid(line, 3)
                     n = line
                 ElseIf line.StartsWith("o=") Then
-                    line = Replace(line, "o=", "")
+                    line = Mid(line, 3)
                     o = line
                 ElseIf line.StartsWith("p=") Then
-                    line = Replace(line, "p=", "")
+                    line = Mid(line, 3)
                     p = line
                 ElseIf line.StartsWith("q=") Then
-                    line = Replace(line, "q=", "")
+                    line = Mid(line, 3)
                     q = line
                 ElseIf line.StartsWith("r=") Then
-                    line = Replace(line, "r=", "")
+                    line = Mid(line, 3)
                     r = line
                 ElseIf line.StartsWith("s=") Then
-                    line = Replace(line, "s=", "")
+                    line = Mid(line, 3)
                     s = line
                 ElseIf line.StartsWith("t=") Then
-                    line = Replace(line, "t=", "")
+                    line = Mid(line, 3)
                     t = line
                 ElseIf line.StartsWith("u=") Then
-                    line = Replace(line, "u=", "")
+                    line = Mid(line, 3)
                     u = line
                 ElseIf line.StartsWith("v=") Then
-                    line = Replace(line, "v=", "")
+                    line = Mid(line, 3)
                     v = line
                 ElseIf line.StartsWith("w=") Then
-                    line = Replace(line, "w=", "")
+                    line = Mid(line, 3)
                     w = line
                 ElseIf line.StartsWith("x=") Then
-                    line = Replace(line, "x=", "")
+                    line = Mid(line, 3)
                     x = line
                 ElseIf line.StartsWith("y=") Then
-                    line = Replace(line, "y=", "")
+                    line = Mid(line, 3)
                     y = line
                 ElseIf line.StartsWith("z=") Then
-                    line = Replace(line, "z=", "")
+                    line = Mid(line, 3)
                     z = line
                 ElseIf line.StartsWith("A=") Then
-                    line = Replace(line, "A=", "")
+                    line = Mid(line, 3)
                     ca = line
                 ElseIf line.StartsWith("B=") Then
-                    line = Replace(line, "B=", "")
+                    line = Mid(line, 3)
                     cb = line
                 ElseIf line.StartsWith("C=") Then
-                    line = Replace(line, "C=", "")
+                    line = Mid(line, 3)
                     cc = line
                 ElseIf line.StartsWith("D=") Then
-                    line = Replace(line, "D=", "")
+                    line = Mid(line, 3)
                     cd = line
                 ElseIf line.StartsWith("E=") Then
-                    line = Replace(line, "E=", "")
+                    line = Mid(line, 3)
                     ce = line
                 ElseIf line.StartsWith("F=") Then
-                    line = Replace(line, "F=", "")
+                    line = Mid(line, 3)
                     cf = line
                 ElseIf line.StartsWith("G=") Then
-                    line = Replace(line, "G=", "")
+                    line = Mid(line, 3)
                     cg = line
                 ElseIf line.StartsWith("H=") Then
-                    line = Replace(line, "H=", "")
+                    line = Mid(line, 3)
                     ch = line
                 ElseIf line.StartsWith("I=") Then
-                    line = Replace(line, "I=", "")
+                    line = Mid(line, 3)
                     ci = line
                 ElseIf line.StartsWith("J=") Then
-                    line = Replace(line, "J=", "")
+                    line = Mid(line, 3)
                     cj = line
                 ElseIf line.StartsWith("K=") Then
-                    line = Replace(line, "K=", "")
+                    line = Mid(line, 3)
                     ck = line
                 ElseIf line.StartsWith("L=") Then
-                    line = Replace(line, "L=", "")
+                    line = Mid(line, 3)
                     cl = line
                 ElseIf line.StartsWith("M=") Then
-                    line = Replace(line, "M=", "")
+                    line = Mid(line, 3)
                     cm = line
                 ElseIf line.StartsWith("N=") Then
-                    line = Replace(line, "N=", "")
+                    line = Mid(line, 3)
                     cn = line
                 ElseIf line.StartsWith("O=") Then
-                    line = Replace(line, "O=", "")
+                    line = Mid(line, 3)
                     co = line
                 ElseIf line.StartsWith("P=") Then
-                    line = Replace(line, "P=", "")
+                    line = Mid(line, 3)
                     cp = line
                 ElseIf line.StartsWith("Q=") Then
-                    line = Replace(line, "Q=", "")
+                    line = Mid(line, 3)
                     cq = line
                 ElseIf line.StartsWith("R=") Then
-                    line = Replace(line, "R=", "")
+                    line = Mid(line, 3)
                     cr = line
                 ElseIf line.StartsWith("S=") Then
-                    line = Replace(line, "S=", "")
+                    line = Mid(line, 3)
                     cs = line
                 ElseIf line.StartsWith("T=") Then
-                    line = Replace(line, "T=", "")
+                    line = Mid(line, 3)
                     ct = line
                 ElseIf line.StartsWith("U=") Then
-                    line = Replace(line, "U=", "")
+                    line = Mid(line, 3)
                     cu = line
                 ElseIf line.StartsWith("V=") Then
-                    line = Replace(line, "V=", "")
+                    line = Mid(line, 3)
                     cv = line
                 ElseIf line.StartsWith("W=") Then
-                    line = Replace(line, "W=", "")
+                    line = Mid(line, 3)
                     cw = line
                 ElseIf line.StartsWith("X=") Then
-                    line = Replace(line, "X=", "")
+                    line = Mid(line, 3)
                     cx = line
                 ElseIf line.StartsWith("Y=") Then
-                    line = Replace(line, "Y=", "")
+                    line = Mid(line, 3)
                     cy = line
                 ElseIf line.StartsWith("Z=") Then
-                    line = Replace(line, "Z=", "")
+                    line = Mid(line, 3)
                     cz = line
                 ElseIf line.StartsWith("0=") Then
-                    line = Replace(line, "0=", "")
+                    line = Mid(line, 3)
                     num0 = line
                 ElseIf line.StartsWith("1=") Then
-                    line = Replace(line, "1=", "")
+                    line = Mid(line, 3)
                     num1 = line
                 ElseIf line.StartsWith("2=") Then
-                    line = Replace(line, "2=", "")
+                    line = Mid(line, 3)
                     num2 = line
                 ElseIf line.StartsWith("3=") Then
-                    line = Replace(line, "3=", "")
+                    line = Mid(line, 3)
                     num3 = line
                 ElseIf line.StartsWith("4=") Then
-                    line = Replace(line, "4=", "")
+                    line = Mid(line, 3)
                     num4 = line
                 ElseIf line.StartsWith("5=") Then
-                    line = Replace(line, "5=", "")
+                    line = Mid(line, 3)
                     num5 = line
                 ElseIf line.StartsWith("6=") Then
-                    line = Replace(line, "6=", "")
+                    line = Mid(line, 3)
                     num6 = line
                 ElseIf line.StartsWith("7=") Then
-                    line = Replace(line, "7=", "")
+                    line = Mid(line, 3)
                     num7 = line
                 ElseIf line.StartsWith("8=") Then
-                    line = Replace(line, "8=", "")
+                    line = Mid(line, 3)
                     num8 = line
                 ElseIf line.StartsWith("9=") Then
-                    line = Replace(line, "9=", "")
+                    line = Mid(line, 3)
                     num9 = line
                 ElseIf line.StartsWith("`=") Then
-                    line = Replace(line, "`=", "")
+                    line = Mid(line, 3)
                     rhymes = line
                 ElseIf line.StartsWith("~=") Then
-                    line = Replace(line, "~=", "")
+                    line = Mid(line, 3)
                     tilde = line
                 ElseIf line.StartsWith("!=") Then
-                    line = Replace(line, "!=", "")
+                    line = Mid(line, 3)
                     exclmation = line
                 ElseIf line.StartsWith("@=") Then
-                    line = Replace(line, "@=", "")
+                    line = Mid(line, 3)
                     at = line
                 ElseIf line.StartsWith("#=") Then
-                    line = Replace(line, "#=", "")
+                    line = Mid(line, 3)
                     hash = line
                 ElseIf line.StartsWith("$=") Then
-                    line = Replace(line, "$=", "")
+                    line = Mid(line, 3)
                     dollor = line
                 ElseIf line.StartsWith("%=") Then
-                    line = Replace(line, "%=", "")
+                    line = Mid(line, 3)
                     percent = line
                 ElseIf line.StartsWith("^=") Then
-                    line = Replace(line, "^=", "")
+                    line = Mid(line, 3)
                     caret = line
                 ElseIf line.StartsWith("&=") Then
-                    line = Replace(line, "&=", "")
+                    line = Mid(line, 3)
                     ampersand = line
                 ElseIf line.StartsWith("*=") Then
-                    line = Replace(line, "*=", "")
+                    line = Mid(line, 3)
                     asterisk = line
                 ElseIf line.StartsWith("(=") Then
-                    line = Replace(line, "(=", "")
+                    line = Mid(line, 3)
                     braceleft = line
                 ElseIf line.StartsWith(")=") Then
-                    line = Replace(line, ")=", "")
+                    line = Mid(line, 3)
                     braceright = line
                 ElseIf line.StartsWith("-=") Then
-                    line = Replace(line, "-=", "")
+                    line = Mid(line, 3)
                     hyphen = line
                 ElseIf line.StartsWith("==") Then
-                    line = Replace(line, "==", "")
+                    line = Mid(line, 3)
                     equal = line
                 ElseIf line.StartsWith("_=") Then
-                    line = Replace(line, "_=", "")
+                    line = Mid(line, 3)
                     underscore = line
                 ElseIf line.StartsWith("+=") Then
-                    line = Replace(line, "+=", "")
+                    line = Mid(line, 3)
                     plus = line
                 ElseIf line.StartsWith("[=") Then
-                    line = Replace(line, "[=", "")
+                    line = Mid(line, 3)
                     squareleft = line
                 ElseIf line.StartsWith("]=") Then
-                    line = Replace(line, "]=", "")
+                    line = Mid(line, 3)
                     squareright = line
                 ElseIf line.StartsWith("\=") Then
-                    line = Replace(line, "\=", "")
+                    line = Mid(line, 3)
                     forwerdslash = line
                 ElseIf line.StartsWith(";=") Then
-                    line = Replace(line, ";=", "")
+                    line = Mid(line, 3)
                     semicollon = line
                 ElseIf line.StartsWith("'=") Then
-                    line = Replace(line, "'=", "")
+                    line = Mid(line, 3)
                     apostrophe = line
                 ElseIf line.StartsWith(",=") Then
-                    line = Replace(line, ",=", "")
+                    line = Mid(line, 3)
                     comma = line
                 ElseIf line.StartsWith(".=") Then
-                    line = Replace(line, ".=", "")
+                    line = Mid(line, 3)
                     dotsign = line
                 ElseIf line.StartsWith("/=") Then
-                    line = Replace(line, "/=", "")
+                    line = Mid(line, 3)
                     backslash = line
                 ElseIf line.StartsWith("?=") Then
-                    line = Replace(line, "?=", "")
+                    line = Mid(line, 3)
                     questinmark = line
                 ElseIf line.StartsWith(">=") Then
-                    line = Replace(line, ">=", "")
+                    line = Mid(line, 3)
                     rightangled = line
                 ElseIf line.StartsWith("<=") Then
-                    line = Replace(line, "<=", "")
+                    line = Mid(line, 3)
                     leftangled = line
                 ElseIf line.StartsWith("""=") Then
-                    line = Replace(line, """=", "")
+                    line = Mid(line, 3)
                     invertedcommas = line
                 ElseIf line.StartsWith(":=") Then
-                    line = Replace(line, ":=", "")
+                    line = Mid(line, 3)
                     collon = line
                 ElseIf line.StartsWith("|=") Then
-                    line = Replace(line, "|=", "")
+                    line = Mid(line, 3)
                     pipesign = line
                 ElseIf line.StartsWith("}=") Then
-                    line = Replace(line, "}=", "")
+                    line = Mid(line, 3)
                     rightparenthesis = line
                 ElseIf line.StartsWith("{=") Then
-                    line = Replace(line, "{=", "")
+                    line = Mid(line, 3)
                     leftparenthesis = line
                 End If
             Next
