@@ -120,6 +120,8 @@ Partial Public Class frmMain
 
             Next
         End If
+        ' No box carries this timer's tag any more, so its tab is closed; disposing the timer stops it.
+        sender.Dispose()
     End Sub
 
 
@@ -351,7 +353,10 @@ Partial Public Class frmMain
     Public Sub ClipboardDict(ByVal StrSearch As String)
         Load_Dicts()
         Dim k As Integer = 1
+        ' The old pages are disposed with their boxes, so repeated lookups free their handles.
+        Dim oldPages As New List(Of TabPage)(frmdict.TabControl1.TabPages.Cast(Of TabPage)())
         frmdict.TabControl1.TabPages.Clear()
+        oldPages.ForEach(Sub(p) p.Dispose())
         ' The tab control's Tag keeps the searched word for the popup's read-aloud button.
         frmdict.TabControl1.Tag = StrSearch
         For Each d In MyDictCollection.Items
