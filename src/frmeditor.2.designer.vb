@@ -392,200 +392,200 @@ Partial Class frmeditor
         tt.OwnerDraw = True
         tt.ReshowDelay = 100
 
-        'object_a03c1e7b_948c_41a4_9871_291ced9989b6
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Image = CType(resources.GetObject("object_a03c1e7b_948c_41a4_9871_291ced9989b6.Image"), System.Drawing.Image)
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Name = "object_a03c1e7b_948c_41a4_9871_291ced9989b6"
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Size = New System.Drawing.Size(21, 18)
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.Text = Nothing
-        object_a03c1e7b_948c_41a4_9871_291ced9989b6.ToolTipText = "Yellow"
-        'object_696e3866_86ec_4575_8cd2_608fde22cc30
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Image = CType(resources.GetObject("object_696e3866_86ec_4575_8cd2_608fde22cc30.Image"), System.Drawing.Image)
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Name = "object_696e3866_86ec_4575_8cd2_608fde22cc30"
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Size = New System.Drawing.Size(21, 18)
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.Text = Nothing
-        object_696e3866_86ec_4575_8cd2_608fde22cc30.ToolTipText = "Bright Green"
-        'object_69c59c04_f814_4b2b_825b_c80da0def741
-        object_69c59c04_f814_4b2b_825b_c80da0def741.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Image = CType(resources.GetObject("object_69c59c04_f814_4b2b_825b_c80da0def741.Image"), System.Drawing.Image)
-        object_69c59c04_f814_4b2b_825b_c80da0def741.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Name = "object_69c59c04_f814_4b2b_825b_c80da0def741"
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Size = New System.Drawing.Size(21, 18)
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        object_69c59c04_f814_4b2b_825b_c80da0def741.Text = Nothing
-        object_69c59c04_f814_4b2b_825b_c80da0def741.ToolTipText = "Turquoise"
-        'object_e332d5ae_816c_4983_a6ed_afcd788f081d
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Image = CType(resources.GetObject("object_e332d5ae_816c_4983_a6ed_afcd788f081d.Image"), System.Drawing.Image)
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Name = "object_e332d5ae_816c_4983_a6ed_afcd788f081d"
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Size = New System.Drawing.Size(21, 18)
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.Text = Nothing
-        object_e332d5ae_816c_4983_a6ed_afcd788f081d.ToolTipText = "Pink"
-        'object_16078908_2548_416d_bf67_8689b481ef98
-        object_16078908_2548_416d_bf67_8689b481ef98.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_16078908_2548_416d_bf67_8689b481ef98.Image = CType(resources.GetObject("object_16078908_2548_416d_bf67_8689b481ef98.Image"), System.Drawing.Image)
-        object_16078908_2548_416d_bf67_8689b481ef98.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_16078908_2548_416d_bf67_8689b481ef98.Name = "object_16078908_2548_416d_bf67_8689b481ef98"
-        object_16078908_2548_416d_bf67_8689b481ef98.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_16078908_2548_416d_bf67_8689b481ef98.Size = New System.Drawing.Size(21, 18)
-        object_16078908_2548_416d_bf67_8689b481ef98.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
-        object_16078908_2548_416d_bf67_8689b481ef98.Text = Nothing
-        object_16078908_2548_416d_bf67_8689b481ef98.ToolTipText = "Blue"
-        'object_fa19dc74_b38d_4851_a673_00d1ce56f437
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Image = CType(resources.GetObject("object_fa19dc74_b38d_4851_a673_00d1ce56f437.Image"), System.Drawing.Image)
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Name = "object_fa19dc74_b38d_4851_a673_00d1ce56f437"
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Size = New System.Drawing.Size(21, 18)
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.Text = Nothing
-        object_fa19dc74_b38d_4851_a673_00d1ce56f437.ToolTipText = "Red"
-        'object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Image = CType(resources.GetObject("object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Image"), System.Drawing.Image)
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Name = "object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97"
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Size = New System.Drawing.Size(21, 18)
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.Text = Nothing
-        object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97.ToolTipText = "Dark Blue"
-        'object_224b972f_96b0_4040_b8d4_7c021fb15098
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Image = CType(resources.GetObject("object_224b972f_96b0_4040_b8d4_7c021fb15098.Image"), System.Drawing.Image)
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Name = "object_224b972f_96b0_4040_b8d4_7c021fb15098"
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Size = New System.Drawing.Size(21, 18)
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.Text = Nothing
-        object_224b972f_96b0_4040_b8d4_7c021fb15098.ToolTipText = "Teal"
-        'object_ad27502d_cb4b_46c4_847d_fd5e97a44782
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Image = CType(resources.GetObject("object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Image"), System.Drawing.Image)
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Name = "object_ad27502d_cb4b_46c4_847d_fd5e97a44782"
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Size = New System.Drawing.Size(21, 18)
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.Text = Nothing
-        object_ad27502d_cb4b_46c4_847d_fd5e97a44782.ToolTipText = "Green"
-        'object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Image = CType(resources.GetObject("object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Image"), System.Drawing.Image)
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Name = "object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe"
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Size = New System.Drawing.Size(21, 18)
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.Text = Nothing
-        object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe.ToolTipText = "Violet"
-        'object_16ae0484_929a_4f8d_bed8_32398ca385a4
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Image = CType(resources.GetObject("object_16ae0484_929a_4f8d_bed8_32398ca385a4.Image"), System.Drawing.Image)
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Name = "object_16ae0484_929a_4f8d_bed8_32398ca385a4"
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Size = New System.Drawing.Size(21, 18)
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.Text = Nothing
-        object_16ae0484_929a_4f8d_bed8_32398ca385a4.ToolTipText = "Dark Red"
-        'object_571114eb_2e29_4e29_a264_a2c25588acce
-        object_571114eb_2e29_4e29_a264_a2c25588acce.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Image = CType(resources.GetObject("object_571114eb_2e29_4e29_a264_a2c25588acce.Image"), System.Drawing.Image)
-        object_571114eb_2e29_4e29_a264_a2c25588acce.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Name = "object_571114eb_2e29_4e29_a264_a2c25588acce"
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Size = New System.Drawing.Size(21, 18)
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_571114eb_2e29_4e29_a264_a2c25588acce.Text = Nothing
-        object_571114eb_2e29_4e29_a264_a2c25588acce.ToolTipText = "Dark Yellow"
-        'object_570baf26_8c98_48f1_88f1_610b118a54a4
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Image = CType(resources.GetObject("object_570baf26_8c98_48f1_88f1_610b118a54a4.Image"), System.Drawing.Image)
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Name = "object_570baf26_8c98_48f1_88f1_610b118a54a4"
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Size = New System.Drawing.Size(21, 18)
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.Text = Nothing
-        object_570baf26_8c98_48f1_88f1_610b118a54a4.ToolTipText = "Gray-50%"
-        'object_696bdd86_1b9a_47c8_af30_38fa300e4553
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Image = CType(resources.GetObject("object_696bdd86_1b9a_47c8_af30_38fa300e4553.Image"), System.Drawing.Image)
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Name = "object_696bdd86_1b9a_47c8_af30_38fa300e4553"
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Size = New System.Drawing.Size(21, 18)
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Tag = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.Text = Nothing
-        object_696bdd86_1b9a_47c8_af30_38fa300e4553.ToolTipText = "Gray-25%"
-        'object_45eb18e9_21f4_4234_b693_574b55c042de
-        object_45eb18e9_21f4_4234_b693_574b55c042de.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Image = CType(resources.GetObject("object_45eb18e9_21f4_4234_b693_574b55c042de.Image"), System.Drawing.Image)
-        object_45eb18e9_21f4_4234_b693_574b55c042de.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Name = "object_45eb18e9_21f4_4234_b693_574b55c042de"
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Size = New System.Drawing.Size(21, 18)
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_45eb18e9_21f4_4234_b693_574b55c042de.Text = Nothing
-        object_45eb18e9_21f4_4234_b693_574b55c042de.ToolTipText = "Black"
-        'object_4088c798_9f99_44d9_be23_2f49c6a5cb64
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Dock = System.Windows.Forms.DockStyle.Fill
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Image = CType(resources.GetObject("object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Image"), System.Drawing.Image)
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Name = "object_4088c798_9f99_44d9_be23_2f49c6a5cb64"
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Size = New System.Drawing.Size(105, 21)
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Tag = System.Drawing.Color.White
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.Text = "None"
-        object_4088c798_9f99_44d9_be23_2f49c6a5cb64.ToolTipText = "No Highlight"
-        'object_fdcbce29_6959_4145_8f46_17d67d2c354a
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.Dock = System.Windows.Forms.DockStyle.Fill
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.Image = CType(resources.GetObject("object_fdcbce29_6959_4145_8f46_17d67d2c354a.Image"), System.Drawing.Image)
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.Name = "object_fdcbce29_6959_4145_8f46_17d67d2c354a"
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.Size = New System.Drawing.Size(105, 21)
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.Text = "More Colours"
-        object_fdcbce29_6959_4145_8f46_17d67d2c354a.ToolTipText = "Show Me More Colours"
-        'object_ff28b074_d735_46bf_a86b_3dc6ed6fede3
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Image = CType(resources.GetObject("object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Image"), System.Drawing.Image)
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Name = "object_ff28b074_d735_46bf_a86b_3dc6ed6fede3"
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Size = New System.Drawing.Size(21, 18)
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.Text = Nothing
-        object_ff28b074_d735_46bf_a86b_3dc6ed6fede3.ToolTipText = "Yellow"
-        'object_b1df4e59_739c_4c58_b32e_0b153caa9b34
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Image = CType(resources.GetObject("object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Image"), System.Drawing.Image)
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Name = "object_b1df4e59_739c_4c58_b32e_0b153caa9b34"
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Size = New System.Drawing.Size(21, 18)
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.Text = Nothing
-        object_b1df4e59_739c_4c58_b32e_0b153caa9b34.ToolTipText = "Bright Green"
-        'object_0e5eb1d2_a559_42f7_9167_89d1557f529f
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.Image = CType(resources.GetObject("object_0e5eb1d2_a559_42f7_9167_89d1557f529f.Image"), System.Drawing.Image)
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.Name = "object_0e5eb1d2_a559_42f7_9167_89d1557f529f"
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
-        object_0e5eb1d2_a559_42f7_9167_89d1557f529f.Size = New System.Drawing.Size(21, 18)
+        'YellowToolStripMenuItem
+        YellowToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        YellowToolStripMenuItem.Image = CType(resources.GetObject("YellowToolStripMenuItem.Image"), System.Drawing.Image)
+        YellowToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        YellowToolStripMenuItem.Name = "YellowToolStripMenuItem"
+        YellowToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        YellowToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        YellowToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
+        YellowToolStripMenuItem.Text = Nothing
+        YellowToolStripMenuItem.ToolTipText = "Yellow"
+        'BrightGreenToolStripMenuItem
+        BrightGreenToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        BrightGreenToolStripMenuItem.Image = CType(resources.GetObject("BrightGreenToolStripMenuItem.Image"), System.Drawing.Image)
+        BrightGreenToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        BrightGreenToolStripMenuItem.Name = "BrightGreenToolStripMenuItem"
+        BrightGreenToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        BrightGreenToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        BrightGreenToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
+        BrightGreenToolStripMenuItem.Text = Nothing
+        BrightGreenToolStripMenuItem.ToolTipText = "Bright Green"
+        'TurquoiseToolStripMenuItem
+        TurquoiseToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        TurquoiseToolStripMenuItem.Image = CType(resources.GetObject("TurquoiseToolStripMenuItem.Image"), System.Drawing.Image)
+        TurquoiseToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        TurquoiseToolStripMenuItem.Name = "TurquoiseToolStripMenuItem"
+        TurquoiseToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        TurquoiseToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        TurquoiseToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        TurquoiseToolStripMenuItem.Text = Nothing
+        TurquoiseToolStripMenuItem.ToolTipText = "Turquoise"
+        'PinkToolStripMenuItem
+        PinkToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        PinkToolStripMenuItem.Image = CType(resources.GetObject("PinkToolStripMenuItem.Image"), System.Drawing.Image)
+        PinkToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        PinkToolStripMenuItem.Name = "PinkToolStripMenuItem"
+        PinkToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        PinkToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        PinkToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        PinkToolStripMenuItem.Text = Nothing
+        PinkToolStripMenuItem.ToolTipText = "Pink"
+        'BlueToolStripMenuItem
+        BlueToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        BlueToolStripMenuItem.Image = CType(resources.GetObject("BlueToolStripMenuItem.Image"), System.Drawing.Image)
+        BlueToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        BlueToolStripMenuItem.Name = "BlueToolStripMenuItem"
+        BlueToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        BlueToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        BlueToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
+        BlueToolStripMenuItem.Text = Nothing
+        BlueToolStripMenuItem.ToolTipText = "Blue"
+        'RedToolStripMenuItem
+        RedToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        RedToolStripMenuItem.Image = CType(resources.GetObject("RedToolStripMenuItem.Image"), System.Drawing.Image)
+        RedToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        RedToolStripMenuItem.Name = "RedToolStripMenuItem"
+        RedToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        RedToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        RedToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        RedToolStripMenuItem.Text = Nothing
+        RedToolStripMenuItem.ToolTipText = "Red"
+        'DarkBlueToolStripMenuItem
+        DarkBlueToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        DarkBlueToolStripMenuItem.Image = CType(resources.GetObject("DarkBlueToolStripMenuItem.Image"), System.Drawing.Image)
+        DarkBlueToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        DarkBlueToolStripMenuItem.Name = "DarkBlueToolStripMenuItem"
+        DarkBlueToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        DarkBlueToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        DarkBlueToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        DarkBlueToolStripMenuItem.Text = Nothing
+        DarkBlueToolStripMenuItem.ToolTipText = "Dark Blue"
+        'TealToolStripMenuItem
+        TealToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        TealToolStripMenuItem.Image = CType(resources.GetObject("TealToolStripMenuItem.Image"), System.Drawing.Image)
+        TealToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        TealToolStripMenuItem.Name = "TealToolStripMenuItem"
+        TealToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        TealToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        TealToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        TealToolStripMenuItem.Text = Nothing
+        TealToolStripMenuItem.ToolTipText = "Teal"
+        'GreenToolStripMenuItem
+        GreenToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        GreenToolStripMenuItem.Image = CType(resources.GetObject("GreenToolStripMenuItem.Image"), System.Drawing.Image)
+        GreenToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        GreenToolStripMenuItem.Name = "GreenToolStripMenuItem"
+        GreenToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        GreenToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        GreenToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        GreenToolStripMenuItem.Text = Nothing
+        GreenToolStripMenuItem.ToolTipText = "Green"
+        'VioletToolStripMenuItem
+        VioletToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        VioletToolStripMenuItem.Image = CType(resources.GetObject("VioletToolStripMenuItem.Image"), System.Drawing.Image)
+        VioletToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        VioletToolStripMenuItem.Name = "VioletToolStripMenuItem"
+        VioletToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        VioletToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        VioletToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        VioletToolStripMenuItem.Text = Nothing
+        VioletToolStripMenuItem.ToolTipText = "Violet"
+        'DarkRedToolStripMenuItem
+        DarkRedToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        DarkRedToolStripMenuItem.Image = CType(resources.GetObject("DarkRedToolStripMenuItem.Image"), System.Drawing.Image)
+        DarkRedToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        DarkRedToolStripMenuItem.Name = "DarkRedToolStripMenuItem"
+        DarkRedToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        DarkRedToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        DarkRedToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        DarkRedToolStripMenuItem.Text = Nothing
+        DarkRedToolStripMenuItem.ToolTipText = "Dark Red"
+        'DarkYellowToolStripMenuItem
+        DarkYellowToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        DarkYellowToolStripMenuItem.Image = CType(resources.GetObject("DarkYellowToolStripMenuItem.Image"), System.Drawing.Image)
+        DarkYellowToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        DarkYellowToolStripMenuItem.Name = "DarkYellowToolStripMenuItem"
+        DarkYellowToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        DarkYellowToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        DarkYellowToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        DarkYellowToolStripMenuItem.Text = Nothing
+        DarkYellowToolStripMenuItem.ToolTipText = "Dark Yellow"
+        'Gray50ToolStripMenuItem
+        Gray50ToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Gray50ToolStripMenuItem.Image = CType(resources.GetObject("Gray50ToolStripMenuItem.Image"), System.Drawing.Image)
+        Gray50ToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Gray50ToolStripMenuItem.Name = "Gray50ToolStripMenuItem"
+        Gray50ToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        Gray50ToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        Gray50ToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Gray50ToolStripMenuItem.Text = Nothing
+        Gray50ToolStripMenuItem.ToolTipText = "Gray-50%"
+        'Gray25ToolStripMenuItem
+        Gray25ToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Gray25ToolStripMenuItem.Image = CType(resources.GetObject("Gray25ToolStripMenuItem.Image"), System.Drawing.Image)
+        Gray25ToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Gray25ToolStripMenuItem.Name = "Gray25ToolStripMenuItem"
+        Gray25ToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        Gray25ToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        Gray25ToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Gray25ToolStripMenuItem.Text = Nothing
+        Gray25ToolStripMenuItem.ToolTipText = "Gray-25%"
+        'BlackToolStripMenuItem
+        BlackToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        BlackToolStripMenuItem.Image = CType(resources.GetObject("BlackToolStripMenuItem.Image"), System.Drawing.Image)
+        BlackToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        BlackToolStripMenuItem.Name = "BlackToolStripMenuItem"
+        BlackToolStripMenuItem.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        BlackToolStripMenuItem.Size = New System.Drawing.Size(21, 18)
+        BlackToolStripMenuItem.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        BlackToolStripMenuItem.Text = Nothing
+        BlackToolStripMenuItem.ToolTipText = "Black"
+        'NoHighlightToolStripMenuItem
+        NoHighlightToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        NoHighlightToolStripMenuItem.Dock = System.Windows.Forms.DockStyle.Fill
+        NoHighlightToolStripMenuItem.Image = CType(resources.GetObject("NoHighlightToolStripMenuItem.Image"), System.Drawing.Image)
+        NoHighlightToolStripMenuItem.Name = "NoHighlightToolStripMenuItem"
+        NoHighlightToolStripMenuItem.Size = New System.Drawing.Size(105, 21)
+        NoHighlightToolStripMenuItem.Tag = System.Drawing.Color.White
+        NoHighlightToolStripMenuItem.Text = "None"
+        NoHighlightToolStripMenuItem.ToolTipText = "No Highlight"
+        'MoreColoursToolStripMenuItem
+        MoreColoursToolStripMenuItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        MoreColoursToolStripMenuItem.Dock = System.Windows.Forms.DockStyle.Fill
+        MoreColoursToolStripMenuItem.Image = CType(resources.GetObject("MoreColoursToolStripMenuItem.Image"), System.Drawing.Image)
+        MoreColoursToolStripMenuItem.Name = "MoreColoursToolStripMenuItem"
+        MoreColoursToolStripMenuItem.Size = New System.Drawing.Size(105, 21)
+        MoreColoursToolStripMenuItem.Text = "More Colours"
+        MoreColoursToolStripMenuItem.ToolTipText = "Show Me More Colours"
+        'YellowToolStripMenuItem1
+        YellowToolStripMenuItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        YellowToolStripMenuItem1.Image = CType(resources.GetObject("YellowToolStripMenuItem1.Image"), System.Drawing.Image)
+        YellowToolStripMenuItem1.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        YellowToolStripMenuItem1.Name = "YellowToolStripMenuItem1"
+        YellowToolStripMenuItem1.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        YellowToolStripMenuItem1.Size = New System.Drawing.Size(21, 18)
+        YellowToolStripMenuItem1.Tag = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
+        YellowToolStripMenuItem1.Text = Nothing
+        YellowToolStripMenuItem1.ToolTipText = "Yellow"
+        'BrightGreenToolStripMenuItem1
+        BrightGreenToolStripMenuItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        BrightGreenToolStripMenuItem1.Image = CType(resources.GetObject("BrightGreenToolStripMenuItem1.Image"), System.Drawing.Image)
+        BrightGreenToolStripMenuItem1.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        BrightGreenToolStripMenuItem1.Name = "BrightGreenToolStripMenuItem1"
+        BrightGreenToolStripMenuItem1.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        BrightGreenToolStripMenuItem1.Size = New System.Drawing.Size(21, 18)
+        BrightGreenToolStripMenuItem1.Tag = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
+        BrightGreenToolStripMenuItem1.Text = Nothing
+        BrightGreenToolStripMenuItem1.ToolTipText = "Bright Green"
+        'Turq
+        Turq.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Turq.Image = CType(resources.GetObject("Turq.Image"), System.Drawing.Image)
+        Turq.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Turq.Name = "Turq"
+        Turq.Padding = New System.Windows.Forms.Padding(2, 1, 2, 1)
+        Turq.Size = New System.Drawing.Size(21, 18)
     End Sub
 
 #End Region

@@ -13,26 +13,26 @@ Partial Class frmeditor
     Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DefaultZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents object_a03c1e7b_948c_41a4_9871_291ced9989b6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_696e3866_86ec_4575_8cd2_608fde22cc30 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_69c59c04_f814_4b2b_825b_c80da0def741 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_e332d5ae_816c_4983_a6ed_afcd788f081d As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_16078908_2548_416d_bf67_8689b481ef98 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_fa19dc74_b38d_4851_a673_00d1ce56f437 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_43a7b07c_6844_4b5d_93c7_eaa1066a8c97 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_224b972f_96b0_4040_b8d4_7c021fb15098 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_ad27502d_cb4b_46c4_847d_fd5e97a44782 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_de1a6ce4_9ee7_43dd_891e_b8a93d5481fe As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_16ae0484_929a_4f8d_bed8_32398ca385a4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_571114eb_2e29_4e29_a264_a2c25588acce As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_570baf26_8c98_48f1_88f1_610b118a54a4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_696bdd86_1b9a_47c8_af30_38fa300e4553 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_45eb18e9_21f4_4234_b693_574b55c042de As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_4088c798_9f99_44d9_be23_2f49c6a5cb64 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_fdcbce29_6959_4145_8f46_17d67d2c354a As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_ff28b074_d735_46bf_a86b_3dc6ed6fede3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_b1df4e59_739c_4c58_b32e_0b153caa9b34 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents object_0e5eb1d2_a559_42f7_9167_89d1557f529f As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YellowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrightGreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TurquoiseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DarkBlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TealToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VioletToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DarkRedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DarkYellowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Gray50ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Gray25ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoHighlightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoreColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YellowToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrightGreenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Turq As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents object_2e469112_d293_45f0_855e_d6fec3bb8de3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents object_b5849347_3c5f_4797_a8ff_eeb7ba2f3d06 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents object_e73b7c3c_c4f8_4d56_993a_368cac897def As System.Windows.Forms.ToolStripMenuItem
