@@ -1,6 +1,6 @@
 Imports Abjad
 
-''' <summary>The data files shipped beside the exe, read by their jobs, and the slips mended on the way (issue 14).</summary>
+''' <summary>The data files shipped beside the exe, read by their jobs, and the slips mended on the way.</summary>
 Public Class DataTests
 
     Private Shared ReadOnly Hover As New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)

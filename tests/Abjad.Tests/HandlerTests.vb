@@ -1,6 +1,6 @@
 Imports Abjad
 
-''' <summary>frmMain's other events (issue 11): image-tab menu, drop, resize, help, short-cut text, tray.</summary>
+''' <summary>frmMain's other events: image-tab menu, drop, resize, help, short-cut text, tray.</summary>
 Public Class HandlerTests
 
     ''' <summary>Answers a file dialog by typing the path into its file-name box and pressing its OK button.</summary>

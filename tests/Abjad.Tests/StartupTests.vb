@@ -1,6 +1,6 @@
 Imports Abjad
 
-''' <summary>frmMain's start-up and its editor handlers (issue 10).</summary>
+''' <summary>frmMain's start-up and its editor handlers.</summary>
 Public Class StartupTests
 
     ''' <summary>Sends each character to the box as a typed key (WM_CHAR), as the keyboard does.</summary>
