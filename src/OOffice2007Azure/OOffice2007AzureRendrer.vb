@@ -12,13 +12,12 @@ Public Class OOffice2007AzureRendrer
         If RightToLeft Then
             format.FormatFlags = StringFormatFlags.DirectionRightToLeft
 
-            ' Bit 2 is TextFormatFlags.Right. DirectionRightToLeft mirrors Near and Far, so the
-            ' bit is flipped first: right-aligned text then stays Near, the right edge, and
-            ' left-aligned text goes Far.
-            If (e.TextFormat And 2) = 2 Then
-                e.TextFormat -= 2
+            ' DirectionRightToLeft mirrors Near and Far, so the Right flag is flipped first:
+            ' right-aligned text then stays Near, the right edge, and left-aligned text goes Far.
+            If (e.TextFormat And TextFormatFlags.Right) = TextFormatFlags.Right Then
+                e.TextFormat -= TextFormatFlags.Right
             Else
-                e.TextFormat += 2
+                e.TextFormat += TextFormatFlags.Right
             End If
         End If
 

@@ -11,10 +11,10 @@ Public Class UrduTextRendrer
             ' 2 is TextFormatFlags.Right. Under DirectionRightToLeft, Near and Far swap sides, so
             ' the flag is flipped: right-aligned text then stays Near, which draws at the right
             ' edge.
-            If e.TextFormat And 2 Then
-                e.TextFormat -= 2
+            If e.TextFormat And TextFormatFlags.Right Then
+                e.TextFormat -= TextFormatFlags.Right
             Else
-                e.TextFormat += 2
+                e.TextFormat += TextFormatFlags.Right
             End If
         End If
 

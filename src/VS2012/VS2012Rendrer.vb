@@ -27,10 +27,10 @@ Public Class VS2012Rendrer
             ' 2 is TextFormatFlags.Right. It is flipped because DirectionRightToLeft mirrors Near
             ' and Far. A right-aligned item loses the flag, stays Near and lands on the right
             ' edge. A left-aligned item gains it, goes Far and lands on the left.
-            If e.TextFormat And 2 Then
-                e.TextFormat -= 2
+            If e.TextFormat And TextFormatFlags.Right Then
+                e.TextFormat -= TextFormatFlags.Right
             Else
-                e.TextFormat += 2
+                e.TextFormat += TextFormatFlags.Right
             End If
         End If
 
