@@ -15,8 +15,8 @@ Public Class frmCrashReporter
         For Each File In Dir.GetFiles
 
 
-            If LCase(File.Name.ToString).EndsWith(".tmp") Then
-                If File.Name.ToString <> "tmp.tmp" Then UrduListBox1.Items.Add(File.Name.ToString)
+            If LCase(File.Name).EndsWith(".tmp") Then
+                If File.Name <> "tmp.tmp" Then UrduListBox1.Items.Add(File.Name)
             End If
 
 

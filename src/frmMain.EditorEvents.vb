@@ -161,12 +161,12 @@ Partial Public Class frmMain
                     If cbofontsize.TextBoxText <> return_rtb2.SelectionFont.Size.ToString Then
                         cbofontsize.TextBoxText = return_rtb2.SelectionFont.Size
                     End If
-                    Dim mystr As String = return_rtb2.SelectionFont.Name.ToString
+                    Dim mystr As String = return_rtb2.SelectionFont.Name
                     ' In VB a string compared with Nothing is compared with "", so an empty font name
                     ' leaves the font box untouched.
                     If mystr <> Nothing Then
-                        If cbofont.TextBoxText <> return_rtb2.SelectionFont.Name.ToString Then
-                            cbofont.TextBoxText = return_rtb2.SelectionFont.Name.ToString
+                        If cbofont.TextBoxText <> return_rtb2.SelectionFont.Name Then
+                            cbofont.TextBoxText = return_rtb2.SelectionFont.Name
                         End If
                     End If
                 End If

@@ -503,10 +503,10 @@ Partial Public Class frmMain
                         Dim btnnew As RibbonButton = New RibbonButton()
                         btnnew.Style = RibbonButtonStyle.DropDown
                         btnnew.SmallImage = My.Resources.folder
-                        btnnew.Text = dir.Name.ToString
+                        btnnew.Text = dir.Name
                         ' Folder tags end with "\", so child paths can be built by plain
                         ' concatenation.
-                        btnnew.Tag = sYear + dir.Name.ToString + "\"
+                        btnnew.Tag = sYear + dir.Name + "\"
                         ' The blank placeholder gives the button a drop-down arrow before its
                         ' contents are read.
                         Dim bright As RibbonButton = New RibbonButton(" ")
@@ -519,11 +519,11 @@ Partial Public Class frmMain
                     For Each fi In di.GetFiles()
                         Dim btnnew As RibbonButton = New RibbonButton()
                         btnnew.SmallImage = My.Resources.page_edit
-                        btnnew.Tag = sYear + fi.Name.ToString
+                        btnnew.Tag = sYear + fi.Name
                         ' Drops the last four characters, a dot plus a three-letter extension:
                         ' "Letter.rtf" becomes "Letter". A name shorter than four characters
                         ' shows as an empty item.
-                        btnnew.Text = fi.Name.ToString.Substring(0, Math.Max(0, fi.Name.ToString.ToString.Length - 4))
+                        btnnew.Text = fi.Name.Substring(0, Math.Max(0, fi.Name.Length - 4))
 
                         sender.DropDownItems.Add(btnnew)
                         ' Every file gets a click handler, but TemplateFile_Click loads only
@@ -555,8 +555,8 @@ Partial Public Class frmMain
                     Dim btnnew As RibbonButton = New RibbonButton()
                     btnnew.Style = RibbonButtonStyle.DropDown
                     btnnew.SmallImage = My.Resources.folder
-                    btnnew.Text = dir.Name.ToString
-                    btnnew.Tag = sYear + dir.Name.ToString + "\"
+                    btnnew.Text = dir.Name
+                    btnnew.Tag = sYear + dir.Name + "\"
                     Dim bright As RibbonButton = New RibbonButton(" ")
                     btnnew.DropDownItems.Add(bright)
                     AddHandler btnnew.MouseEnter, AddressOf TemplateFile_MouseEnter

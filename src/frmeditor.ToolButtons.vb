@@ -157,7 +157,7 @@ Partial Public Class frmeditor
                             .Tag = mydir + myfile.Name.ToString
                             ' Drops the last four characters, the extension, e.g. "Letter.rtf"
                             ' shows as "Letter".
-                            .Text = (myfile.Name.ToString).Substring(0, Math.Max(0, (myfile.Name.ToString.ToString.Length) - 4))
+                            .Text = myfile.Name.Substring(0, Math.Max(0, myfile.Name.Length - 4))
                             sender.DropDownItems.add(subitem)
                             ' Every file gets listed, but TemplateFile_Click only opens tags
                             ' ending in .rtf.
