@@ -128,52 +128,52 @@ Partial Public Class frmMain
     Public Sub New_TAB()
         ' The tag is the current time with "/" and ":" removed, then "_" and the tab count. For
         ' example, with three tabs open it ends in "_3".
-        Dim a As String = Replace(Now.ToString, "/", "")
-        a = Replace(a, ":", "")
-        a = a & "_" & FATabS.Items.Count
-        Dim rr As New ExtendedRichTextBox
-        Dim ss As New FarsiLibrary.Win.FATabStripItem()
-        Dim mtt As New System.Windows.Forms.Timer
+        Dim uniquename As String = Replace(Now.ToString, "/", "")
+        uniquename = Replace(uniquename, ":", "")
+        uniquename = uniquename & "_" & FATabS.Items.Count
+        Dim rtb As New ExtendedRichTextBox
+        Dim newtab As New FarsiLibrary.Win.FATabStripItem()
+        Dim newtabtimer As New System.Windows.Forms.Timer
         ' 60000 ms, so each tab saves a recovery copy once a minute.
-        mtt.Interval = 60000
-        AddHandler mtt.Tick, AddressOf MyTabTimer_Tick
-        mtt.Tag = a
+        newtabtimer.Interval = 60000
+        AddHandler newtabtimer.Tick, AddressOf MyTabTimer_Tick
+        newtabtimer.Tag = uniquename
 
-        ss.Title = "Untitled"
-        ss.Tag = "Untitled"
-        ss.Image = My.Resources.fav
-        FATabS.Items.Add(ss)
-        ss.Controls.Add(rr)
-        rr.Tag = a
-        rr.RightToLeft = Windows.Forms.RightToLeft.Yes
-        rr.Dock = DockStyle.Fill
+        newtab.Title = "Untitled"
+        newtab.Tag = "Untitled"
+        newtab.Image = My.Resources.fav
+        FATabS.Items.Add(newtab)
+        newtab.Controls.Add(rtb)
+        rtb.Tag = uniquename
+        rtb.RightToLeft = Windows.Forms.RightToLeft.Yes
+        rtb.Dock = DockStyle.Fill
 
-        rr.Font = RichTextBox1.Font
+        rtb.Font = RichTextBox1.Font
 
-        rr.SelectionOffsetType = ExtendedRichTextBox.OffsetType.None
-        rr.AutoWordSelection = True
-        rr.EnableAutoDragDrop = True
-        rr.ContextMenuStrip = EeditorCMS
-        If btnautocomplete.Checked = True Then AutocompleteMenu1.SetAutocompleteMenu(rr, AutocompleteMenu1)
-        AddHandler rr.KeyPress, AddressOf rtb_KeyPress
-        AddHandler rr.MouseDown, AddressOf rtb_MouseDown
-        AddHandler rr.MouseMove, AddressOf rtb_MouseMove
-        AddHandler rr.MouseUp, AddressOf rtb_MouseUp
-        AddHandler rr.SelectionChanged, AddressOf rtb_SelectionChanged
-        AddHandler rr.TextChanged, AddressOf rtb_TextChanged
-        AddHandler rr.KeyDown, AddressOf rtb_KeyDown
-        AddHandler rr.Click, AddressOf rtb_Click
-        AddHandler rr.MouseLeave, AddressOf rtb_MouseLeave
-        FATabS.SelectedItem = ss
-        rr.Text = "بسم اللہ الرحمن الرحیم"
+        rtb.SelectionOffsetType = ExtendedRichTextBox.OffsetType.None
+        rtb.AutoWordSelection = True
+        rtb.EnableAutoDragDrop = True
+        rtb.ContextMenuStrip = EeditorCMS
+        If btnautocomplete.Checked = True Then AutocompleteMenu1.SetAutocompleteMenu(rtb, AutocompleteMenu1)
+        AddHandler rtb.KeyPress, AddressOf rtb_KeyPress
+        AddHandler rtb.MouseDown, AddressOf rtb_MouseDown
+        AddHandler rtb.MouseMove, AddressOf rtb_MouseMove
+        AddHandler rtb.MouseUp, AddressOf rtb_MouseUp
+        AddHandler rtb.SelectionChanged, AddressOf rtb_SelectionChanged
+        AddHandler rtb.TextChanged, AddressOf rtb_TextChanged
+        AddHandler rtb.KeyDown, AddressOf rtb_KeyDown
+        AddHandler rtb.Click, AddressOf rtb_Click
+        AddHandler rtb.MouseLeave, AddressOf rtb_MouseLeave
+        FATabS.SelectedItem = newtab
+        rtb.Text = "بسم اللہ الرحمن الرحیم"
         ' Cleared after the opening text is set, so a new tab does not count as modified until the
         ' user edits it.
-        rr.Modified = False
+        rtb.Modified = False
 
-        rr.Focus()
+        rtb.Focus()
         ' Enabled last, after the editor and timer tags match, so the first tick can find its
         ' editor.
-        mtt.Enabled = True
+        newtabtimer.Enabled = True
     End Sub
 
 
