@@ -134,7 +134,7 @@ Public Class frmdocinfo
             RichTextBox1.Lines = filtered.ToArray()
 
             ' Commas replace spaces so each word sits between commas, which InstanceCount's
-            ' ",word," pattern relies on; the leading and trailing spaces added above give the
+            ' comma-bounded match relies on; the leading and trailing spaces added above give the
             ' first and last words their commas.
             mystr = Replace(mystr, " ", ",")
             ' The timer turns itself off after the first run that finds an editor, so the list
