@@ -274,7 +274,6 @@ Public tmpword As String
 
             savefile.Filter = "Rich Text Files|*.rtf|Text Files|*.txt*"
             If (savefile.ShowDialog() = DialogResult.OK) Then
-                Dim p As String = tabstrip.SelectedItem.Title
                 Dim tit As String = System.IO.Path.GetFileName(savefile.FileName)
                 ' FilterIndex is 1-based, so 2 is the "Text Files" entry. A name typed without
                 ' ".txt" gets it added, which makes the extension checks on later opens and saves
