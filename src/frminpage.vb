@@ -4,7 +4,6 @@
 ''' </summary>
 Public Class frminpage
     Dim FinalOutPut As String
-    Private ConversionFailed As Boolean = False
     ''' <summary>
     ''' Nothing in this class changes it, so the hamza and spacing corrections always run.
     ''' </summary>
@@ -285,11 +284,10 @@ Public Class frminpage
     End Function
 
     ''' <summary>
-    ''' Any failure while reading or converting is caught and shown in a message, so the editor keeps
-    ''' its old text.
+    ''' Any failure while reading or converting is caught, shown in a message and returned as False,
+    ''' so the editor keeps its old text.
     ''' </summary>
-    Public Sub Inpage2Unicode(ByVal my_sourceFName As String)
-        ConversionFailed = False
+    Public Function Inpage2Unicode(ByVal my_sourceFName As String) As Boolean
         Try
             Dim fi As New System.IO.FileInfo(my_sourceFName)
             Dim num As Long = fi.Length
@@ -306,12 +304,13 @@ Public Class frminpage
             FinalOutPut = InpageIntoUnicode()
 
             correctiion()
+            Return True
         Catch ex As Exception
-            ConversionFailed = True
             MsgBox(ex.Message)
+            Return False
         End Try
 
-    End Sub
+    End Function
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         For Each g As Control In CType(frmMain.FATabS.SelectedItem, Control).Controls
             If TypeOf g Is ExtendedRichTextBox Then
@@ -321,8 +320,7 @@ Public Class frminpage
                 Dim caption As String = Button1.Text
                 Button1.Text = "Converting ..."
                 Me.Refresh()
-                Inpage2Unicode(inpagefile)
-                If ConversionFailed Then
+                If Not Inpage2Unicode(inpagefile) Then
                     Button1.Text = caption
                     Exit Sub
                 End If
