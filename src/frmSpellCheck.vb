@@ -21,8 +21,8 @@ Public Class frmSpellCheck
         spelltext = text.Replace(vbNewLine, " ").Replace(vbLf, " ").Split(" ")
         ' The check ends once countchecked passes the last index or no further word is flagged;
         ' an empty text splits to one empty entry.
+        Dim flagged As Boolean = False
         If countchecked < spelltext.Length Then
-            Dim flagged As Boolean = False
             For i As Integer = countchecked To spelltext.Length - 1
                 countchecked += 1
                 correct = GloalFun.urduspell.Spell(spelltext(i))
@@ -52,12 +52,8 @@ Public Class frmSpellCheck
                 End If
 
             Next
-            If Not flagged Then
-                If MessageBox.Show("Spell Check Complete", "Spell Check", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
-                    Close()
-                End If
-            End If
-        Else
+        End If
+        If Not flagged Then
             ' Only OK can be returned here, so the window always closes.
             If MessageBox.Show("Spell Check Complete", "Spell Check", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
                 Close()
