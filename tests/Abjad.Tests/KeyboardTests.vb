@@ -49,6 +49,7 @@ Public Class KeyboardTests
                          Assert.True(kb.Visible, c.Item2)
                          rtb.Select(rtb.TextLength, 0)
                          Key(kb, "Shift").PerformClick()
+                         Assert.DoesNotContain(kb.Controls.OfType(Of Button)(), Function(b) b.Text.Any(Function(ch) ch >= ChrW(&H4E00) AndAlso ch <= ChrW(&H9FFF)))
                          Key(kb, c.Item3).PerformClick()
                          Assert.Equal(before & c.Item3, rtb.Text)
                          Key(kb, "Back Space").PerformClick()
