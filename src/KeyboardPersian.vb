@@ -325,8 +325,9 @@ Public Class KeyboardPersian
     Private Sub btnbackspace_Click(sender As Object, e As EventArgs) Handles btnbackspace.Click
         If (Check_rtb() <> True) Then Exit Sub
         ' One character before the selection start is selected and then cleared. Any existing
-        ' selection is replaced by that character rather than deleted.
-        return_rtb.select(return_rtb.selectionstart - 1, 1)
+        ' selection is replaced by that character rather than deleted. At the start of the text
+        ' only a selection is cleared.
+        If return_rtb.selectionstart > 0 Then return_rtb.select(return_rtb.selectionstart - 1, 1)
         return_rtb.SelectedText = ""
     End Sub
 
@@ -368,115 +369,115 @@ Public Class KeyboardPersian
             ' The file is written only when the key's text differs from the value captured before
             ' the dialog. The reload and refresh below run in both cases.
             If (CurrentKeyboardBtn.text <> btnedit) Then
-                ' These defaults fill every entry that is not taken from a button below, so the
-                ' file always lists the full set of keys.
-                Dim keya As String = "ِش"
-                Dim keyb As String = "ذ"
-                Dim keyc As String = "ز"
-                Dim keyd As String = "ی"
-                Dim keye As String = "ث"
-                Dim keyf As String = "ب"
-                Dim keyg As String = "ل"
-                Dim keyh As String = "ا"
-                Dim keyi As String = "ه"
-                Dim keyj As String = "ت"
-                Dim keyk As String = "ن"
-                Dim keyl As String = "م"
-                Dim keym As String = "ئ"
-                Dim keyn As String = "د"
-                Dim keyo As String = "خ"
-                Dim keyp As String = "ح"
-                Dim keyq As String = "ض"
-                Dim keyr As String = "ق"
-                Dim keys As String = "س"
-                Dim keyt As String = "ف"
-                Dim keyu As String = "ع"
-                Dim keyv As String = "ر"
-                Dim keyw As String = "ص"
-                Dim keyx As String = "ط"
-                Dim keyy As String = "غ"
-                Dim keyz As String = "ظ"
+                ' Every entry starts as the layout now loaded, earlier edits included, so the file
+                ' always lists the full set of keys.
+                Dim keya As String = AsciiToPersian(AscW("a"))
+                Dim keyb As String = AsciiToPersian(AscW("b"))
+                Dim keyc As String = AsciiToPersian(AscW("c"))
+                Dim keyd As String = AsciiToPersian(AscW("d"))
+                Dim keye As String = AsciiToPersian(AscW("e"))
+                Dim keyf As String = AsciiToPersian(AscW("f"))
+                Dim keyg As String = AsciiToPersian(AscW("g"))
+                Dim keyh As String = AsciiToPersian(AscW("h"))
+                Dim keyi As String = AsciiToPersian(AscW("i"))
+                Dim keyj As String = AsciiToPersian(AscW("j"))
+                Dim keyk As String = AsciiToPersian(AscW("k"))
+                Dim keyl As String = AsciiToPersian(AscW("l"))
+                Dim keym As String = AsciiToPersian(AscW("m"))
+                Dim keyn As String = AsciiToPersian(AscW("n"))
+                Dim keyo As String = AsciiToPersian(AscW("o"))
+                Dim keyp As String = AsciiToPersian(AscW("p"))
+                Dim keyq As String = AsciiToPersian(AscW("q"))
+                Dim keyr As String = AsciiToPersian(AscW("r"))
+                Dim keys As String = AsciiToPersian(AscW("s"))
+                Dim keyt As String = AsciiToPersian(AscW("t"))
+                Dim keyu As String = AsciiToPersian(AscW("u"))
+                Dim keyv As String = AsciiToPersian(AscW("v"))
+                Dim keyw As String = AsciiToPersian(AscW("w"))
+                Dim keyx As String = AsciiToPersian(AscW("x"))
+                Dim keyy As String = AsciiToPersian(AscW("y"))
+                Dim keyz As String = AsciiToPersian(AscW("z"))
 
-                Dim shiftA As String = "ََ"
-                Dim shiftB As String = "إ"
-                Dim shiftC As String = "ژ"
-                Dim shiftD As String = "ِ"
-                Dim shiftE As String = "ٍ"
-                Dim shiftF As String = "ّ"
-                Dim shiftG As String = "ۀ"
-                Dim shiftH As String = "آ"
-                Dim shiftI As String = "]"
-                Dim shiftJ As String = "ػ"
-                Dim shiftK As String = "«"
-                Dim shiftL As String = "»"
-                Dim shiftM As String = "ء"
-                Dim shiftN As String = "آ"
-                Dim shiftO As String = "[َ"
-                Dim shiftP As String = "\"
-                Dim shiftQ As String = "ً"
-                Dim shiftR As String = "ڑ"
-                Dim shiftS As String = "ُ"
-                Dim shiftT As String = "،"
-                Dim shiftU As String = ","
-                Dim shiftV As String = "ؤ"
-                Dim shiftW As String = "ٌ"
-                Dim shiftX As String = "ي"
-                Dim shiftY As String = "؛"
-                Dim shiftZ As String = "ة"
+                Dim shiftA As String = AsciiToPersian(AscW("A"))
+                Dim shiftB As String = AsciiToPersian(AscW("B"))
+                Dim shiftC As String = AsciiToPersian(AscW("C"))
+                Dim shiftD As String = AsciiToPersian(AscW("D"))
+                Dim shiftE As String = AsciiToPersian(AscW("E"))
+                Dim shiftF As String = AsciiToPersian(AscW("F"))
+                Dim shiftG As String = AsciiToPersian(AscW("G"))
+                Dim shiftH As String = AsciiToPersian(AscW("H"))
+                Dim shiftI As String = AsciiToPersian(AscW("I"))
+                Dim shiftJ As String = AsciiToPersian(AscW("J"))
+                Dim shiftK As String = AsciiToPersian(AscW("K"))
+                Dim shiftL As String = AsciiToPersian(AscW("L"))
+                Dim shiftM As String = AsciiToPersian(AscW("M"))
+                Dim shiftN As String = AsciiToPersian(AscW("N"))
+                Dim shiftO As String = AsciiToPersian(AscW("O"))
+                Dim shiftP As String = AsciiToPersian(AscW("P"))
+                Dim shiftQ As String = AsciiToPersian(AscW("Q"))
+                Dim shiftR As String = AsciiToPersian(AscW("R"))
+                Dim shiftS As String = AsciiToPersian(AscW("S"))
+                Dim shiftT As String = AsciiToPersian(AscW("T"))
+                Dim shiftU As String = AsciiToPersian(AscW("U"))
+                Dim shiftV As String = AsciiToPersian(AscW("V"))
+                Dim shiftW As String = AsciiToPersian(AscW("W"))
+                Dim shiftX As String = AsciiToPersian(AscW("X"))
+                Dim shiftY As String = AsciiToPersian(AscW("Y"))
+                Dim shiftZ As String = AsciiToPersian(AscW("Z"))
 
-                Dim key1 As String = "۱"
-                Dim key2 As String = "۲"
-                Dim key3 As String = "۳"
-                Dim key4 As String = "۴"
-                Dim key5 As String = "۵"
-                Dim key6 As String = "۶"
-                Dim key7 As String = "۷"
-                Dim key8 As String = "۸"
-                Dim key9 As String = "۹"
-                Dim key0 As String = "۰"
+                Dim key1 As String = AsciiToPersian(AscW("1"))
+                Dim key2 As String = AsciiToPersian(AscW("2"))
+                Dim key3 As String = AsciiToPersian(AscW("3"))
+                Dim key4 As String = AsciiToPersian(AscW("4"))
+                Dim key5 As String = AsciiToPersian(AscW("5"))
+                Dim key6 As String = AsciiToPersian(AscW("6"))
+                Dim key7 As String = AsciiToPersian(AscW("7"))
+                Dim key8 As String = AsciiToPersian(AscW("8"))
+                Dim key9 As String = AsciiToPersian(AscW("9"))
+                Dim key0 As String = AsciiToPersian(AscW("0"))
 
-                Dim keyBacktick As String = "`"
-                Dim btnchifttirnak As String = "~"
+                Dim keyBacktick As String = AsciiToPersian(AscW("`"))
+                Dim btnchifttirnak As String = AsciiToPersian(AscW("~"))
 
-                Dim btnbir As String = "!"
-                Dim btniki As String = "@"
-                Dim btnuc As String = "#"
-                Dim btndort As String = "$"
-                Dim btnbes As String = "%"
-                Dim btnalti As String = "^"
-                Dim btnyedi As String = "&"
-                Dim btnsekiz As String = "*"
-                Dim btndokuz As String = "("
-                Dim btnsifir As String = ")"
-                Dim btneksialtcizgi As String = "-"
-                Dim btnartieksiust As String = "+"
-                Dim btnbigalti As String = "ّ"
-                Dim btnesiteq As String = "="
+                Dim btnbir As String = AsciiToPersian(AscW("!"))
+                Dim btniki As String = AsciiToPersian(AscW("@"))
+                Dim btnuc As String = AsciiToPersian(AscW("#"))
+                Dim btndort As String = AsciiToPersian(AscW("$"))
+                Dim btnbes As String = AsciiToPersian(AscW("%"))
+                Dim btnalti As String = AsciiToPersian(AscW("^"))
+                Dim btnyedi As String = AsciiToPersian(AscW("&"))
+                Dim btnsekiz As String = AsciiToPersian(AscW("*"))
+                Dim btndokuz As String = AsciiToPersian(AscW("("))
+                Dim btnsifir As String = AsciiToPersian(AscW(")"))
+                Dim btneksialtcizgi As String = AsciiToPersian(AscW("-"))
+                Dim btnartieksiust As String = AsciiToPersian(AscW("+"))
+                Dim btnbigalti As String = AsciiToPersian(AscW("_"))
+                Dim btnesiteq As String = AsciiToPersian(AscW("="))
 
-                Dim btnsagparantez As String = "}"
-                Dim btnsagparantez2 As String = "{"
-                Dim btnbacslash As String = "\"
+                Dim btnsagparantez As String = AsciiToPersian(AscW("{"))
+                Dim btnsagparantez2 As String = AsciiToPersian(AscW("}"))
+                Dim btnbacslash As String = AsciiToPersian(AscW("\"))
 
-                Dim btnsagekimli As String = "ک"
-                Dim btntektirnak As String = "گ"
+                Dim btnsagekimli As String = AsciiToPersian(AscW(";"))
+                Dim btntektirnak As String = AsciiToPersian(AscW("'"))
 
-                Dim btnsaganglebaraket As String = ">"
-                Dim btnsolanglebaraket As String = "<"
+                Dim btnsaganglebaraket As String = AsciiToPersian(AscW("<"))
+                Dim btnsolanglebaraket As String = AsciiToPersian(AscW(">"))
 
-                Dim btnsoleegik As String = "/"
-                Dim btnsoleegik2 As String = "؟"
-                Dim keyDot As String = "."
+                Dim btnsoleegik As String = AsciiToPersian(AscW("/"))
+                Dim btnsoleegik2 As String = AsciiToPersian(AscW("?"))
+                Dim keyDot As String = AsciiToPersian(AscW("."))
 
-                Dim btnelifpoint As String = "و"
-                Dim btnbuyukirnak As String = Chr(34)
-                Dim btniki_nokta As String = ":"
-                Dim btnverticallin As String = "|"
+                Dim btnelifpoint As String = AsciiToPersian(AscW(","))
+                Dim btnbuyukirnak As String = AsciiToPersian(AscW(Chr(34)))
+                Dim btniki_nokta As String = AsciiToPersian(AscW(":"))
+                Dim btnverticallin As String = AsciiToPersian(AscW("|"))
 
-                Dim btnç As String = "چ"
-                Dim btnc2 As String = "ج"
+                Dim btnç As String = AsciiToPersian(AscW("]"))
+                Dim btnc2 As String = AsciiToPersian(AscW("["))
 
                 ' Only the layer on screen is read back from the buttons. The other layer is
-                ' written with the literal values declared above, not with what was loaded before.
+                ' written as loaded.
                 If (CheckBox1.Checked = False) Then
 
                     keyq = btnq.Text

@@ -62,20 +62,30 @@ Public Class KeyboardTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' An edit on the Shift layer stays in the file after a later edit on the other layer; Back
+    ''' Space at the start of the text deletes nothing.
+    ''' </summary>
     <Fact>
     Public Sub EditingAPersianKeySavesTheLayoutAndTheKeyTypesTheNewText()
         Dim path = GloalFun.keyboardspath & "Persian_Manual.txt"
         OnUi(Sub() Main.btnfarsikeyboard.PerformClick())
         Dim kb = OnUi(Function() Abjad.My.MyProject.Forms.KeyboardPersian)
         Try
+            OnUi(Sub() kb.CheckBox1.Checked = True)
+            EditKey(EditTo("ٹ"), kb.btnq)
             EditKey(EditTo("پ"), kb.btnq)
             OnUi(Sub()
                      Assert.Contains("q=پ", IO.File.ReadAllLines(path))
+                     Assert.Contains("Q=ٹ", IO.File.ReadAllLines(path))
                      Assert.Equal("پ", kb.btnq.Text)
                      Dim rtb = GloalFun.return_rtb()
                      Dim before As String = rtb.Text
                      rtb.Select(rtb.TextLength, 0)
                      kb.btnq.PerformClick()
+                     Assert.Equal(before & "پ", rtb.Text)
+                     rtb.Select(0, 0)
+                     kb.btnbackspace.PerformClick()
                      Assert.Equal(before & "پ", rtb.Text)
                      rtb.Text = before
                  End Sub)
