@@ -186,7 +186,7 @@ Partial Public Class frmMain
                     imagesave.Save(filetosave, Imaging.ImageFormat.Exif)
                 ElseIf LCase(filetosave).EndsWith(LCase(".emf")) = True Then
                     imagesave.Save(filetosave, Imaging.ImageFormat.Emf)
-                ElseIf LCase(filetosave).EndsWith(LCase(".jpeg")) = True Then
+                ElseIf LCase(filetosave).EndsWith(LCase(".jpeg")) = True OrElse LCase(filetosave).EndsWith(LCase(".jpg")) = True Then
                     imagesave.Save(filetosave, Imaging.ImageFormat.Jpeg)
                 End If
             End If

@@ -217,7 +217,7 @@ Partial Public Class frmeditor
 					bmp.Save(path, System.Drawing.Imaging.ImageFormat.Exif)
 				ElseIf LCase(path).EndsWith(LCase(".emf")) Then
 					bmp.Save(path, System.Drawing.Imaging.ImageFormat.Emf)
-				ElseIf LCase(path).EndsWith(LCase(".jpeg")) Then
+				ElseIf LCase(path).EndsWith(LCase(".jpeg")) OrElse LCase(path).EndsWith(LCase(".jpg")) Then
 					bmp.Save(path, System.Drawing.Imaging.ImageFormat.Jpeg)
 				End If
 			End If

@@ -68,9 +68,15 @@ Public Class StartupTests
         File.Delete(doc)
     End Sub
 
+    ''' <summary>The clip is saved through the menu's Save As under a .jpg name.</summary>
     <Fact>
     Public Sub ImageToolDragOffersTheClipMenu()
-        OnUi(Sub()
+        ' A lasting folder of its own, left empty: Mono's file dialog can deadlock on Save while it
+        ' draws thumbnails, and the next file dialog opens in the folder last used.
+        Dim folder = Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "abjad-clip")).FullName
+        Dim clip = Path.Combine(folder, "clip.jpg")
+        File.Delete(clip)
+        OnUi(HandlerTests.FileAnswer(clip), Sub()
                  Dim rtb = NewEditor()
                  Main.btnimagetool.PerformClick()
                  Raise(rtb, GetType(Control), "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
@@ -78,10 +84,14 @@ Public Class StartupTests
                  Raise(rtb, GetType(Control), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
                  Assert.True(Main.CMSimagetool.Visible)
                  Assert.Equal(New Size(55, 35), EditorFunctions.cropBitmap.Size)
+                 Main.SaveFileDialog2.InitialDirectory = folder
+                 Main.SaveAsToolStripMenuItem.PerformClick()
                  Main.CMSimagetool.Close()
                  Main.btnimagetool.PerformClick()
                  CloseTab()
              End Sub)
+        Assert.Equal(New Size(55, 35), Image.FromFile(clip).Size)
+        File.Delete(clip)
     End Sub
 
     <Fact>
