@@ -21,9 +21,9 @@ Partial Public Class frmeditor
                 frmdiceditor.Show(Me)
             End If
         Else
+            frmdiceditor.rtburduword.Text = correct_word(tmpword)
             If frmdiceditor.Visible = False Then
                 frmdiceditor.TabControl1.SelectedIndex = 0
-                frmdiceditor.rtburduword.Text = correct_word(tmpword)
                 frmdiceditor.Show(Me)
             Else
                 frmdiceditor.Hide()

@@ -428,7 +428,6 @@ Partial Public Class frmeditor
         ' English words open the first tab with the word filled in and focus on the Urdu meaning.
         ' Other words open the second tab with the word in the Urdu field.
         If check_eng(EditorWord) = True Then
-            ' Unlike the other branch, the word is written even when the form is already open.
             frmDictadder.rtbengword.Text = correct_word(EditorWord)
 
             If frmDictadder.Visible = False Then
@@ -443,9 +442,9 @@ Partial Public Class frmeditor
                 frmDictadder.Show(Me)
             End If
         Else
+            frmDictadder.rtburduword.Text = correct_word(EditorWord)
             If frmDictadder.Visible = False Then
                 frmDictadder.TabControl1.SelectedIndex = 1
-                frmDictadder.rtburduword.Text = correct_word(EditorWord)
                 frmDictadder.Show(Me)
                 frmDictadder.rtburduword.Focus()
             Else
