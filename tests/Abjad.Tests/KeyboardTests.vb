@@ -68,7 +68,9 @@ Public Class KeyboardTests
     ''' </summary>
     <Fact>
     Public Sub EditingAPersianKeySavesTheLayoutAndTheKeyTypesTheNewText()
-        Dim path = GloalFun.keyboardspath & "Persian_Manual.txt"
+        ' GloalFun is first read on the UI thread: its ListBox, made off it, would take Mono's
+        ' WinForms synchronization context there, and LoadAsync's completion would never arrive.
+        Dim path = OnUi(Function() GloalFun.keyboardspath & "Persian_Manual.txt")
         OnUi(Sub() Main.btnfarsikeyboard.PerformClick())
         Dim kb = OnUi(Function() Abjad.My.MyProject.Forms.KeyboardPersian)
         Try
@@ -105,7 +107,7 @@ Public Class KeyboardTests
     ''' </summary>
     <Fact>
     Public Sub KeyEditsSaveBothLayersAndResetRestoresTheDefault()
-        Dim path = GloalFun.keyboardspath & "Urdu_Manual.txt"
+        Dim path = OnUi(Function() GloalFun.keyboardspath & "Urdu_Manual.txt")
         Dim kb = OnUi(Function()
                           Main.btnurdukeyboard.PerformClick()
                           Return Abjad.My.MyProject.Forms.KeyboardUrdu
